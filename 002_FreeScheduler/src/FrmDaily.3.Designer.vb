@@ -1,0 +1,4 @@
+Partial Class FrmDaily
+    Inherits System.Windows.Forms.Form
+
+End Class

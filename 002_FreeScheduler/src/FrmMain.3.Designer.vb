@@ -1,0 +1,51 @@
+Partial Class FrmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CtMenu As ContextMenuStrip
+    Friend WithEvents Ctmnu보이기 As ToolStripMenuItem
+    Friend WithEvents Ctmnu숨기기 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As ToolStripSeparator
+    Friend WithEvents Ctmnu종료 As ToolStripMenuItem
+    Friend WithEvents Nficon As NotifyIcon
+    Friend WithEvents ToolStripSeparator10 As ToolStripSeparator
+    Friend WithEvents tbtn주소록 As ToolStripButton
+    Friend WithEvents tbtn메모관리 As ToolStripButton
+    Friend WithEvents ToolStripSeparator11 As ToolStripSeparator
+    Friend WithEvents Mnu트레이 As ToolStripMenuItem
+    Friend WithEvents tbtn트레이 As ToolStripButton
+    Friend WithEvents imgList As ImageList
+    Friend WithEvents FTP자료업로드ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents FTP자료다운로드ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents MnuD오늘이동 As ToolStripMenuItem
+    Friend WithEvents MnuD이전달이동 As ToolStripMenuItem
+    Friend WithEvents MnuD이전해이동 As ToolStripMenuItem
+    Friend WithEvents MnuD다음해이동 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator13 As ToolStripSeparator
+    Friend WithEvents ToolStripSeparator15 As ToolStripSeparator
+    Friend WithEvents MnuD다음달이동 As ToolStripMenuItem
+    Friend WithEvents Mnu툴바숨기기 As ToolStripMenuItem
+    Friend WithEvents lblLink2 As LinkLabel
+    Friend WithEvents Mnu가로방향 As ToolStripMenuItem
+    Friend WithEvents Mnu이전데이타 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator14 As ToolStripSeparator
+    Friend WithEvents Mnu선택보기 As ToolStripDropDownButton
+    Friend WithEvents Mnu특기사항만 As ToolStripMenuItem
+    Friend WithEvents Mnu일정만 As ToolStripMenuItem
+    Friend WithEvents Mnu추진사항만 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator16 As ToolStripSeparator
+    Friend WithEvents Mnu화면복귀 As ToolStripMenuItem
+    Friend WithEvents Mnu일별넓이초기화 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator18 As ToolStripSeparator
+    Friend WithEvents tMnu선택보기 As ToolStripMenuItem
+    Friend WithEvents tMnu특기사항만 As ToolStripMenuItem
+    Friend WithEvents tMnu일정만 As ToolStripMenuItem
+    Friend WithEvents tMnu추진사항만 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator17 As ToolStripSeparator
+    Friend WithEvents ToolStripSeparator19 As ToolStripSeparator
+    Friend WithEvents tMnu화면복귀 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator20 As ToolStripSeparator
+    Friend WithEvents Mnu경구편집 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator21 As ToolStripSeparator
+    Friend WithEvents Mnu후원안내 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator22 As ToolStripSeparator
+End Class

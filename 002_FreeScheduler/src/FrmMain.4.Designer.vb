@@ -1,0 +1,51 @@
+Partial Class FrmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Mnu빠른날짜이동 As ToolStripMenuItem
+    Friend WithEvents MnuSeporate1 As ToolStripSeparator
+    Friend WithEvents ctMnu주소록 As ToolStripMenuItem
+    Friend WithEvents ctMnu메모관리 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator25 As ToolStripSeparator
+    Friend WithEvents MMnu자료파일선택 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator26 As ToolStripSeparator
+    Friend WithEvents MMnu자료파일1 As ToolStripMenuItem
+    Friend WithEvents MMnu자료파일2 As ToolStripMenuItem
+    Friend WithEvents MMnu자료파일3 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator27 As ToolStripSeparator
+    Friend WithEvents MMnu자료파일변경 As ToolStripMenuItem
+    Friend WithEvents Mnu새로고침 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator28 As ToolStripSeparator
+    Friend WithEvents Mnu자료파일압축 As ToolStripMenuItem
+    Friend WithEvents ctMnuTimerAlarm As ToolStripMenuItem
+    Friend WithEvents tMnuTimerAlarm As ToolStripMenuItem
+    Friend WithEvents Mnu자료정리 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator29 As ToolStripSeparator
+    Friend WithEvents Lbl경구 As Label
+    Friend WithEvents 경구내용처음부터시작ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents CMU경구 As ContextMenuStrip
+    Friend WithEvents Mnu경구내용편집 As ToolStripMenuItem
+    Friend WithEvents Mnu경구내용처음부터 As ToolStripMenuItem
+    Friend WithEvents Mnu경구내용변경정지 As ToolStripMenuItem
+    Friend WithEvents Mnu메인경구변경정지 As ToolStripMenuItem
+    Friend WithEvents Mnu다음경구 As ToolStripMenuItem
+    Friend WithEvents CMnu다음경구로 As ToolStripMenuItem
+    Friend WithEvents Mnu이전경구 As ToolStripMenuItem
+    Friend WithEvents Cmnu이전경구로 As ToolStripMenuItem
+    Friend WithEvents MMnu화면인쇄 As ToolStripMenuItem
+    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents Tmr화면인쇄 As Timer
+    Friend WithEvents Tbtn휴지통 As ToolStripButton
+    Friend WithEvents ToolStripSeparator30 As ToolStripSeparator
+    Friend WithEvents Mnu일정카테고리 As ToolStripMenuItem
+    Friend WithEvents Mnu특기카테고리 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator31 As ToolStripSeparator
+    Friend WithEvents lbl업데이트중 As Label
+    Friend WithEvents ToolStripSeparator32 As ToolStripSeparator
+    Friend WithEvents Mnu352에서360업그레이드임시 As ToolStripMenuItem
+    Friend WithEvents MnuSplash As ToolStripMenuItem
+    Friend WithEvents pnlWeb As Panel
+    Friend WithEvents WebBrowserDayOnce As WebBrowser
+    Friend WithEvents WebBrowserDayAll As WebBrowser
+    Friend WithEvents MnuUpdate As ToolStripMenuItem
+    Friend WithEvents tmrClick As Timer
+End Class

@@ -1,0 +1,49 @@
+Partial Class FrmWeekly
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnuMonthWordWrap As Global.System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu추진글자굵게 As Global.System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu추진완료표시 As Global.System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator17 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mnu추진삭제 As Global.System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu추진수정 As Global.System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu추진추가 As Global.System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CMU추진 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents Mnu추진사항인쇄 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu추진내용한줄 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mnu추진링크연결 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu추진링크1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu추진링크2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu추진링크3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu추진링크4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu추진링크5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator18 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mnu완료숨김 As Global.System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GrdTodo As Global.System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridViewTextBoxColumn3 As Global.System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As Global.System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn1 As Global.System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewCheckBoxColumn1 As Global.System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents GrdCategoryHoliday As Global.System.Windows.Forms.DataGridView
+    Friend WithEvents na As Global.System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents id As Global.System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents 체크 As Global.System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents GrdCategoryiLjung As Global.System.Windows.Forms.DataGridView
+    Friend WithEvents code As Global.System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Mnu일메모인쇄 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuDayWordWrap As Global.System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuDayMemoScrollBar As Global.System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu일메모삭제 As Global.System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu일메모추가 As Global.System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Cmu일메모 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents txtDayMemo As Global.System.Windows.Forms.TextBox
+    Friend WithEvents Mnu월메모인쇄 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator15 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents picTopHide As System.Windows.Forms.PictureBox
+    Friend WithEvents ToolTipGita As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTipCell As System.Windows.Forms.ToolTip
+    Friend WithEvents picHolidayAll As System.Windows.Forms.PictureBox
+    Friend WithEvents piciLjungAll As System.Windows.Forms.PictureBox
+End Class

@@ -1,0 +1,54 @@
+Partial Class FrmWeekly
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents picLeftHide As PictureBox
+    Friend WithEvents lblGrdCellTooltip As Label
+    Friend WithEvents lblDayMe As System.Windows.Forms.Label
+    Friend WithEvents pnlDayMemo As System.Windows.Forms.Panel
+    Friend WithEvents lblMonthMe As System.Windows.Forms.Label
+    Friend WithEvents pnlMonthMemo As System.Windows.Forms.Panel
+    Friend WithEvents lblTo As System.Windows.Forms.Label
+    Friend WithEvents pnlTodo As System.Windows.Forms.Panel
+    Friend WithEvents lblCategoryHolid As Label
+    Friend WithEvents pnlCategoryHoliday As Panel
+    Friend WithEvents lblCategoryiLju As Label
+    Friend WithEvents chk완료 As CheckBox
+    Friend WithEvents chk미완료 As CheckBox
+    Friend WithEvents pnlCategoryiLjung As Panel
+    Friend WithEvents Panel2 As Panel
+    Friend WithEvents spcWeekly6 As SplitContainer
+    Friend WithEvents spcWeekly5 As SplitContainer
+    Friend WithEvents spcWeekly4 As SplitContainer
+    Friend WithEvents spcWeekly3 As SplitContainer
+    Friend WithEvents MnuMonthMemoScrollBar As ToolStripMenuItem
+    Friend WithEvents Mnu월메모삭제 As ToolStripMenuItem
+    Friend WithEvents Mnu내용한줄 As ToolStripMenuItem
+    Friend WithEvents Mnu글자굵게 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As ToolStripSeparator
+    Friend WithEvents Mnu링크5 As ToolStripMenuItem
+    Friend WithEvents Mnu링크4 As ToolStripMenuItem
+    Friend WithEvents Mnu링크3 As ToolStripMenuItem
+    Friend WithEvents Mnu링크2 As ToolStripMenuItem
+    Friend WithEvents Mnu링크1 As ToolStripMenuItem
+    Friend WithEvents Mnu링크연결 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As ToolStripSeparator
+    Friend WithEvents Mnu선택일인쇄 As ToolStripMenuItem
+    Friend WithEvents Mnu완료표시 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As ToolStripSeparator
+    Friend WithEvents MnuLunarView As ToolStripMenuItem
+    Friend WithEvents Mnu일정이동및복사 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As ToolStripSeparator
+    Friend WithEvents Mnu일정삭제 As ToolStripMenuItem
+    Friend WithEvents Mnu일정수정 As ToolStripMenuItem
+    Friend WithEvents Mnu일정추가 As ToolStripMenuItem
+    Friend WithEvents CMU주간보기 As ContextMenuStrip
+    Friend WithEvents Mnu일정복사 As ToolStripMenuItem
+    Friend WithEvents MnuTimeView As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As ToolStripSeparator
+    Friend WithEvents mnuLeftHide As ToolStripMenuItem
+    Friend WithEvents MnuExcel As ToolStripMenuItem
+    Friend WithEvents MnuScreenPrint As ToolStripMenuItem
+    Friend WithEvents Mnu일별화면이동 As ToolStripMenuItem
+    Friend WithEvents Mnu월메모추가 As ToolStripMenuItem
+    Friend WithEvents Cmu월메모 As ContextMenuStrip
+End Class

@@ -1,0 +1,52 @@
+Partial Class frmFind
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents gb검색대상 As System.Windows.Forms.GroupBox
+    Friend WithEvents chk추진 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk월메모 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk일메모 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk일정 As System.Windows.Forms.CheckBox
+    Friend WithEvents PnlFind As System.Windows.Forms.Panel
+    Friend WithEvents GrdFind As System.Windows.Forms.DataGridView
+    Friend WithEvents gb검색기간1 As System.Windows.Forms.GroupBox
+    Friend WithEvents chk전체검색 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents dtpFindLast As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpFindFirst As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Pnl이전까지 As System.Windows.Forms.Panel
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents dtp이전까지 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents chk이전까지 As System.Windows.Forms.CheckBox
+    Friend WithEvents LblFindSu As System.Windows.Forms.Label
+    Friend WithEvents gb검색방법 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbtn미완료검색 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbtn완료검색 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbtn내용검색 As System.Windows.Forms.RadioButton
+    Friend WithEvents TT1 As System.Windows.Forms.ToolTip
+    Friend WithEvents CMU검색 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents Mnu검색수정 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu검색삭제 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mnu검색링크 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu검색링크1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu검색링크2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu검색링크3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu검색링크4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu검색링크5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu검색칼럼선택 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu시간 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu종류 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu일자 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu카테고리 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu내용 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu알람 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu예고 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu완료 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu반복기간 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mnu기본상태로 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mnu검색완료표시 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu검색인쇄 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu검색내용한줄 As System.Windows.Forms.ToolStripMenuItem
+End Class

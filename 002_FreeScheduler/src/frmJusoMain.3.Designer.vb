@@ -1,0 +1,62 @@
+Partial Class frmJusoMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents rbtn라벨자택 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbtn라벨회사 As System.Windows.Forms.RadioButton
+    Friend WithEvents cmb라벨존칭 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents txt사용자3 As System.Windows.Forms.TextBox
+    Friend WithEvents txt사용자5 As System.Windows.Forms.TextBox
+    Friend WithEvents txt사용자2 As System.Windows.Forms.TextBox
+    Friend WithEvents txt사용자4 As System.Windows.Forms.TextBox
+    Friend WithEvents txt사용자6 As System.Windows.Forms.TextBox
+    Friend WithEvents txt사용자1 As System.Windows.Forms.TextBox
+    Friend WithEvents lbl사용자4 As System.Windows.Forms.Label
+    Friend WithEvents lbl사용자6 As System.Windows.Forms.Label
+    Friend WithEvents pnl우편번호 As System.Windows.Forms.Panel
+    Friend WithEvents btn우편찾기 As System.Windows.Forms.Button
+    Friend WithEvents txt회사우편 As System.Windows.Forms.TextBox
+    Friend WithEvents btn사진추가 As System.Windows.Forms.Button
+    Friend WithEvents btn사진삭제 As System.Windows.Forms.Button
+    Friend WithEvents rbtn자택주소 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbtn회사주소 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents pnl생일 As Panel
+    Friend WithEvents btn생일등록 As Button
+    Friend WithEvents chk생일음력 As CheckBox
+    Friend WithEvents txt생일 As TextBox
+    Friend WithEvents pnl기념일 As Panel
+    Friend WithEvents btn기념일등록 As Button
+    Friend WithEvents chk기념일음력 As CheckBox
+    Friend WithEvents txt기념일 As TextBox
+    Friend WithEvents Lbl메모이름 As Label
+    Friend WithEvents lbl자택우편 As Label
+    Friend WithEvents lbl자택주소 As Label
+    Friend WithEvents txt자택우편 As TextBox
+    Friend WithEvents txt자택주소2 As TextBox
+    Friend WithEvents txt자택주소1 As TextBox
+    Friend WithEvents Label1 As Label
+
+    Friend WithEvents ToolStrip1 As ToolStrip
+    Friend WithEvents TSMenu1 As ToolStripDropDownButton
+    Friend WithEvents pnl버튼 As Panel
+    Friend WithEvents btnDelete As Button
+    Friend WithEvents btnAdd As Button
+    Friend WithEvents btnSave As Button
+    Friend WithEvents btnClose As Button
+    Friend WithEvents pnl새로고침 As Panel
+    Friend WithEvents chk전체선택 As CheckBox
+    Friend WithEvents txt검색 As TextBox
+    Friend WithEvents cmb검색 As ComboBox
+    Friend WithEvents btn새로고침 As Button
+    Friend WithEvents txtiMiD As TextBox
+    Friend WithEvents ToolTip1 As ToolTip
+    Friend WithEvents OFDial As OpenFileDialog
+    Friend WithEvents Lbl사진없음 As Label
+    Friend WithEvents btnFind As Button
+    Friend WithEvents chk고정 As CheckBox
+    Friend WithEvents btn인터넷이동 As Button
+    Friend WithEvents btn날짜 As Button
+    Friend WithEvents btnMail As Button
+    Friend WithEvents CMU주소록 As ContextMenuStrip
+End Class

@@ -1,0 +1,49 @@
+Partial Class frmJusoMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents 선택한대상에메일보내기ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Mnu칼럼선택1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu그룹 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu성명 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu직책 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu회사명 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu부서 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu회사전화 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu자택전화 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu휴대폰 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu팩스 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu홈페이지 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu이메일 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu생일 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu기념일 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu칼럼선택2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu회사우편 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu회사주소1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu회사주소2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu자택우편 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu자택주소1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu자택주소2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu사용자1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu사용자2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu사용자3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu사용자4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu사용자5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu사용자6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu칼럼초기화 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents lbl메모2 As System.Windows.Forms.Label
+    Friend WithEvents chk추가시화면지움 As System.Windows.Forms.CheckBox
+    Friend WithEvents Lbl건수 As System.Windows.Forms.Label
+    Friend WithEvents btn그룹명관리 As System.Windows.Forms.Button
+    Friend WithEvents Mnu주소록선택항목그룹변경 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents grdiLjung As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents lbl일정이름 As System.Windows.Forms.Label
+    Friend WithEvents chk일정내용한줄표시 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk반복일정하나만 As System.Windows.Forms.CheckBox
+    Friend WithEvents CMU주소록일정 As ContextMenuStrip
+    Friend WithEvents Mnu선택일정수정 As ToolStripMenuItem
+End Class

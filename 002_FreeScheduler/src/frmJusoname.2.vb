@@ -1,0 +1,4 @@
+Partial Public Class frmJusoname
+    Inherits System.Windows.Forms.Form
+
+End Class

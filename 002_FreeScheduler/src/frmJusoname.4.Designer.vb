@@ -1,0 +1,50 @@
+Partial Class frmJusoname
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lbl이동이메일2 As System.Windows.Forms.Label
+    Friend WithEvents lbl이동생일2 As System.Windows.Forms.Label
+    Friend WithEvents lbl이동우편2 As System.Windows.Forms.Label
+    Friend WithEvents lbl이동주소2 As System.Windows.Forms.Label
+    Friend WithEvents lbl이동사용자42 As System.Windows.Forms.Label
+    Friend WithEvents lbl이동라벨인쇄2 As System.Windows.Forms.Label
+    Friend WithEvents lbl이동사용자12 As System.Windows.Forms.Label
+    Friend WithEvents lbl이동사용자22 As System.Windows.Forms.Label
+    Friend WithEvents lbl이동그룹2 As System.Windows.Forms.Label
+    Friend WithEvents lbl이동기념일2 As System.Windows.Forms.Label
+    Friend WithEvents cmb그룹 As System.Windows.Forms.ComboBox
+    Friend WithEvents chk짧게생일 As System.Windows.Forms.CheckBox
+    Friend WithEvents cmb생일 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents chk짧게그룹 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk짧게사용자6 As System.Windows.Forms.CheckBox
+    Friend WithEvents cmb사용자6 As System.Windows.Forms.ComboBox
+    Friend WithEvents chk짧게이메일 As System.Windows.Forms.CheckBox
+    Friend WithEvents cmb이메일 As System.Windows.Forms.ComboBox
+    Friend WithEvents chk짧게사용자5 As System.Windows.Forms.CheckBox
+    Friend WithEvents cmb사용자5 As System.Windows.Forms.ComboBox
+    Friend WithEvents chk짧게홈페이지 As System.Windows.Forms.CheckBox
+    Friend WithEvents cmb홈페이지 As System.Windows.Forms.ComboBox
+    Friend WithEvents chk짧게사용자4 As System.Windows.Forms.CheckBox
+    Friend WithEvents cmb사용자4 As System.Windows.Forms.ComboBox
+    Friend WithEvents chk짧게팩스 As System.Windows.Forms.CheckBox
+    Friend WithEvents cmb팩스 As System.Windows.Forms.ComboBox
+    Friend WithEvents chk짧게사용자3 As System.Windows.Forms.CheckBox
+    Friend WithEvents cmb사용자3 As System.Windows.Forms.ComboBox
+    Friend WithEvents chk짧게휴대폰 As System.Windows.Forms.CheckBox
+    Friend WithEvents cmb휴대폰 As System.Windows.Forms.ComboBox
+    Friend WithEvents chk짧게사용자2 As System.Windows.Forms.CheckBox
+    Friend WithEvents cmb사용자2 As System.Windows.Forms.ComboBox
+    Friend WithEvents chk짧게자택전화 As System.Windows.Forms.CheckBox
+    Friend WithEvents cmb자택전화 As System.Windows.Forms.ComboBox
+    Friend WithEvents chk짧게사용자1 As System.Windows.Forms.CheckBox
+    Friend WithEvents cmb사용자1 As System.Windows.Forms.ComboBox
+    Friend WithEvents chk짧게회사전화 As System.Windows.Forms.CheckBox
+    Friend WithEvents cmb회사전화 As System.Windows.Forms.ComboBox
+    Friend WithEvents chk짧게라벨인쇄 As System.Windows.Forms.CheckBox
+    Friend WithEvents cmb라벨인쇄 As System.Windows.Forms.ComboBox
+    Friend WithEvents chk짧게부서 As System.Windows.Forms.CheckBox
+    Friend WithEvents cmb부서 As System.Windows.Forms.ComboBox
+    Friend WithEvents chk짧게주소 As System.Windows.Forms.CheckBox
+    Friend WithEvents cmb주소 As System.Windows.Forms.ComboBox
+End Class

@@ -1,0 +1,50 @@
+Partial Class frmMemo
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents SpCon As SplitContainer
+    Friend WithEvents GrdTitle As DataGridView
+    Friend WithEvents TreeView1 As TreeView
+    Friend WithEvents rtxtMemo As RichTextBox
+    Friend WithEvents TS1 As ToolStrip
+    Friend WithEvents tlsSave As ToolStripButton
+    Friend WithEvents tlsPrint As ToolStripButton
+    Friend WithEvents tlsCut As ToolStripButton
+    Friend WithEvents tlsCopy As ToolStripButton
+    Friend WithEvents ToolStripSeparator7 As ToolStripSeparator
+    Friend WithEvents tlsPaste As ToolStripButton
+    Friend WithEvents ToolStripSeparator8 As ToolStripSeparator
+    Friend WithEvents tlsUndo As ToolStripButton
+    Friend WithEvents ToolStripSeparator9 As ToolStripSeparator
+    Friend WithEvents tlsRedo As ToolStripButton
+    Friend WithEvents ToolStripSeparator13 As ToolStripSeparator
+    Friend WithEvents tlsDateTime As ToolStripButton
+    Friend WithEvents ToolStripSeparator10 As ToolStripSeparator
+    Friend WithEvents tlsFind As ToolStripButton
+    Friend WithEvents ToolStripSeparator11 As ToolStripSeparator
+    Friend WithEvents TlsTime As ToolStripLabel
+    Friend WithEvents tlsIncIndent As ToolStripButton
+    Friend WithEvents tlsDecIndent As ToolStripButton
+    Friend WithEvents ToolStripSeparator12 As ToolStripSeparator
+    Friend WithEvents TS2 As ToolStrip
+    Friend WithEvents tlsFontName As ToolStripComboBox
+    Friend WithEvents ToolStripSeparator36 As ToolStripSeparator
+    Friend WithEvents tlsFontSize As ToolStripComboBox
+    Friend WithEvents ToolStripSeparator1 As ToolStripSeparator
+    Friend WithEvents tlsFontColor As ToolStripButton
+    Friend WithEvents tlsBold As ToolStripButton
+    Friend WithEvents tlsitalic As ToolStripButton
+    Friend WithEvents tlsUnderline As ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As ToolStripSeparator
+    Friend WithEvents tlsLeftAlign As ToolStripButton
+    Friend WithEvents tlsCenterAlign As ToolStripButton
+    Friend WithEvents tlsRightAlign As ToolStripButton
+    Friend WithEvents ToolStripSeparator3 As ToolStripSeparator
+    Friend WithEvents tlsBullets As ToolStripButton
+    Friend WithEvents tlsRtfSave As ToolStripButton
+    Friend WithEvents tlsOption As ToolStripButton
+    Friend WithEvents tbtnNewFolder As ToolStripButton
+    Friend WithEvents tbtnNewmemo As ToolStripButton
+    Friend WithEvents ToolStripButton11 As ToolStripButton
+    Friend WithEvents tbtnDelete As ToolStripButton
+End Class

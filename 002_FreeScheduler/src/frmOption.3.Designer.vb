@@ -1,0 +1,61 @@
+Partial Class frmOption
+    Inherits Form
+
+    Friend WithEvents BtnCancel As Button
+    Friend WithEvents BtnOk As Button
+    Friend WithEvents colordialog As ColorDialog
+    Friend WithEvents OFDial As OpenFileDialog
+    Friend WithEvents btn적용 As Button
+    Friend WithEvents FBDial As FolderBrowserDialog
+    Friend WithEvents ToolTip1 As ToolTip
+    Friend WithEvents SplitContainer1 As SplitContainer
+    Friend WithEvents LstOption As ListBox
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents GroupBox15 As GroupBox
+    Friend WithEvents cmb웹실행 As ComboBox
+    Friend WithEvents Label10 As Label
+    Friend WithEvents GroupBox19 As GroupBox
+    Friend WithEvents txt일메모 As TextBox
+    Friend WithEvents txt월메모 As TextBox
+    Friend WithEvents Label17 As Label
+    Friend WithEvents Label21 As Label
+    Friend WithEvents GroupBox14 As GroupBox
+    Friend WithEvents rbtn프로그램실행안함 As RadioButton
+    Friend WithEvents rbtn프로그램실행 As RadioButton
+    Friend WithEvents GroupBox13 As GroupBox
+    Friend WithEvents Chk메모비번 As CheckBox
+    Friend WithEvents Chk주소록비번 As CheckBox
+    Friend WithEvents chk트레이비번 As CheckBox
+    Friend WithEvents chk트레이종료 As CheckBox
+    Friend WithEvents GroupBox12 As GroupBox
+    Friend WithEvents lblPgmName As Label
+    Friend WithEvents Label8 As Label
+    Friend WithEvents txtPgmName As TextBox
+    Friend WithEvents GroupBox6 As GroupBox
+    Friend WithEvents rbtn월별시작 As RadioButton
+    Friend WithEvents rbtn주별시작 As RadioButton
+    Friend WithEvents rbtn일별시작 As RadioButton
+    Friend WithEvents GroupBox25 As GroupBox
+    Friend WithEvents cmbTooltipPopDelay As ComboBox
+    Friend WithEvents Label30 As Label
+    Friend WithEvents Panel10 As Panel
+    Friend WithEvents Label4 As Label
+    Friend WithEvents GroupBox11 As GroupBox
+    Friend WithEvents btnPass As Button
+    Friend WithEvents Label7 As Label
+    Friend WithEvents Label6 As Label
+    Friend WithEvents Label5 As Label
+    Friend WithEvents txtpass3 As TextBox
+    Friend WithEvents txtpass2 As TextBox
+    Friend WithEvents txtpass1 As TextBox
+    Friend WithEvents Panel9 As Panel
+    Friend WithEvents GroupBox22 As GroupBox
+    Friend WithEvents lbl백업폴더 As Label
+    Friend WithEvents txt자동백업폴더 As TextBox
+    Friend WithEvents cmd찾기 As Button
+    Friend WithEvents Panel8 As Panel
+    Friend WithEvents GroupBox23 As GroupBox
+    Friend WithEvents Panel7 As Panel
+    Friend WithEvents lbl배경색다른달날짜 As Label
+
+End Class

@@ -1,0 +1,53 @@
+Partial Class frmOption
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label32 As Label
+    Friend WithEvents chk배경색홀수줄 As CheckBox
+    Friend WithEvents lbl배경색홀수줄 As Label
+    Friend WithEvents btn배경색초기화 As Button
+    Friend WithEvents lbl배경색주월오늘 As Label
+    Friend WithEvents lbl배경색마지막일정 As Label
+    Friend WithEvents lbl배경색일월메모 As Label
+    Friend WithEvents Label27 As Label
+    Friend WithEvents lbl배경색일일메모 As Label
+    Friend WithEvents Label24 As Label
+    Friend WithEvents lbl배경색일추진 As Label
+    Friend WithEvents Label22 As Label
+    Friend WithEvents lbl배경색일일정 As Label
+    Friend WithEvents Label19 As Label
+    Friend WithEvents lbl배경색일특기 As Label
+    Friend WithEvents Label16 As Label
+    Friend WithEvents lbl배경색주월평일 As Label
+    Friend WithEvents lbl배경색주월휴일 As Label
+    Friend WithEvents Label31 As Label
+    Friend WithEvents Label29 As Label
+    Friend WithEvents Label14 As Label
+    Friend WithEvents Label9 As Label
+    Friend WithEvents Panel6 As Panel
+    Friend WithEvents GroupBox24 As GroupBox
+    Friend WithEvents Lbl특기기본파일 As Label
+    Friend WithEvents rbtn특기사용자파일 As RadioButton
+    Friend WithEvents rbtn특기기본파일 As RadioButton
+    Friend WithEvents btn특기Bell As Button
+    Friend WithEvents txt특기알람 As TextBox
+    Friend WithEvents GroupBox7 As GroupBox
+    Friend WithEvents Lbl기본파일 As Label
+    Friend WithEvents rbtn사용자파일 As RadioButton
+    Friend WithEvents rbtn기본파일 As RadioButton
+    Friend WithEvents btnBell As Button
+    Friend WithEvents txtAlarm As TextBox
+    Friend WithEvents GroupBox2 As GroupBox
+    Friend WithEvents rbtnAlarm9 As RadioButton
+    Friend WithEvents rbtnAlarm1 As RadioButton
+    Friend WithEvents Panel5 As Panel
+    Friend WithEvents GroupBox20 As GroupBox
+    Friend WithEvents chk글자에맞춤 As CheckBox
+    Friend WithEvents cmb경구변경주기 As ComboBox
+    Friend WithEvents chk경구배경색바뀜 As CheckBox
+    Friend WithEvents Label41 As Label
+    Friend WithEvents Label40 As Label
+    Friend WithEvents Label36 As Label
+    Friend WithEvents Lbl경구글자색3 As Label
+    Friend WithEvents Lbl경구배경색3 As Label
+    Friend WithEvents Lbl경구글자색2 As Label
+End Class

@@ -1,0 +1,51 @@
+Partial Class frmOption
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Lbl경구배경색2 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents txt경구높이 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Lbl경구글자색 As System.Windows.Forms.Label
+    Friend WithEvents Lbl경구배경색 As System.Windows.Forms.Label
+    Friend WithEvents Chk화면상단경구 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Chk경구글자굵게 As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents Chk추진내용한줄 As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk일정내용한줄 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk일간주번호 As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents chk월간일정한줄 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk월간시간표시 As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents chk주간일정한줄 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk주간주번호 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk주간시간표시 As System.Windows.Forms.CheckBox
+    Friend WithEvents rbtn주간월일 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbtn주간일토 As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox18 As System.Windows.Forms.GroupBox
+    Friend WithEvents Lbl추진글자색 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox16 As System.Windows.Forms.GroupBox
+    Friend WithEvents txt완료일 As System.Windows.Forms.TextBox
+    Friend WithEvents rbtn숨기지않음 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents rbtn숨김 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox10 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbtn추진정렬내용 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbtn추진정렬예정일시 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbtn추진정렬입력일시 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbtn추진정렬시작일시 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbtn추진정렬우선순위 As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox9 As System.Windows.Forms.GroupBox
+    Friend WithEvents Rbtn일정정렬내용 As System.Windows.Forms.RadioButton
+    Friend WithEvents Rbtn일정정렬시간내용 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbtn일정정렬우선순위 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbtn일정정렬시간 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+End Class

@@ -1,0 +1,54 @@
+Partial Class frmOption
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents chk일정추가커서위치내용 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk일정초표시 As System.Windows.Forms.CheckBox
+    Friend WithEvents cmb카테고리 As System.Windows.Forms.ComboBox
+    Friend WithEvents Lbl글자색 As System.Windows.Forms.Label
+    Friend WithEvents lbl알람분 As Label
+    Friend WithEvents txt알람분 As TextBox
+    Friend WithEvents lbl알람시 As Label
+    Friend WithEvents txt알람시 As TextBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents cmb알람 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Txt예고일2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Txt예고일1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents chk글자굵게 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk하루종일 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Lbl완료색 As System.Windows.Forms.Label
+    Friend WithEvents Rbtn완료색 As System.Windows.Forms.RadioButton
+    Friend WithEvents Rbtn완료줄 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox17 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Lbl특기글자색 As System.Windows.Forms.Label
+    Friend WithEvents Txt추진기본내용 As System.Windows.Forms.TextBox
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Txt일정기본내용 As System.Windows.Forms.TextBox
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As Label
+    Friend WithEvents Gbox토일칸넓이 As GroupBox
+    Friend WithEvents Rbtn월별토일칸_숨김 As RadioButton
+    Friend WithEvents Rbtn월별토일칸1_3 As RadioButton
+    Friend WithEvents Rbtn월별토일칸1_2 As RadioButton
+    Friend WithEvents GroupBox26 As GroupBox
+    Friend WithEvents Rbtn주별토일칸_숨김 As RadioButton
+    Friend WithEvents Rbtn주별토일칸1_3 As RadioButton
+    Friend WithEvents Rbtn주별토일칸1_2 As RadioButton
+    Friend WithEvents Rbtn월별토일칸_동일 As RadioButton
+    Friend WithEvents Rbtn주별토일칸_동일 As RadioButton
+    Friend WithEvents GroupBox27 As GroupBox
+    Friend WithEvents chkFtp종료시자동전송 As CheckBox
+    Friend WithEvents chkFtp화면띄움 As CheckBox
+    Friend WithEvents GroupBox28 As GroupBox
+    Friend WithEvents Label43 As Label
+    Friend WithEvents FontDialog1 As FontDialog
+    Friend WithEvents LblFontStyle As Label
+    Friend WithEvents LblFontSize As Label
+    Friend WithEvents LblFontName As Label
+End Class

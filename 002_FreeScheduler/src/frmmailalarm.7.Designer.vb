@@ -1,0 +1,49 @@
+Partial Public Class frmmailalarm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TabControl1 As TabControl
+    Friend WithEvents TabPage1 As TabPage
+    Friend WithEvents TabPage2 As TabPage
+    Friend WithEvents btn닫기 As Button
+    Friend WithEvents btn저장 As Button
+    Friend WithEvents Label1 As Label
+    Friend WithEvents chk사용1 As CheckBox
+    Friend WithEvents btn소리1 As Button
+    Friend WithEvents chk토1 As CheckBox
+    Friend WithEvents chk금1 As CheckBox
+    Friend WithEvents chk목1 As CheckBox
+    Friend WithEvents chk수1 As CheckBox
+    Friend WithEvents chk화1 As CheckBox
+    Friend WithEvents chk월1 As CheckBox
+    Friend WithEvents chk일1 As CheckBox
+    Friend WithEvents txt내용1 As TextBox
+    Friend WithEvents dtp시간a1 As DateTimePicker
+    Friend WithEvents dtp시간e1 As DateTimePicker
+    Friend WithEvents dtp시간d1 As DateTimePicker
+    Friend WithEvents dtp시간c1 As DateTimePicker
+    Friend WithEvents dtp시간b1 As DateTimePicker
+    Friend WithEvents btnYChk1 As Button
+    Friend WithEvents ToolTip1 As ToolTip
+    Friend WithEvents btnYChk4 As Button
+    Friend WithEvents dtp시간e4 As DateTimePicker
+    Friend WithEvents dtp시간d4 As DateTimePicker
+    Friend WithEvents dtp시간c4 As DateTimePicker
+    Friend WithEvents dtp시간b4 As DateTimePicker
+    Friend WithEvents btn소리4 As Button
+    Friend WithEvents chk토4 As CheckBox
+    Friend WithEvents chk금4 As CheckBox
+    Friend WithEvents chk목4 As CheckBox
+    Friend WithEvents chk수4 As CheckBox
+    Friend WithEvents chk화4 As CheckBox
+    Friend WithEvents chk월4 As CheckBox
+    Friend WithEvents chk일4 As CheckBox
+    Friend WithEvents txt내용4 As TextBox
+    Friend WithEvents dtp시간a4 As DateTimePicker
+    Friend WithEvents chk사용4 As CheckBox
+    Friend WithEvents btnYChk3 As Button
+    Friend WithEvents dtp시간e3 As DateTimePicker
+    Friend WithEvents dtp시간d3 As DateTimePicker
+    Friend WithEvents dtp시간c3 As DateTimePicker
+    Friend WithEvents dtp시간b3 As DateTimePicker
+    Friend WithEvents btn소리3 As Button
+End Class
