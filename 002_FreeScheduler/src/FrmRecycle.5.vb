@@ -4,8 +4,6 @@ Imports Excel = Microsoft.Office.Interop.Excel
 Partial Public Class FrmRecycle
     Inherits System.Windows.Forms.Form
 
-    Const sng항목일자칼럼넓이 As Single = 0.12
-    Const sng내용칼럼넓이 As Single = 0.36
 
     Public Sub Sub휴지통비우기()
         Dim Reader As OleDb.OleDbDataReader
