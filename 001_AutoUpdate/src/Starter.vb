@@ -53,6 +53,11 @@ Module Starter
 				strServerFilePath = "HTTP://update-server.example/autoupdatefrom453/"
 			End If
 
+			'설정(AutoUpdate.exe.config 의 UpdateServer)에 다른 서버 주소가 있으면 그 주소를 쓴다.
+			If Not String.IsNullOrEmpty(System.Configuration.ConfigurationManager.AppSettings("UpdateServer")) Then
+				strServerFilePath = System.Configuration.ConfigurationManager.AppSettings("UpdateServer")
+			End If
+
 			Dim wc = New WebClient()
 			wc.DownloadFile(strServerFilePath & strVersionFileName, Path() & strVersionFileName)
 
@@ -70,7 +75,7 @@ Module Starter
 		If blnAllUpdate Then
 
 			Dim xdocListUp As New XmlDocument
-			xdocListUp.Load(strServerFilePath & strVersionFileName)
+			xdocListUp.Load(Path() & strVersionFileName)
 
 			If xdocListUp.GetElementsByTagName(XMLRunApplication).Count > 0 Then
 				strProjectName = xdocListUp.GetElementsByTagName(XMLRunApplication).Item(0).InnerText
@@ -91,7 +96,7 @@ Module Starter
 				Dim fInfo As New FileInfo(Path() & SetBackslash(uInfo.Path) & uInfo.Name.ToString.Substring(0, InStrRev(uInfo.Name.ToString, ".")) & uInfo.Type.ToString.ToLower)
 
 				If fInfo.Exists Then
-					If uInfo.LastWriteTime > Format(fInfo.LastWriteTime, "yyyyMMddHHmmdd") Then
+					If uInfo.LastWriteTime > Format(fInfo.LastWriteTime, "yyyyMMddHHmmss") Then
 						blnUpdate = True
 					Else
 						blnUpdate = False

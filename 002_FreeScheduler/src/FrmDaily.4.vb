@@ -425,6 +425,62 @@ Partial Class FrmDaily
         End Try
     End Sub
 
+    '-----------------------------------------------------------------------------------------------------------------------
+    '3.일정(할일)초기화----------------------------------------------------------------------------------------------------------
+    ' Twelve columns in the order Grd할일조회 adds them: id, 시간, 종료시간, 우선순위, 카테고리, 일정내용, 알람,
+    ' 예고, 완료, 링크 (a link column at 9), 반복기간 and the hidden last-of-series mark.
+    '-----------------------------------------------------------------------------------------------------------------------
+    Private Sub Grd할일초기화()
+        Try
+            iM할일칼럼순서조정 = True
+            Grd할일.Rows.Clear()
+            Grd할일.Columns.Clear()
+            Grd할일.ColumnCount = 11
+            Dim col링크컬럼 = New DataGridViewLinkColumn()
+            Grd할일.Columns.Insert(9, col링크컬럼)
+            With Me.Grd할일
+                .EditMode = DataGridViewEditMode.EditOnEnter
+                .Name = "Grd할일"
+                .AutoSizeRowsMode = DataGridViewAutoSizeRowsMode.DisplayedCellsExceptHeaders
+                .ColumnHeadersBorderStyle = DataGridViewHeaderBorderStyle.Raised
+                .CellBorderStyle = DataGridViewCellBorderStyle.Single
+                .RowHeadersVisible = False '맨좌측에 화살표 없애기
+
+                .Columns(0).Name = "id"
+                .Columns(1).Name = "시간"
+                .Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+                .Columns(2).Name = "종료시간"
+                .Columns(2).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+                .Columns(3).Name = "우선순위"
+                .Columns(3).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+                .Columns(4).Name = "카테고리"
+                .Columns(4).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
+                .Columns(5).Name = "일정내용"
+                .Columns(5).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft '문자
+                .Columns(5).DefaultCellStyle.WrapMode = DataGridViewTriState.True '문자
+                .Columns(6).Name = "알람"
+                .Columns(6).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+                .Columns(7).Name = "예고"
+                .Columns(7).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+                .Columns(8).Name = "완료"
+                .Columns(8).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+                .Columns(9).Name = "링크"
+                .Columns(10).Name = "반복기간"
+                .Columns(10).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+                .Columns(11).Name = "마지막일정"
+
+                .Columns(0).Visible = False
+                .Columns(11).Visible = False
+                .SelectionMode = DataGridViewSelectionMode.FullRowSelect
+                .MultiSelect = True
+                .Dock = DockStyle.Fill
+            End With
+            iM할일칼럼순서조정 = False
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
+        End Try
+    End Sub
+
     #End Region
 
 End Class

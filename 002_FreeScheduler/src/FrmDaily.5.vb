@@ -81,6 +81,62 @@ Partial Class FrmDaily
             End Try
         End If
     End Sub
+    ''' <summary>
+    ''' Restores the task grid's column order from f_일정란표시순서, two digits per column (columns 0-11).
+    ''' </summary>
+    Private Sub Grd할일칼럼순서조정()
+        Try
+            iM할일칼럼순서조정 = True
+            If Db_Open_Plag = False Then
+                DbOpen()
+            End If
+            Dim DrRes As System.Data.OleDb.OleDbDataReader
+            Dim i As Integer
+            DrRes = db.ExecuteReader2("Select f_일정란표시순서 from T_Option")
+            If DrRes.Read Then
+                For i = 0 To 11
+                    Grd할일.Columns.Item(i).DisplayIndex = Val(Mid$(DrRes.Item("f_일정란표시순서"), i * 2 + 1, 2))
+                Next
+            End If
+            DrRes.Close()
+            iM할일칼럼순서조정 = False
+        Catch ex As Exception
+            iM할일칼럼순서조정 = False
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Shows or hides columns 1-10 of the task grid and sizes them from the '일정' row of T_Columnwv
+    ''' (widths in percent of the grid width), once the form has fully loaded.
+    ''' </summary>
+    Public Sub Grd할일칼럼넓이와보이기()
+        If iM폼완전실행이후 = True Then
+            Try
+                If Db_Open_Plag = False Then
+                    DbOpen()
+                End If
+                Dim DrRes As System.Data.OleDb.OleDbDataReader
+                Dim i As Integer
+                DrRes = db.ExecuteReader2("Select * from T_Columnwv where f_name = '일정'")
+                If DrRes.Read Then
+                    With Grd할일
+                        For i = 1 To 10
+                            .Columns.Item(i).Visible = IIf(Trim$(DrRes.Item("f_col" & i & "v")) = "1", True, False)
+                        Next
+                        For i = 1 To 10
+                            .Columns.Item(i).Width = .Width * (Val(DrRes.Item("f_col" & i & "w")) / 100)
+                        Next
+                    End With
+                End If
+                DrRes.Close()
+            Catch ex As Exception
+                If Err.Number <> 5 Then
+                    MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
+                End If
+            End Try
+        End If
+    End Sub
     Private Sub Add추진사항()
         ' False with an empty id opens the dialog for a new item.
         frmTodoadd.ShowDialog(Me, False, "")

@@ -279,7 +279,7 @@ Partial Public Class FrmMain
     End Sub
 
     '/// 화면 하단 격언 출력, 출력위치에 쓰기
-    Private Sub MnuPhraseView_Click(sender As Object, e As EventArgs)
+    Private Sub MnuPhraseView_Click(sender As Object, e As EventArgs) Handles MnuPhraseView.Click
 
         '/// 격언
         WriteIni(IniFileName, "fsched", "blnMaximVisible", CStr(MnuPhraseView.Checked))
@@ -296,7 +296,7 @@ Partial Public Class FrmMain
     End Sub
 
     '/// 툴바 아이콘 텍스트 출력, 출력위치에 쓰기
-    Private Sub MnuToolbariConView_Click(sender As Object, e As EventArgs)
+    Private Sub MnuToolbariConView_Click(sender As Object, e As EventArgs) Handles MnuToolbariConView.Click
 
         '/// 툴바 아이콘 텍스트 보기
         WriteIni(IniFileName, "fsched", "bnlToolbarIconView", CStr(MnuToolbariConView.Checked))
@@ -381,7 +381,7 @@ Partial Public Class FrmMain
     ''' filter therefore runs one timer interval after typing starts and reads whatever text is
     ''' present then.
     ''' </summary>
-    Private Sub TsTxtFilter_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TsTxtFilter_TextChanged(sender As Object, e As EventArgs) Handles TsTxtFilter.TextChanged
 
         If FilterTextChange_Plag Then
             Return
@@ -393,7 +393,7 @@ Partial Public Class FrmMain
 
     End Sub
 
-    Private Sub TmrTxtFilterChangeDelay_Tick(sender As Object, e As EventArgs)
+    Private Sub TmrTxtFilterChangeDelay_Tick(sender As Object, e As EventArgs) Handles TmrTxtFilterChangeDelay.Tick
 
         ' Clearing the flag before filtering lets the next keystroke start a new delay.
         FilterTextChange_Plag = False
@@ -443,7 +443,7 @@ Partial Public Class FrmMain
 
     End Sub
 
-    Private Sub TsTxtFilter_Click(sender As Object, e As EventArgs)
+    Private Sub TsTxtFilter_Click(sender As Object, e As EventArgs) Handles TsTxtFilter.Click
 
         ' Selecting all lets new typing replace the old filter instead of appending to it.
         TsTxtFilter.SelectAll()
@@ -482,7 +482,7 @@ Partial Public Class FrmMain
 
     End Sub
 
-    Private Sub TmrDataLookup_Tick(sender As Object, e As EventArgs)
+    Private Sub TmrDataLookup_Tick(sender As Object, e As EventArgs) Handles TmrDataLookup.Tick
 
         ' Ticks that arrive while Main_Load is False do nothing.
         If Main_Load = False Then Exit Sub
@@ -509,7 +509,7 @@ Partial Public Class FrmMain
 
     End Sub
 
-    Private Sub Menu휴지통비우기_Click(sender As Object, e As EventArgs)
+    Private Sub Menu휴지통비우기_Click(sender As Object, e As EventArgs) Handles Menu휴지통비우기.Click
 
         Dim rs As OleDb.OleDbDataReader
         Dim sql, id As String

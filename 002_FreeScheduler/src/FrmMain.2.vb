@@ -156,7 +156,8 @@ Partial Public Class FrmMain
     ''' Every menu and the tool strip start disabled. They stay disabled on each path that exits
     ''' without calling MainSijak.
     ''' </summary>
-    Private Sub MDIParent1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MDIParent1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        ClientControl = Me.Controls.OfType(Of MdiClient)().First()     'IsMdiContainer 가 만든 MDI 영역
         ClientControl.BackColor = Color.White
         Try
 

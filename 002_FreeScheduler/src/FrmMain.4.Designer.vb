@@ -48,4 +48,11 @@ Partial Class FrmMain
     Friend WithEvents WebBrowserDayAll As WebBrowser
     Friend WithEvents MnuUpdate As ToolStripMenuItem
     Friend WithEvents tmrClick As Timer
+    Friend WithEvents Mnu주소록 As ToolStripMenuItem
+    Friend WithEvents Mnu메모관리 As ToolStripMenuItem
+    Friend WithEvents Menu휴지통 As ToolStripMenuItem
+    Friend WithEvents Menu휴지통비우기 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator12 As ToolStripSeparator
+    Friend WithEvents ToolStripSeparator8 As ToolStripSeparator
+    Friend WithEvents TmrDataLookup As Timer
 End Class

@@ -216,7 +216,7 @@ Partial Public Class FrmMain
         End Try
     End Sub
 
-    Private Sub FrmMain_MdiChildActivate(sender As Object, e As EventArgs)
+    Private Sub FrmMain_MdiChildActivate(sender As Object, e As EventArgs) Handles Me.MdiChildActivate
         Try
 
             ' Menu changes are skipped while a view switch is in progress.
@@ -291,7 +291,7 @@ Partial Public Class FrmMain
 
     End Sub
 
-    Private Sub FrmMain_Move(sender As Object, e As EventArgs)
+    Private Sub FrmMain_Move(sender As Object, e As EventArgs) Handles Me.Move
         ' A minimized window reports an off-screen location, so saving it would reopen the form
         ' out of view.
         If Me.WindowState = FormWindowState.Minimized Then Exit Sub

@@ -211,11 +211,11 @@ Partial Public Class FrmMain
         frmAbout.ShowDialog(Me, "후원")
     End Sub
 
-    Private Sub Mnu주소록_Click(sender As Object, e As EventArgs)
+    Private Sub Mnu주소록_Click(sender As Object, e As EventArgs) Handles Mnu주소록.Click
         Call Show주소록()
     End Sub
 
-    Private Sub Mnu메모관리_Click(sender As Object, e As EventArgs)
+    Private Sub Mnu메모관리_Click(sender As Object, e As EventArgs) Handles Mnu메모관리.Click
         Call Show메모관리()
     End Sub
 

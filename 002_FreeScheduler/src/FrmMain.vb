@@ -263,7 +263,7 @@ Partial Public Class FrmMain
     ''' Does nothing unless Bln_DB처음연결 is set. Otherwise the form closes without saving the window
     ''' state, backing up or uploading.
     ''' </summary>
-    Private Sub FrmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FrmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         Try
 

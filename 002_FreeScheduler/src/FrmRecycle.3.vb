@@ -9,15 +9,156 @@ Partial Public Class FrmRecycle
 
 #Region "Form_Load"
 
+    Private Sub FrmRecycle_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Try
+            iM폼완전실행이후 = False
+            GrdRecycle초기화()
+            ' Checking the button loads the grid through its CheckedChanged handler.
+            rbtn전체조회.Checked = True
+            lbl전체건수.Text = "휴지통에 있는 전체항목 수  :  " & TotGunsu조회()
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
+        End Try
+    End Sub
 
 #End Region
 
 #Region "Grid"
 
+    ''' <summary>
+    ''' Column 0 holds the record id, 1 a blank, 2 the type label, 3 the deletion date, 4 the
+    ''' category, 5 the item date, 6 the content and 7 to 9 three items that depend on the type.
+    ''' Column 10 takes the extra blank that some fills add.
+    ''' </summary>
+    Private Sub GrdRecycle초기화()
+        With GrdRecycle
+            .Columns.Clear()
+            .Columns.Add("id", "id")
+            .Columns.Add("blank", "")
+            .Columns.Add("종류", "종류")
+            .Columns.Add("삭제일자", "삭제일자")
+            .Columns.Add("카테고리", "카테고리")
+            .Columns.Add("항목일자", "항목일자")
+            .Columns.Add("내용", "내용")
+            .Columns.Add("항목1", "항목1")
+            .Columns.Add("항목2", "항목2")
+            .Columns.Add("항목3", "항목3")
+            .Columns.Add("여분", "")
+            .Columns(0).Visible = False
+            .Columns(1).Visible = False
+            .Columns(10).Visible = False
+            .SelectionMode = DataGridViewSelectionMode.FullRowSelect
+            .MultiSelect = True
+            .RowHeadersVisible = False
+            .Dock = DockStyle.Fill
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' Reloads every kind of deleted item for the chosen period, then shows the first row.
+    ''' </summary>
+    Public Sub GrdRecycle조회()
+        Try
+            If Db_Open_Plag = False Then DbOpen()
+            If GrdRecycle.Columns.Count = 0 Then GrdRecycle초기화()
+            GrdSelectChangeStop = True
+            GrdRecycle.Rows.Clear()
+            Grid일정조회()
+            Grid추진조회()
+            Grid일메모조회()
+            Grid월메모조회()
+            Grd특기사항조회()
+            Grid주소록조회()
+            Grid메모관리조회()
+            GrdRecycle.ClearSelection()
+            If GrdRecycle.Rows.Count > 0 Then GrdRecycle.Rows(0).Selected = True
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
+        Finally
+            GrdSelectChangeStop = False
+        End Try
+        BonmunLoad()
+    End Sub
+
+    ''' <summary>
+    ''' Counts every item in the bin, whatever the period shown.
+    ''' </summary>
+    Function TotGunsu조회() As Integer
+        Dim 건수 As Integer = 0
+        If Db_Open_Plag = False Then DbOpen()
+        For Each 테이블명 As String In New String() {"T_Task", "T_TodoTask", "T_Daymemo", "T_Monthmemo", "T_Holiday", "T_Juso", "T_Memo"}
+            건수 += Val(Convert.ToString(db.ExecuteScalar("select count(f_id) from " & 테이블명 & " where f_삭제여부 <> '0'")))
+        Next
+        Return 건수
+    End Function
 
 #End Region
 
 #Region "Selected Grid Row변경시 처리"
+
+    ''' <summary>
+    ''' Shows the selected row in the side panel: its columns as caption and value lines, and
+    ''' the whole text of the item below them.
+    ''' </summary>
+    Sub BonmunLoad()
+        Dim 라벨() As Label = {lbl1, lbl2, lbl3, lbl4, lbl5, lbl6, lbl7, lbl8, lbl9, lbl10, lbl11,
+                               lbl12, lbl13, lbl14, lbl15, lbl16, lbl17, lbl18, lbl19, lbl20, lbl21}
+        Dim 제목() As String
+        Dim 행, 줄, i As Integer
+        Dim 종류, 아이디, SQL As String
+
+        Try
+            For Each L As Label In 라벨
+                L.Text = ""
+            Next
+            txt22.Text = ""
+            lbl종류.Text = ""
+            If GrdRecycle.Rows.GetRowCount(DataGridViewElementStates.Selected) = 0 Then Exit Sub
+
+            행 = GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)
+            종류 = Trim(GrdRecycle(2, 행).Value)
+            아이디 = Trim(GrdRecycle(0, 행).Value)
+            lbl종류.Text = 종류
+
+            Select Case 종류
+                Case "일정"
+                    제목 = {"종류", "삭제일자", "카테고리", "일자", "내용", "알람", "완료", ""}
+                    SQL = "Select f_일정내용 from T_Task where str(f_id) = '" & Str(아이디) & "'"
+                Case "추진"
+                    제목 = {"종류", "삭제일자", "카테고리", "시작일", "내용", "", "", ""}
+                    SQL = "Select f_추진내용 from T_TodoTask where str(f_id) = '" & Str(아이디) & "'"
+                Case "일메모"
+                    제목 = {"종류", "삭제일자", "", "일자", "메모", "", "", ""}
+                    SQL = "Select f_일메모 from T_Daymemo where str(f_id) = '" & Str(아이디) & "'"
+                Case "월메모"
+                    제목 = {"종류", "삭제일자", "", "년월", "메모", "", "", ""}
+                    SQL = "Select f_월메모 from T_Monthmemo where str(f_id) = '" & Str(아이디) & "'"
+                Case "특기"
+                    제목 = {"종류", "삭제일자", "카테고리", "일자", "내용", "", "", ""}
+                    SQL = "Select f_특기내용 from T_Holiday where str(f_id) = '" & Str(아이디) & "'"
+                Case "주소록"
+                    제목 = {"종류", "삭제일자", "그룹", "", "성명", "휴대폰", "회사명", "직책"}
+                    SQL = "Select f_메모 from T_Juso where str(f_id) = '" & Str(아이디) & "'"
+                Case Else
+                    제목 = {"종류", "삭제일자", "제목", "", "내용", "", "", ""}
+                    SQL = "Select f_본문텍스트 from T_Memo where str(f_id) = '" & Str(아이디) & "'"
+            End Select
+
+            ' Columns 2 to 9 become caption and value lines; blank captions are skipped.
+            줄 = 0
+            For i = 0 To 7
+                If 제목(i) <> "" Then
+                    라벨(줄).Text = 제목(i) & " : " & Convert.ToString(GrdRecycle(i + 2, 행).Value)
+                    줄 += 1
+                End If
+            Next
+
+            If Db_Open_Plag = False Then DbOpen()
+            txt22.Text = Convert.ToString(db.ExecuteScalar(SQL))
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
+        End Try
+    End Sub
 
 #End Region
 

@@ -178,7 +178,7 @@ Partial Public Class FrmRecycle
     Private Sub FrmRecycle_ResizeEnd(sender As Object, e As EventArgs)
     End Sub
 
-    Private Sub FrmRecycle_Shown(sender As Object, e As EventArgs)
+    Private Sub FrmRecycle_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         iM폼완전실행이후 = True
         grd칼럼조정()
     End Sub

@@ -5,7 +5,7 @@ Partial Public Class FrmRecycle
     ''' <summary>
     ''' CheckedChanged also fires on uncheck, so the list reloads both ways.
     ''' </summary>
-    Private Sub rbtn전체조회_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub rbtn전체조회_CheckedChanged(sender As Object, e As EventArgs) Handles rbtn전체조회.CheckedChanged
         GrdRecycle조회()
     End Sub
 
@@ -13,7 +13,7 @@ Partial Public Class FrmRecycle
 
     End Sub
 
-    Private Sub FrmRecycle_SizeChanged(sender As Object, e As EventArgs)
+    Private Sub FrmRecycle_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
         ' Size changes arriving before this flag is true leave the grid columns untouched.
         If iM폼완전실행이후 = False Then Exit Sub
 

@@ -595,6 +595,91 @@ Partial Public Class FrmWeekly
         Calender_build()
     End Sub
 
+    '보이는 주 수(1~4주) 저장
+    Private Sub RbtnW1_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles rbtnW1.CheckedChanged, rbtnW2.CheckedChanged, rbtnW3.CheckedChanged, rbtnW4.CheckedChanged
+        If DirectCast(sender, RadioButton).Checked = True Then
+            Call WriteIni(IniFileName, "fsched", "blnWeekView1234", Mid(DirectCast(sender, RadioButton).Name, 6, 1))
+        End If
+    End Sub
+
+    '달력에 주번호 표시
+    Private Sub MnuWeekNum_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuWeekNum.Click
+        Try
+            WeekCalen.ShowWeekNumbers = mnuWeekNum.Checked
+
+            If Db_Open_Plag = False Then DbOpen()
+            Dim cmd As New OleDb.OleDbCommand("Update T_Option set f_주간달력주번표시 = ?", db.Conn)
+            cmd.Parameters.AddWithValue("f_주간달력주번표시", IIf(mnuWeekNum.Checked = True, "1", "0"))
+            cmd.ExecuteNonQuery()
+            '*****읽은 마지막시간 기록
+            Call Save_DateHourUpdate()
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
+        End Try
+    End Sub
+
+    '토,일 칸 크기 조절 (시작요일에 따라 토,일 칸의 열이 다르다)
+    Public Sub SubSunMonWidth()
+        Dim i As Int16
+        Dim int일 As Int16 = 0
+        Dim int토 As Int16 = 6
+        Dim sng토일 As Single = 14.28449
+        Dim sng평일 As Single = 14.28449
+        If mnuStartSunday.Checked = False Then
+            int토 = 5
+            int일 = 6
+        End If
+        Select Case ReadIni(IniFileName, "fsched", "Weekly_SatSum_Width", "9")
+            Case "1" '=== 토,일 칸 숨김
+                sng토일 = 0
+                sng평일 = 20
+            Case "2" '=== 토,일 칸 1/2
+                sng토일 = 8.33329
+                sng평일 = 16.66659
+            Case "3" '=== 토,일 칸 1/3
+                sng토일 = 4.7628
+                sng평일 = 18.0948
+        End Select
+        MytableLayoutPanel.SuspendLayout()
+        For i = 0 To 6
+            If i = int일 Or i = int토 Then
+                MytableLayoutPanel.ColumnStyles().Item(i).Width = sng토일
+            Else
+                MytableLayoutPanel.ColumnStyles().Item(i).Width = sng평일
+            End If
+        Next
+        MytableLayoutPanel.ResumeLayout()
+    End Sub
+
+    '개체 이벤트>메뉴클릭>토,일 칸 동일
+    Private Sub Mnu토일칸_동일_Click(sender As Object, e As EventArgs) Handles Mnu토일칸_동일.Click
+        WriteIni(IniFileName, "fsched", "Weekly_SatSum_Width", "9")
+        Call SubSunMonWidth()
+    End Sub
+
+    '개체 이벤트>메뉴클릭>토,일 칸 1/2
+    Private Sub Mnu토일칸1_2_Click(sender As Object, e As EventArgs) Handles Mnu토일칸1_2.Click
+        WriteIni(IniFileName, "fsched", "Weekly_SatSum_Width", "2")
+        Call SubSunMonWidth()
+    End Sub
+
+    '개체 이벤트>메뉴클릭>토,일 칸 1/3
+    Private Sub Mnu토일칸1_3_Click(sender As Object, e As EventArgs) Handles Mnu토일칸1_3.Click
+        WriteIni(IniFileName, "fsched", "Weekly_SatSum_Width", "3")
+        Call SubSunMonWidth()
+    End Sub
+
+    '개체 이벤트>메뉴클릭>토,일 칸 숨김
+    Private Sub Mnu토일칸_숨김_Click(sender As Object, e As EventArgs) Handles Mnu토일칸_숨김.Click
+        WriteIni(IniFileName, "fsched", "Weekly_SatSum_Width", "1")
+        Call SubSunMonWidth()
+    End Sub
+
+    '개체 이벤트>Deactivate
+    Private Sub FrmWeekly_Deactivate(sender As Object, e As EventArgs) Handles Me.Deactivate
+        FrmMain.TsTxtFilter.Enabled = False
+    End Sub
+
 #End Region
 
 End Class

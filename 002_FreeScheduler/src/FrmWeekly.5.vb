@@ -155,7 +155,7 @@ Partial Public Class FrmWeekly
                 dtEnd = Mid(T_년월일, 1, 4) & "-" & Mid(T_년월일, 5, 2) & "-" & Mid(T_년월일, 7, 2)
                 dtNextStart = Mid(T_이전예고일, 1, 4) & "-" & Mid(T_이전예고일, 5, 2) & "-" & Mid(T_이전예고일, 7, 2)
 
-                Dim mlng_day As Integer = DateDiff(DateInterval.Day, dtEnd, dtStart, 1)
+                Dim mlng_day As Integer = DateDiff(DateInterval.Day, dtEnd, dtStart, FirstDayOfWeek.Sunday)
                 dtEnd = DateAdd(DateInterval.Day, mlng_day, dtNextStart)
 
                 T_이전예고일 = Format(dtEnd.Year, "0000") & Format(dtEnd.Month, "00") & Format(dtEnd.Day, "00")
@@ -166,7 +166,7 @@ Partial Public Class FrmWeekly
                 dtEnd = Mid(T_년월일, 1, 4) & "-" & Mid(T_년월일, 5, 2) & "-" & Mid(T_년월일, 7, 2)
                 dtNextStart = Mid(T_이후예고일, 1, 4) & "-" & Mid(T_이후예고일, 5, 2) & "-" & Mid(T_이후예고일, 7, 2)
 
-                Dim mlng_day As Integer = DateDiff(DateInterval.Day, dtEnd, dtStart, 1)
+                Dim mlng_day As Integer = DateDiff(DateInterval.Day, dtEnd, dtStart, FirstDayOfWeek.Sunday)
                 dtEnd = DateAdd(DateInterval.Day, mlng_day, dtNextStart)
 
                 T_이후예고일 = Format(dtEnd.Year, "0000") & Format(dtEnd.Month, "00") & Format(dtEnd.Day, "00")
@@ -182,7 +182,7 @@ Partial Public Class FrmWeekly
                         dtEnd = Mid(T_년월일, 1, 4) & "-" & Mid(T_년월일, 5, 2) & "-" & Mid(T_년월일, 7, 2)
                         dtNextStart = Mid(reader("f_알람시간"), 1, 4) & "-" & Mid(reader("f_알람시간"), 5, 2) & "-" & Mid(reader("f_알람시간"), 7, 2)
 
-                        Dim mlng_day As Integer = DateDiff(DateInterval.Day, dtEnd, dtStart, 1)
+                        Dim mlng_day As Integer = DateDiff(DateInterval.Day, dtEnd, dtStart, FirstDayOfWeek.Sunday)
                         dtEnd = DateAdd(DateInterval.Day, mlng_day, dtNextStart)
 
                         T_알람시각 = Format(dtEnd.Year, "0000") & Format(dtEnd.Month, "00") & Format(dtEnd.Day, "00") & Mid(reader("f_알람시간"), 9, 14)

@@ -43,10 +43,10 @@ Partial Public Class FrmWeekly
     Dim str다른달날짜선택 As Boolean
 
     ''' <summary>
-    ''' These Dim fields are Private and start as Nothing; the designer's components container does
-    ''' not create or track them.
+    ''' These Dim fields are Private; the two arrays start as Nothing until OnAddLabel and OnAddGrid
+    ''' create them. The designer's components container does not create or track them.
     ''' </summary>
-    Dim MytableLayoutPanel As TableLayoutPanel
+    Dim MytableLayoutPanel As New TableLayoutPanel
     Dim MyGrdArray As clsGrdArray
     Dim MyLabelArray As clsLabelArray
 

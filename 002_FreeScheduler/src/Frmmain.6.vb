@@ -135,7 +135,7 @@ Partial Public Class FrmMain
 
     End Sub
 
-    Private Sub FrmMain_Shown(sender As Object, e As EventArgs)
+    Private Sub FrmMain_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         Dim f_ftp포트 As String
 
         f_ftp포트 = "0"
@@ -207,7 +207,7 @@ Partial Public Class FrmMain
         End If
     End Sub
 
-    Private Sub FrmMain_SizeChanged(sender As Object, e As EventArgs)
+    Private Sub FrmMain_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
         ' Keeps the link label 10 pixels inside the right edge at every window size.
         lblLink2.Left = Width - lblLink2.Width - 10
         ' Size is written only after startup has finished and only in the normal state, so

@@ -68,7 +68,7 @@ Partial Public Class frmFind
             txtFind2.SelectAll()
             txtFind3.SelectAll()
             If rbtn내용검색.Checked = True Then
-                If chk일정.Checked = False And chk일메모.Checked = False And chk월메모.Checked = False Then
+                If chk일정.Checked = False And chk추진.Checked = False And chk일메모.Checked = False And chk월메모.Checked = False Then
                     MsgBox("검색대상이 하나이상은 선택되어야 합니다.")
                     ' The grid was suspended and the cursor changed above, so both are restored
                     ' before leaving early.

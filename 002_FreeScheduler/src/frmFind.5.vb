@@ -380,7 +380,7 @@ Partial Public Class frmFind
             Mnu메모형보기.Checked = False
             GrdFind.AllowUserToResizeColumns = True
         End If
-        Call WriteIni(IniFileName, "fsched", "blnTotFindTaskShape", "True")
+        Call WriteIni(IniFileName, "fsched", "blnTotFindTaskShape", Mnu일정형보기.Checked)
         GrdFind칼럼넓이와보이기()
     End Sub
 
@@ -394,7 +394,7 @@ Partial Public Class frmFind
             Mnu메모형보기.Checked = True
             GrdFind.AllowUserToResizeColumns = False
         End If
-        Call WriteIni(IniFileName, "fsched", "blnTotFindTaskShape", "False")
+        Call WriteIni(IniFileName, "fsched", "blnTotFindTaskShape", Mnu일정형보기.Checked)
         GrdFind칼럼넓이와보이기()
     End Sub
 

@@ -215,6 +215,98 @@ Partial Public Class frmFind
         End If
     End Sub
 
+    ''' <summary>
+    ''' Writes the found rows to a rich-text file that Word opens, in the shape the menu has checked:
+    ''' 메모형 gives each row as a bold kind-and-date line over its content, 일정형 a table of the
+    ''' columns shown in the grid. The file is then opened.
+    ''' </summary>
+    Private Sub MnuWordExport_Click(sender As Object, e As EventArgs) Handles MnuWordExport.Click
+        Dim dlgSave As New SaveFileDialog
+        Dim sbRtf As New System.Text.StringBuilder
+        Dim iCols As New List(Of Integer)
+        Dim k, c, iX, iSum As Integer
+        Dim strFile As String
+
+        Try
+            If GrdFind.RowCount = 0 Then
+                MsgBox("검색된 내용이 없습니다.")
+                Exit Sub
+            End If
+            dlgSave.FileName = "통합검색"
+            dlgSave.Filter = "Rich Text (*.rtf)|*.rtf"
+            dlgSave.DefaultExt = "rtf"
+            If dlgSave.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
+            strFile = dlgSave.FileName
+
+            sbRtf.Append("{\rtf1\ansi\ansicpg949\deff0{\fonttbl{\f0\fnil\fcharset129 Malgun Gothic;}}\uc1\pard\f0\fs20 ")
+            sbRtf.Append("\fs28\b " & RtfText("통합검색 자료") & "\b0\fs20\par\par ")
+            If Mnu메모형보기.Checked = True Then
+                For k = 0 To GrdFind.RowCount - 1
+                    sbRtf.Append("\b " & RtfText(GrdFind.Item(1, k).Value & "  " & GrdFind.Item(2, k).Value) & "\b0\par ")
+                    sbRtf.Append(RtfText(GrdFind.Item(5, k).Value) & "\par\par ")
+                Next
+            Else
+                ' 일정형: 그리드에 보이는 칼럼(1~10)을 같은 넓이 비율로 표에 옮긴다 (전체 9600twip)
+                For c = 1 To 10
+                    If GrdFind.Columns(c).Visible = True Then
+                        iCols.Add(c)
+                        iSum += Math.Max(GrdFind.Columns(c).Width, 1)
+                    End If
+                Next
+                Dim strRowDef As String = "\trowd\trgaph70"
+                iX = 0
+                For Each c In iCols
+                    iX += Math.Max(GrdFind.Columns(c).Width, 1)
+                    strRowDef &= "\clbrdrt\brdrs\clbrdrl\brdrs\clbrdrb\brdrs\clbrdrr\brdrs\cellx" & CInt(9600 * iX / iSum)
+                Next
+                sbRtf.Append(strRowDef & "\pard\intbl\b ")
+                For Each c In iCols
+                    sbRtf.Append(RtfText(GrdFind.Columns(c).Name) & "\cell ")
+                Next
+                sbRtf.Append("\b0\row ")
+                For k = 0 To GrdFind.RowCount - 1
+                    sbRtf.Append(strRowDef & "\pard\intbl ")
+                    For Each c In iCols
+                        sbRtf.Append(RtfText(GrdFind.Item(c, k).Value) & "\cell ")
+                    Next
+                    sbRtf.Append("\row ")
+                Next
+                sbRtf.Append("\pard ")
+            End If
+            sbRtf.Append("}")
+            IO.File.WriteAllText(strFile, sbRtf.ToString, System.Text.Encoding.ASCII)
+
+            Call Process_Start_Link(strFile)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Text for an RTF body: \ { } escaped, line breaks as \line, and every character past ASCII
+    ''' as \uN? (N the signed 16-bit code), so Korean reads the same whatever Word's code page.
+    ''' </summary>
+    Private Shared Function RtfText(value As Object) As String
+        Dim sb As New System.Text.StringBuilder
+        For Each ch As Char In Replace(Replace(Convert.ToString(value), vbCrLf, vbLf), vbCr, vbLf)
+            Select Case ch
+                Case "\"c, "{"c, "}"c
+                    sb.Append("\" & ch)
+                Case ChrW(10)
+                    sb.Append("\line ")
+                Case ChrW(9)
+                    sb.Append("\tab ")
+                Case Else
+                    If AscW(ch) > 126 Then
+                        sb.Append("\u" & If(AscW(ch) > 32767, AscW(ch) - 65536, AscW(ch)) & "?")
+                    ElseIf AscW(ch) >= 32 Then
+                        sb.Append(ch)
+                    End If
+            End Select
+        Next
+        Return sb.ToString
+    End Function
+
     Private Sub Mnu검색내용한줄_Click(sender As Object, e As EventArgs) Handles Mnu검색내용한줄.Click
         ' The checked state is stored before the search is re-run.
         Call WriteIni(IniFileName, "fsched", "blnTotFindDataOneLine", Mnu검색내용한줄.Checked)

@@ -423,7 +423,7 @@ Public Class frmJusoExcelEx
                     W_그룹코드 = "io"
                 End If
                 RecSet1.Close()
-                RecSet1 = db.ExecuteReader("Select * from T_Juso where db그룹 = '" & Replace(W_그룹코드, "'", "''") & "' and f_삭제여부 = '0' order by f_성명")
+                RecSet1 = db.ExecuteReader("Select * from T_Juso where f_그룹 = '" & Replace(W_그룹코드, "'", "''") & "' and f_삭제여부 = '0' order by f_성명")
             End If
 
 

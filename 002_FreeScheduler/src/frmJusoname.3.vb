@@ -7,12 +7,12 @@ Partial Public Class frmJusoname
         strGubun = imGubun
         MyBase.ShowDialog(parent)
     End Sub
-    Private Sub frmJusoname_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub frmJusoname_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         MyBase.Dispose()
     End Sub
 
 
-    Private Sub frmJusoname_Load(sender As Object, e As EventArgs)
+    Private Sub frmJusoname_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ' Any value other than "이름" leaves the panels at their designer visibility.
             If strGubun = "이름" Then

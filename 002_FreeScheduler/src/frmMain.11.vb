@@ -359,7 +359,7 @@ Partial Public Class FrmMain
 
 #End Region
 
-    Private Sub Menu휴지통_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Menu휴지통_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu휴지통.Click
         Go휴지통()
     End Sub
 

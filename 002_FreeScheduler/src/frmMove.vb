@@ -46,7 +46,7 @@ Public Class frmMove
             End If
             ' Titles longer than 15 characters are cut to 15 and followed by "..".
             If Len(strMoveidArr(i, 1)) > 15 Then
-                lbl설명.Text = lbl설명.Text & vbCrLf & j & ". " & Left(strMoveidArr(i, 1), 15) & ".."
+                lbl설명.Text = lbl설명.Text & vbCrLf & j & ". " & Strings.Left(strMoveidArr(i, 1), 15) & ".."
             Else
                 lbl설명.Text = lbl설명.Text & vbCrLf & j & ". " & strMoveidArr(i, 1)
             End If
@@ -193,7 +193,7 @@ Public Class frmMove
                 Dim sdate3 As Integer
                 sdate3 = DateDiff(DateInterval.Day, sdate2, sdate1, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
                 sdate2 = DateAdd(DateInterval.Day, sdate3, s_date)
-                stri예고일 = Format(Year(sdate2), "0000") & Format(Month(sdate2), "00") & Format(Day(sdate2), "00")
+                stri예고일 = Format(Year(sdate2), "0000") & Format(Month(sdate2), "00") & Format(DateAndTime.Day(sdate2), "00")
             End If
             If strr예고일 <> "0" Then
                 '예고일을 구한다
@@ -203,7 +203,7 @@ Public Class frmMove
                 Dim sdate3 As Integer
                 sdate3 = DateDiff(DateInterval.Day, sdate2, sdate1, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
                 sdate2 = DateAdd(DateInterval.Day, sdate3, s_date)
-                strr예고일 = Format(Year(sdate2), "0000") & Format(Month(sdate2), "00") & Format(Day(sdate2), "00")
+                strr예고일 = Format(Year(sdate2), "0000") & Format(Month(sdate2), "00") & Format(DateAndTime.Day(sdate2), "00")
             End If
             '--------------------------------------------------------------------------
             If stralarm <> "0" Then
@@ -222,7 +222,7 @@ Public Class frmMove
 
                         ' The new alarm time keeps the original time-of-day suffix from character
                         ' 9 on and swaps only the yyyyMMdd part for the shifted date.
-                        str알람시간 = Format(Year(sdate2), "0000") & Format(Month(sdate2), "00") & Format(Day(sdate2), "00") & Mid(rs("f_알람시간"), 9, 14)
+                        str알람시간 = Format(Year(sdate2), "0000") & Format(Month(sdate2), "00") & Format(DateAndTime.Day(sdate2), "00") & Mid(rs("f_알람시간"), 9, 14)
                         str알람몇분전 = rs("f_알람몇분전")
                         str알람소리 = rs("f_알람소리")
                     End If

@@ -499,4 +499,1619 @@ Partial Public Class fschedDataSet
         
     End Class
     
+    Private tableT_Juso As T_JusoDataTable
+
+    Private tableT_Memo As T_MemoDataTable
+
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+    Public Sub New()
+        MyBase.New
+        Me.BeginInit
+        Me.InitClass
+        Me.EndInit
+    End Sub
+
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+    Public ReadOnly Property T_Juso() As T_JusoDataTable
+        Get
+            Return Me.tableT_Juso
+        End Get
+    End Property
+
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+    Public ReadOnly Property T_Memo() As T_MemoDataTable
+        Get
+            Return Me.tableT_Memo
+        End Get
+    End Property
+
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+    Public Overrides Function Clone() As Global.System.Data.DataSet
+        Dim cln As fschedDataSet = CType(MyBase.Clone,fschedDataSet)
+        cln.InitVars
+        Return cln
+    End Function
+
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+    Friend Sub InitVars()
+        Me.tableT_Juso = CType(MyBase.Tables("T_Juso"),T_JusoDataTable)
+        If (Not (Me.tableT_Juso) Is Nothing) Then
+            Me.tableT_Juso.InitVars
+        End If
+        Me.tableT_Memo = CType(MyBase.Tables("T_Memo"),T_MemoDataTable)
+        If (Not (Me.tableT_Memo) Is Nothing) Then
+            Me.tableT_Memo.InitVars
+        End If
+    End Sub
+
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+    Private Sub InitClass()
+        Me.DataSetName = "fschedDataSet"
+        Me.Prefix = ""
+        Me.Namespace = "http://tempuri.org/fschedDataSet.xsd"
+        Me.EnforceConstraints = true
+        Me.tableT_Juso = New T_JusoDataTable()
+        MyBase.Tables.Add(Me.tableT_Juso)
+        Me.tableT_Memo = New T_MemoDataTable()
+        MyBase.Tables.Add(Me.tableT_Memo)
+    End Sub
+
+    Public Delegate Sub T_JusoRowChangeEventHandler(ByVal sender As Object, ByVal e As T_JusoRowChangeEvent)
+
+    Public Delegate Sub T_MemoRowChangeEventHandler(ByVal sender As Object, ByVal e As T_MemoRowChangeEvent)
+
+    Partial Public Class T_JusoDataTable
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub New()
+            MyBase.New
+            Me.TableName = "T_Juso"
+            Me.BeginInit
+            Me.InitClass
+            Me.EndInit
+        End Sub
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property Count() As Integer
+            Get
+                Return Me.Rows.Count
+            End Get
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_idColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_id
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_그룹Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_그룹
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_성명Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_성명
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_직책Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_직책
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_회사명Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_회사명
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_부서Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_부서
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_회사전화Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_회사전화
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_자택전화Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_자택전화
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_휴대폰Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_휴대폰
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_팩스Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_팩스
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_홈페이지Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_홈페이지
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_이메일Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_이메일
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_생일Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_생일
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_기념일Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_기념일
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_회사우편Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_회사우편
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_회사주소1Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_회사주소1
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_회사주소2Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_회사주소2
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_자택우편Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_자택우편
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_자택주소1Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_자택주소1
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_자택주소2Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_자택주소2
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_사용자1Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_사용자1
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_사용자2Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_사용자2
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_사용자3Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_사용자3
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_사용자4Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_사용자4
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_사용자5Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_사용자5
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_사용자6Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_사용자6
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_생일음력Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_생일음력
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_기념일음력Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_기념일음력
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_라벨인쇄회사Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_라벨인쇄회사
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_라벨인쇄존칭Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_라벨인쇄존칭
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_메모Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_메모
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_사진주소Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_사진주소
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_입력일Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_입력일
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_수정일Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_수정일
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_주소전환회사Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_주소전환회사
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_특기연결1Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_특기연결1
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_특기연결2Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_특기연결2
+            End Get
+        End Property
+    End Class
+
+    Partial Public Class T_MemoDataTable
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property Count() As Integer
+            Get
+                Return Me.Rows.Count
+            End Get
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_idColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_id
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_제목Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_제목
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_본문Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_본문
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_메모철코드Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_메모철코드
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_입력일Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_입력일
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_수정일Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_수정일
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_비밀글Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_비밀글
+            End Get
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property f_본문텍스트Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnf_본문텍스트
+            End Get
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Default ReadOnly Property Item(ByVal index As Integer) As T_MemoRow
+            Get
+                Return CType(Me.Rows(index),T_MemoRow)
+            End Get
+        End Property
+
+        Public Event T_MemoRowChanging As T_MemoRowChangeEventHandler
+
+        Public Event T_MemoRowChanged As T_MemoRowChangeEventHandler
+
+        Public Event T_MemoRowDeleting As T_MemoRowChangeEventHandler
+
+        Public Event T_MemoRowDeleted As T_MemoRowChangeEventHandler
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Overloads Sub AddT_MemoRow(ByVal row As T_MemoRow)
+            Me.Rows.Add(row)
+        End Sub
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Overloads Function AddT_MemoRow( _
+                    ByVal f_제목 As String,  _
+                    ByVal f_본문 As String,  _
+                    ByVal f_메모철코드 As String,  _
+                    ByVal f_입력일 As String,  _
+                    ByVal f_수정일 As String,  _
+                    ByVal f_비밀글 As String,  _
+                    ByVal f_본문텍스트 As String) As T_MemoRow
+            Dim rowT_MemoRow As T_MemoRow = CType(Me.NewRow,T_MemoRow)
+            Dim columnValuesArray() As Object = New Object() {Nothing, f_제목, f_본문, f_메모철코드, f_입력일, f_수정일, f_비밀글, f_본문텍스트}
+            rowT_MemoRow.ItemArray = columnValuesArray
+            Me.Rows.Add(rowT_MemoRow)
+            Return rowT_MemoRow
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function FindByf_id(ByVal f_id As Integer) As T_MemoRow
+            Return CType(Me.Rows.Find(New Object() {f_id}),T_MemoRow)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Overrides Function Clone() As Global.System.Data.DataTable
+            Dim cln As T_MemoDataTable = CType(MyBase.Clone,T_MemoDataTable)
+            cln.InitVars
+            Return cln
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+            Return New T_MemoDataTable()
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Friend Sub InitVars()
+            Me.columnf_id = MyBase.Columns("f_id")
+            Me.columnf_제목 = MyBase.Columns("f_제목")
+            Me.columnf_본문 = MyBase.Columns("f_본문")
+            Me.columnf_메모철코드 = MyBase.Columns("f_메모철코드")
+            Me.columnf_입력일 = MyBase.Columns("f_입력일")
+            Me.columnf_수정일 = MyBase.Columns("f_수정일")
+            Me.columnf_비밀글 = MyBase.Columns("f_비밀글")
+            Me.columnf_본문텍스트 = MyBase.Columns("f_본문텍스트")
+        End Sub
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Private Sub InitClass()
+            Me.columnf_id = New Global.System.Data.DataColumn("f_id", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnf_id)
+            Me.columnf_제목 = New Global.System.Data.DataColumn("f_제목", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnf_제목)
+            Me.columnf_본문 = New Global.System.Data.DataColumn("f_본문", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnf_본문)
+            Me.columnf_메모철코드 = New Global.System.Data.DataColumn("f_메모철코드", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnf_메모철코드)
+            Me.columnf_입력일 = New Global.System.Data.DataColumn("f_입력일", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnf_입력일)
+            Me.columnf_수정일 = New Global.System.Data.DataColumn("f_수정일", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnf_수정일)
+            Me.columnf_비밀글 = New Global.System.Data.DataColumn("f_비밀글", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnf_비밀글)
+            Me.columnf_본문텍스트 = New Global.System.Data.DataColumn("f_본문텍스트", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnf_본문텍스트)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnf_id}, true))
+            Me.columnf_id.AutoIncrement = true
+            Me.columnf_id.AutoIncrementSeed = -1
+            Me.columnf_id.AutoIncrementStep = -1
+            Me.columnf_id.AllowDBNull = false
+            Me.columnf_id.Unique = true
+            Me.columnf_제목.MaxLength = 100
+            Me.columnf_본문.MaxLength = 536870910
+            Me.columnf_메모철코드.MaxLength = 30
+            Me.columnf_입력일.MaxLength = 12
+            Me.columnf_수정일.MaxLength = 12
+            Me.columnf_비밀글.MaxLength = 2
+            Me.columnf_본문텍스트.MaxLength = 536870910
+        End Sub
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function NewT_MemoRow() As T_MemoRow
+            Return CType(Me.NewRow,T_MemoRow)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New T_MemoRow(builder)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(T_MemoRow)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanged(e)
+            If (Not (Me.T_MemoRowChangedEvent) Is Nothing) Then
+                RaiseEvent T_MemoRowChanged(Me, New T_MemoRowChangeEvent(CType(e.Row,T_MemoRow), e.Action))
+            End If
+        End Sub
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanging(e)
+            If (Not (Me.T_MemoRowChangingEvent) Is Nothing) Then
+                RaiseEvent T_MemoRowChanging(Me, New T_MemoRowChangeEvent(CType(e.Row,T_MemoRow), e.Action))
+            End If
+        End Sub
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleted(e)
+            If (Not (Me.T_MemoRowDeletedEvent) Is Nothing) Then
+                RaiseEvent T_MemoRowDeleted(Me, New T_MemoRowChangeEvent(CType(e.Row,T_MemoRow), e.Action))
+            End If
+        End Sub
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleting(e)
+            If (Not (Me.T_MemoRowDeletingEvent) Is Nothing) Then
+                RaiseEvent T_MemoRowDeleting(Me, New T_MemoRowChangeEvent(CType(e.Row,T_MemoRow), e.Action))
+            End If
+        End Sub
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub RemoveT_MemoRow(ByVal row As T_MemoRow)
+            Me.Rows.Remove(row)
+        End Sub
+    End Class
+
+    '''<summary>
+    '''Represents strongly named DataRow class.
+    '''</summary>
+    Partial Public Class T_JusoRow
+        Inherits Global.System.Data.DataRow
+
+        Private tableT_Juso As T_JusoDataTable
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tableT_Juso = CType(Me.Table, T_JusoDataTable)
+        End Sub
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_id() As Integer
+            Get
+                Return CType(Me(Me.tableT_Juso.f_idColumn), Integer)
+            End Get
+            Set
+                Me(Me.tableT_Juso.f_idColumn) = value
+            End Set
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_그룹() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Juso.f_그룹Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_그룹' in table 'T_Juso' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Juso.f_그룹Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_그룹Null() As Boolean
+            Return Me.IsNull(Me.tableT_Juso.f_그룹Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_그룹Null()
+            Me(Me.tableT_Juso.f_그룹Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_성명() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Juso.f_성명Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_성명' in table 'T_Juso' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Juso.f_성명Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_성명Null() As Boolean
+            Return Me.IsNull(Me.tableT_Juso.f_성명Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_성명Null()
+            Me(Me.tableT_Juso.f_성명Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_직책() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Juso.f_직책Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_직책' in table 'T_Juso' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Juso.f_직책Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_직책Null() As Boolean
+            Return Me.IsNull(Me.tableT_Juso.f_직책Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_직책Null()
+            Me(Me.tableT_Juso.f_직책Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_회사명() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Juso.f_회사명Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_회사명' in table 'T_Juso' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Juso.f_회사명Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_회사명Null() As Boolean
+            Return Me.IsNull(Me.tableT_Juso.f_회사명Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_회사명Null()
+            Me(Me.tableT_Juso.f_회사명Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_부서() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Juso.f_부서Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_부서' in table 'T_Juso' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Juso.f_부서Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_부서Null() As Boolean
+            Return Me.IsNull(Me.tableT_Juso.f_부서Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_부서Null()
+            Me(Me.tableT_Juso.f_부서Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_회사전화() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Juso.f_회사전화Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_회사전화' in table 'T_Juso' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Juso.f_회사전화Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_회사전화Null() As Boolean
+            Return Me.IsNull(Me.tableT_Juso.f_회사전화Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_회사전화Null()
+            Me(Me.tableT_Juso.f_회사전화Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_자택전화() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Juso.f_자택전화Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_자택전화' in table 'T_Juso' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Juso.f_자택전화Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_자택전화Null() As Boolean
+            Return Me.IsNull(Me.tableT_Juso.f_자택전화Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_자택전화Null()
+            Me(Me.tableT_Juso.f_자택전화Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_휴대폰() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Juso.f_휴대폰Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_휴대폰' in table 'T_Juso' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Juso.f_휴대폰Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_휴대폰Null() As Boolean
+            Return Me.IsNull(Me.tableT_Juso.f_휴대폰Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_휴대폰Null()
+            Me(Me.tableT_Juso.f_휴대폰Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_팩스() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Juso.f_팩스Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_팩스' in table 'T_Juso' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Juso.f_팩스Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_팩스Null() As Boolean
+            Return Me.IsNull(Me.tableT_Juso.f_팩스Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_팩스Null()
+            Me(Me.tableT_Juso.f_팩스Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_홈페이지() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Juso.f_홈페이지Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_홈페이지' in table 'T_Juso' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Juso.f_홈페이지Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_홈페이지Null() As Boolean
+            Return Me.IsNull(Me.tableT_Juso.f_홈페이지Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_홈페이지Null()
+            Me(Me.tableT_Juso.f_홈페이지Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_이메일() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Juso.f_이메일Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_이메일' in table 'T_Juso' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Juso.f_이메일Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_이메일Null() As Boolean
+            Return Me.IsNull(Me.tableT_Juso.f_이메일Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_이메일Null()
+            Me(Me.tableT_Juso.f_이메일Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_생일() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Juso.f_생일Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_생일' in table 'T_Juso' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Juso.f_생일Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_생일Null() As Boolean
+            Return Me.IsNull(Me.tableT_Juso.f_생일Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_생일Null()
+            Me(Me.tableT_Juso.f_생일Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_기념일() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Juso.f_기념일Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_기념일' in table 'T_Juso' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Juso.f_기념일Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_기념일Null() As Boolean
+            Return Me.IsNull(Me.tableT_Juso.f_기념일Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_기념일Null()
+            Me(Me.tableT_Juso.f_기념일Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_회사우편() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Juso.f_회사우편Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_회사우편' in table 'T_Juso' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Juso.f_회사우편Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_회사우편Null() As Boolean
+            Return Me.IsNull(Me.tableT_Juso.f_회사우편Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_회사우편Null()
+            Me(Me.tableT_Juso.f_회사우편Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_회사주소1() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Juso.f_회사주소1Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_회사주소1' in table 'T_Juso' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Juso.f_회사주소1Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_회사주소1Null() As Boolean
+            Return Me.IsNull(Me.tableT_Juso.f_회사주소1Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_회사주소1Null()
+            Me(Me.tableT_Juso.f_회사주소1Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_회사주소2() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Juso.f_회사주소2Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_회사주소2' in table 'T_Juso' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Juso.f_회사주소2Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_회사주소2Null() As Boolean
+            Return Me.IsNull(Me.tableT_Juso.f_회사주소2Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_회사주소2Null()
+            Me(Me.tableT_Juso.f_회사주소2Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_자택우편() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Juso.f_자택우편Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_자택우편' in table 'T_Juso' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Juso.f_자택우편Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_자택우편Null() As Boolean
+            Return Me.IsNull(Me.tableT_Juso.f_자택우편Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_자택우편Null()
+            Me(Me.tableT_Juso.f_자택우편Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_자택주소1() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Juso.f_자택주소1Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_자택주소1' in table 'T_Juso' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Juso.f_자택주소1Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_자택주소1Null() As Boolean
+            Return Me.IsNull(Me.tableT_Juso.f_자택주소1Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_자택주소1Null()
+            Me(Me.tableT_Juso.f_자택주소1Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_자택주소2() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Juso.f_자택주소2Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_자택주소2' in table 'T_Juso' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Juso.f_자택주소2Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_자택주소2Null() As Boolean
+            Return Me.IsNull(Me.tableT_Juso.f_자택주소2Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_자택주소2Null()
+            Me(Me.tableT_Juso.f_자택주소2Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_사용자1() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Juso.f_사용자1Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_사용자1' in table 'T_Juso' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Juso.f_사용자1Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_사용자1Null() As Boolean
+            Return Me.IsNull(Me.tableT_Juso.f_사용자1Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_사용자1Null()
+            Me(Me.tableT_Juso.f_사용자1Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_사용자2() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Juso.f_사용자2Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_사용자2' in table 'T_Juso' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Juso.f_사용자2Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_사용자2Null() As Boolean
+            Return Me.IsNull(Me.tableT_Juso.f_사용자2Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_사용자2Null()
+            Me(Me.tableT_Juso.f_사용자2Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_사용자3() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Juso.f_사용자3Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_사용자3' in table 'T_Juso' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Juso.f_사용자3Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_사용자3Null() As Boolean
+            Return Me.IsNull(Me.tableT_Juso.f_사용자3Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_사용자3Null()
+            Me(Me.tableT_Juso.f_사용자3Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_사용자4() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Juso.f_사용자4Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_사용자4' in table 'T_Juso' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Juso.f_사용자4Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_사용자4Null() As Boolean
+            Return Me.IsNull(Me.tableT_Juso.f_사용자4Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_사용자4Null()
+            Me(Me.tableT_Juso.f_사용자4Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_사용자5() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Juso.f_사용자5Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_사용자5' in table 'T_Juso' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Juso.f_사용자5Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_사용자5Null() As Boolean
+            Return Me.IsNull(Me.tableT_Juso.f_사용자5Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_사용자5Null()
+            Me(Me.tableT_Juso.f_사용자5Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_사용자6() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Juso.f_사용자6Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_사용자6' in table 'T_Juso' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Juso.f_사용자6Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_사용자6Null() As Boolean
+            Return Me.IsNull(Me.tableT_Juso.f_사용자6Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_사용자6Null()
+            Me(Me.tableT_Juso.f_사용자6Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_생일음력() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Juso.f_생일음력Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_생일음력' in table 'T_Juso' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Juso.f_생일음력Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_생일음력Null() As Boolean
+            Return Me.IsNull(Me.tableT_Juso.f_생일음력Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_생일음력Null()
+            Me(Me.tableT_Juso.f_생일음력Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_기념일음력() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Juso.f_기념일음력Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_기념일음력' in table 'T_Juso' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Juso.f_기념일음력Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_기념일음력Null() As Boolean
+            Return Me.IsNull(Me.tableT_Juso.f_기념일음력Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_기념일음력Null()
+            Me(Me.tableT_Juso.f_기념일음력Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_라벨인쇄회사() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Juso.f_라벨인쇄회사Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_라벨인쇄회사' in table 'T_Juso' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Juso.f_라벨인쇄회사Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_라벨인쇄회사Null() As Boolean
+            Return Me.IsNull(Me.tableT_Juso.f_라벨인쇄회사Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_라벨인쇄회사Null()
+            Me(Me.tableT_Juso.f_라벨인쇄회사Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_라벨인쇄존칭() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Juso.f_라벨인쇄존칭Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_라벨인쇄존칭' in table 'T_Juso' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Juso.f_라벨인쇄존칭Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_라벨인쇄존칭Null() As Boolean
+            Return Me.IsNull(Me.tableT_Juso.f_라벨인쇄존칭Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_라벨인쇄존칭Null()
+            Me(Me.tableT_Juso.f_라벨인쇄존칭Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_메모() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Juso.f_메모Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_메모' in table 'T_Juso' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Juso.f_메모Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_메모Null() As Boolean
+            Return Me.IsNull(Me.tableT_Juso.f_메모Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_메모Null()
+            Me(Me.tableT_Juso.f_메모Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_사진주소() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Juso.f_사진주소Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_사진주소' in table 'T_Juso' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Juso.f_사진주소Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_사진주소Null() As Boolean
+            Return Me.IsNull(Me.tableT_Juso.f_사진주소Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_사진주소Null()
+            Me(Me.tableT_Juso.f_사진주소Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_입력일() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Juso.f_입력일Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_입력일' in table 'T_Juso' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Juso.f_입력일Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_입력일Null() As Boolean
+            Return Me.IsNull(Me.tableT_Juso.f_입력일Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_입력일Null()
+            Me(Me.tableT_Juso.f_입력일Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_수정일() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Juso.f_수정일Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_수정일' in table 'T_Juso' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Juso.f_수정일Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_수정일Null() As Boolean
+            Return Me.IsNull(Me.tableT_Juso.f_수정일Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_수정일Null()
+            Me(Me.tableT_Juso.f_수정일Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_주소전환회사() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Juso.f_주소전환회사Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_주소전환회사' in table 'T_Juso' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Juso.f_주소전환회사Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_주소전환회사Null() As Boolean
+            Return Me.IsNull(Me.tableT_Juso.f_주소전환회사Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_주소전환회사Null()
+            Me(Me.tableT_Juso.f_주소전환회사Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_특기연결1() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Juso.f_특기연결1Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_특기연결1' in table 'T_Juso' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Juso.f_특기연결1Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_특기연결1Null() As Boolean
+            Return Me.IsNull(Me.tableT_Juso.f_특기연결1Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_특기연결1Null()
+            Me(Me.tableT_Juso.f_특기연결1Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_특기연결2() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Juso.f_특기연결2Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_특기연결2' in table 'T_Juso' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Juso.f_특기연결2Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_특기연결2Null() As Boolean
+            Return Me.IsNull(Me.tableT_Juso.f_특기연결2Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_특기연결2Null()
+            Me(Me.tableT_Juso.f_특기연결2Column) = Global.System.Convert.DBNull
+        End Sub
+    End Class
+
+    '''<summary>
+    '''Row event argument class
+    '''</summary>
+    Public Class T_JusoRowChangeEvent
+        Inherits Global.System.EventArgs
+
+        Private eventRow As T_JusoRow
+
+        Private eventAction As Global.System.Data.DataRowAction
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub New(ByVal row As T_JusoRow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New()
+            Me.eventRow = row
+            Me.eventAction = action
+        End Sub
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property Row() As T_JusoRow
+            Get
+                Return Me.eventRow
+            End Get
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
+            Get
+                Return Me.eventAction
+            End Get
+        End Property
+    End Class
+
+    '''<summary>
+    '''Represents strongly named DataRow class.
+    '''</summary>
+    Partial Public Class T_MemoRow
+        Inherits Global.System.Data.DataRow
+
+        Private tableT_Memo As T_MemoDataTable
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tableT_Memo = CType(Me.Table, T_MemoDataTable)
+        End Sub
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_id() As Integer
+            Get
+                Return CType(Me(Me.tableT_Memo.f_idColumn), Integer)
+            End Get
+            Set
+                Me(Me.tableT_Memo.f_idColumn) = value
+            End Set
+        End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_제목() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Memo.f_제목Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_제목' in table 'T_Memo' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Memo.f_제목Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_제목Null() As Boolean
+            Return Me.IsNull(Me.tableT_Memo.f_제목Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_제목Null()
+            Me(Me.tableT_Memo.f_제목Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_본문() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Memo.f_본문Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_본문' in table 'T_Memo' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Memo.f_본문Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_본문Null() As Boolean
+            Return Me.IsNull(Me.tableT_Memo.f_본문Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_본문Null()
+            Me(Me.tableT_Memo.f_본문Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_메모철코드() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Memo.f_메모철코드Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_메모철코드' in table 'T_Memo' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Memo.f_메모철코드Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_메모철코드Null() As Boolean
+            Return Me.IsNull(Me.tableT_Memo.f_메모철코드Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_메모철코드Null()
+            Me(Me.tableT_Memo.f_메모철코드Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_입력일() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Memo.f_입력일Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_입력일' in table 'T_Memo' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Memo.f_입력일Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_입력일Null() As Boolean
+            Return Me.IsNull(Me.tableT_Memo.f_입력일Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_입력일Null()
+            Me(Me.tableT_Memo.f_입력일Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_수정일() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Memo.f_수정일Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_수정일' in table 'T_Memo' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Memo.f_수정일Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_수정일Null() As Boolean
+            Return Me.IsNull(Me.tableT_Memo.f_수정일Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_수정일Null()
+            Me(Me.tableT_Memo.f_수정일Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_비밀글() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Memo.f_비밀글Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_비밀글' in table 'T_Memo' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Memo.f_비밀글Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_비밀글Null() As Boolean
+            Return Me.IsNull(Me.tableT_Memo.f_비밀글Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_비밀글Null()
+            Me(Me.tableT_Memo.f_비밀글Column) = Global.System.Convert.DBNull
+        End Sub
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Property f_본문텍스트() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableT_Memo.f_본문텍스트Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'f_본문텍스트' in table 'T_Memo' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_Memo.f_본문텍스트Column) = value
+            End Set
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Function Isf_본문텍스트Null() As Boolean
+            Return Me.IsNull(Me.tableT_Memo.f_본문텍스트Column)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub Setf_본문텍스트Null()
+            Me(Me.tableT_Memo.f_본문텍스트Column) = Global.System.Convert.DBNull
+        End Sub
+    End Class
+
+    '''<summary>
+    '''Row event argument class
+    '''</summary>
+    Public Class T_MemoRowChangeEvent
+        Inherits Global.System.EventArgs
+
+        Private eventRow As T_MemoRow
+
+        Private eventAction As Global.System.Data.DataRowAction
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public Sub New(ByVal row As T_MemoRow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New()
+            Me.eventRow = row
+            Me.eventAction = action
+        End Sub
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property Row() As T_MemoRow
+            Get
+                Return Me.eventRow
+            End Get
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
+            Get
+                Return Me.eventAction
+            End Get
+        End Property
+    End Class
+
 End Class

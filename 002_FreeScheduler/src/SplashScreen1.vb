@@ -1,0 +1,8 @@
+''' <summary>프로그램을 여는 동안 보이는 창.</summary>
+Public NotInheritable Class SplashScreen1
+
+    Private Sub SplashScreen1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        lbl버전.Text = "버전 " & My.Application.Info.Version.ToString & "  자료를 읽고 있습니다..."
+    End Sub
+
+End Class

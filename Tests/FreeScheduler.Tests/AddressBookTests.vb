@@ -1,0 +1,292 @@
+Imports System.Reflection
+Imports FreeScheduler
+
+' The address book, run through the program's own forms: frmJusoMain (add, edit, trash), the
+' detailed find, the Excel export and import through the Excel stand-in, and the label print.
+' Each test works on a fresh copy of the shipped data file and an INI file of its own.
+Public Class AddressBookTests
+    Implements IDisposable
+
+    Private ReadOnly strBin As String = AppDomain.CurrentDomain.BaseDirectory
+    Private ReadOnly strWork As String = Path.Combine(Path.GetTempPath(), "juso-" & Guid.NewGuid().ToString("N"))
+    ' Every message box text, in order, and the answers to give (Yes when the queue is empty).
+    Private ReadOnly 메시지 As New List(Of String)
+    Private ReadOnly 답 As New Queue(Of DialogResult)
+
+    Public Sub New()
+        Directory.CreateDirectory(strWork)
+        If Db_Open_Plag Then DbClose()
+        File.Copy(Path.Combine(strBin, "fsched.mdb"), Path.Combine(strWork, "fsched.mdb"))
+        IniFileName = Path.Combine(strWork, "fsched.ini")
+        DbFile_Path = Path.Combine(strWork, "fsched.mdb")
+        m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & DbFile_Path & "' ;Mode=Share Deny None"
+        m_strConn2 = m_strConn
+        DbOpen()
+        그룹추가("j901", "거래처")
+        그룹추가("j902", "친구")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If frm.Visible Then frm.Close()
+        Next
+        FreeScheduler.My.MyProject.Forms.frmJusoMain = Nothing
+        If Db_Open_Plag Then DbClose()
+        Try
+            Directory.Delete(strWork, True)
+        Catch
+        End Try
+    End Sub
+
+    Private Sub 그룹추가(코드 As String, 이름 As String)
+        db.ExecuteNonQuery("insert into T_Categori (f_코드,f_소속,f_이름) values ('" & 코드 & "','주소록','" & 이름 & "')")
+    End Sub
+
+    Private Function 값(sql As String) As String
+        If Not Db_Open_Plag Then DbOpen()
+        Return Convert.ToString(db.ExecuteScalar(sql))
+    End Function
+
+    ' The address book window as the main window opens it, shown and loaded.
+    Private Function 주소록() As frmJusoMain
+        Dim f As frmJusoMain = FreeScheduler.My.MyProject.Forms.frmJusoMain
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    ' Adds one person through the address book's own add and save buttons.
+    Private Sub 사람추가(f As frmJusoMain, 성명 As String, 그룹 As String, 휴대폰 As String, 이메일 As String, 생일 As String, 음력 As Boolean)
+        f.btnAdd.PerformClick()
+        f.txt성명.Text = 성명
+        f.cmb그룹.Text = 그룹
+        f.txt휴대폰.Text = 휴대폰
+        f.txt이메일.Text = 이메일
+        f.txt생일.Text = 생일
+        f.chk생일음력.Checked = 음력
+        f.txt자택우편.Text = "04524"
+        f.txt자택주소1.Text = 성명 & "의 집"
+        f.btnSave.PerformClick()
+    End Sub
+
+    ' Runs show (which opens a modal dialog of the program) while timers work it: script gets the
+    ' dialog of type T once it is shown, message boxes are recorded and answered, and an open
+    ' file dialog is given the file in 열파일.
+    Private 열파일 As String
+    ' Works the report window the dialog opens (frmReport), then closes it.
+    Private 보고서 As Action(Of frmReport)
+    Private Sub 대화(Of T As Form)(show As Action, script As Action(Of T))
+        Dim acted As Boolean = False
+        Dim 시작 As DateTime = DateTime.Now
+        Dim tmr As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler tmr.Tick,
+            Sub()
+                For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
+                    If Not frm.Visible Then Continue For
+                    If frm.GetType().Name = "MessageBoxForm" Then
+                        Dim fld = frm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                        메시지.Add(CStr(fld.GetValue(frm)))
+                        frm.DialogResult = If(답.Count > 0, 답.Dequeue(), DialogResult.Yes)
+                    ElseIf frm.GetType().Name = "DialogForm" AndAlso 열파일 IsNot Nothing Then
+                        ' Mono's file dialog: the name typed in its file name box, then Open.
+                        Dim 파일 As String = 열파일
+                        열파일 = Nothing
+                        Dim dlg As Object = frm.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm)
+                        Dim fd As Type = GetType(FileDialog)
+                        DirectCast(fd.GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dlg), ComboBox).Text = 파일
+                        DirectCast(fd.GetField("openSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dlg), Button).PerformClick()
+                    ElseIf TypeOf frm Is frmReport AndAlso 보고서 IsNot Nothing Then
+                        Dim 할일 = 보고서
+                        보고서 = Nothing
+                        할일(DirectCast(frm, frmReport))
+                        frm.Close()
+                    ElseIf TypeOf frm Is T AndAlso Not acted Then
+                        acted = True
+                        script(DirectCast(frm, T))
+                        If Not frm.IsDisposed AndAlso frm.Visible Then frm.Close()
+                    ElseIf DateTime.Now > 시작.AddSeconds(60) AndAlso frm.Modal Then
+                        메시지.Add("timeout: " & frm.Text)
+                        frm.DialogResult = DialogResult.Cancel
+                    End If
+                Next
+            End Sub
+        tmr.Start()
+        Try
+            show()
+        Finally
+            tmr.Stop()
+            tmr.Dispose()
+        End Try
+        Assert.True(acted, GetType(T).Name & " was not shown")
+    End Sub
+
+    <Fact>
+    Public Sub Person_AddedWithLunarBirthdayThenEditedThenTrashed()
+        Dim f As frmJusoMain = 주소록()
+        사람추가(f, "김시험", "친구", "010-1111-2222", "kim@example.com", "1980.05.17", True)
+
+        Dim id As String = 값("select f_id from T_Juso where f_성명 = '김시험' and f_삭제여부 = '0'")
+        Assert.NotEqual("", id)
+        Assert.Equal("j902", 값("select f_그룹 from T_Juso where f_id = " & id))
+        Assert.Equal("19800517", 값("select f_생일 from T_Juso where f_id = " & id))
+        Assert.Equal("1", 값("select f_생일음력 from T_Juso where f_id = " & id))
+        ' The saved person is the selected row and fills the detail pane again.
+        Assert.Equal(id, f.txtiMiD.Text)
+        Assert.Equal("1980.05.17", f.txt생일.Text)
+
+        ' Edit: the selected person is updated, not added again.
+        f.txt휴대폰.Text = "010-3333-4444"
+        f.txt메모.Text = "두 번째 만남"
+        f.btnSave.PerformClick()
+        Assert.Equal("1", 값("select count(*) from T_Juso where f_성명 = '김시험'"))
+        Assert.Equal("010-3333-4444", 값("select f_휴대폰 from T_Juso where f_id = " & id))
+        Assert.Equal("두 번째 만남", 값("select f_메모 from T_Juso where f_id = " & id))
+
+        ' Trash: after the Yes, the row stays but is stamped with the time of deletion.
+        대화(Of Form)(Sub() f.btnDelete.PerformClick(), Sub(x) Exit Sub)
+        Assert.Contains(메시지, Function(m) m.Contains("휴지통"))
+        Assert.Equal(14, 값("select f_삭제여부 from T_Juso where f_id = " & id).Length)
+        Assert.DoesNotContain(f.GrdJuso.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(0).Value) = id)
+    End Sub
+
+    <Fact>
+    Public Sub Find_DialogListsOnlyMatchingPeopleInTheAddressBook()
+        Dim f As frmJusoMain = 주소록()
+        사람추가(f, "이찾기", "거래처", "010-5555-0001", "lee@example.com", "1975.03.02", False)
+        사람추가(f, "박다른", "거래처", "010-5555-0002", "park@example.com", "1990.11.30", False)
+
+        대화(Of frmJusoFind)(Sub() FreeScheduler.My.MyProject.Forms.frmJusoFind.ShowDialog(f),
+            Sub(d)
+                d.txt성명.Text = "찾기"
+                d.btnFind.PerformClick()
+            End Sub)
+
+        Assert.Equal(1, f.GrdJuso.Rows.Count)
+        Assert.Equal("이찾기", CStr(f.GrdJuso(1, 0).Value))
+        Assert.Equal("이찾기", f.txt성명.Text)
+
+        ' The birthday range (month and day only) finds the solar birthday in March.
+        대화(Of frmJusoFind)(Sub() FreeScheduler.My.MyProject.Forms.frmJusoFind.ShowDialog(f),
+            Sub(d)
+                d.chk생일.Checked = True
+                d.chk월일.Checked = True
+                d.dtp생일1.Value = New Date(2000, 3, 1)
+                d.dtp생일2.Value = New Date(2000, 3, 31)
+                d.btnFind.PerformClick()
+            End Sub)
+        Assert.Equal({"이찾기"}, f.GrdJuso.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value)).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub Excel_ExportedGroupImportsBackAsTheSameRows()
+        Dim f As frmJusoMain = 주소록()
+        사람추가(f, "최엑셀", "거래처", "010-7777-0001", "choi@example.com", "1970.01.09", False)
+        사람추가(f, "정엑셀", "거래처", "010-7777-0002", "jung@example.com", "1985.12.24", True)
+        사람추가(f, "한친구", "친구", "010-7777-0003", "han@example.com", "", False)
+        ' The export starts from the template workbook beside the program.
+        Dim 서식 As String = Path.Combine(strBin, "rptjusoxls.rpt")
+        Assert.True(File.Exists(서식), "rptjusoxls.rpt is not beside the program")
+
+        대화(Of frmJusoExcelEx)(Sub() FreeScheduler.My.MyProject.Forms.frmJusoExcelEx.ShowDialog(f),
+            Sub(d)
+                d.btn전체해제.PerformClick()
+                d.Chk성명.Checked = True
+                d.Chk휴대폰.Checked = True
+                d.Chk이메일.Checked = True
+                d.Chk생일.Checked = True
+                d.rbtn그룹별출력.Checked = True
+                d.Cmb그룹.Text = "거래처"
+                d.btn출력.PerformClick()
+            End Sub)
+        Dim 엑셀파일 As String = Path.Combine(strBin, "report", "주소록출력.xls")
+        Assert.True(File.Exists(엑셀파일))
+
+        ' Import: open the file, drop the title and header rows, map the four columns, save into
+        ' the group 친구.
+        열파일 = 엑셀파일
+        대화(Of frmJusoExcelim)(Sub() FreeScheduler.My.MyProject.Forms.frmJusoExcelim.ShowDialog(f),
+            Sub(d)
+                d.btn파일열기.PerformClick()
+                Assert.Equal(4, d.GrdJuso.Rows.Count)
+                For i As Integer = 1 To 2
+                    d.GrdJuso.CurrentCell = d.GrdJuso(0, 0)
+                    d.btn선택건수제거.PerformClick()
+                Next
+                d.Cmb0.SelectedIndex = 2      ' 성명
+                d.Cmb1.SelectedIndex = 8      ' 휴대폰
+                d.Cmb2.SelectedIndex = 11     ' 이메일
+                d.Cmb3.SelectedIndex = 12     ' 생일
+                d.Cmb기본그룹.Text = "친구"
+                d.btn저장.PerformClick()
+            End Sub)
+
+        Dim 원본 = 행들("j901")
+        Dim 가져온 = 행들("j902").Where(Function(r) r(0) <> "한친구").ToList()
+        Assert.Equal(2, 원본.Count)
+        Assert.Equal(원본(0).Take(3), 가져온(0).Take(3))
+        Assert.Equal(원본(1).Take(3), 가져온(1).Take(3))
+        ' A solar birthday comes back; a lunar one is written "yyyy.mm.dd(음)" and is not a date on
+        ' the way in.
+        Assert.Equal("19700109", 가져온.First(Function(r) r(0) = "최엑셀")(3))
+        Assert.Equal("", 가져온.First(Function(r) r(0) = "정엑셀")(3))
+    End Sub
+
+    ' 성명, 휴대폰, 이메일, 생일 of a group's people, by name.
+    Private Function 행들(그룹 As String) As List(Of String())
+        Dim 결과 As New List(Of String())
+        If Not Db_Open_Plag Then DbOpen()
+        Dim rd = db.ExecuteReader("select f_성명,f_휴대폰,f_이메일,f_생일 from T_Juso where f_그룹 = '" & 그룹 & "' and f_삭제여부 = '0' order by f_성명")
+        Do While rd.Read
+            결과.Add({CStr(rd(0)), CStr(rd(1)), CStr(rd(2)), Convert.ToString(rd(3))})
+        Loop
+        rd.Close()
+        Return 결과
+    End Function
+
+    <Fact>
+    Public Sub Excel_ImportRefusesAFieldChosenForTwoColumns()
+        Dim f As frmJusoMain = 주소록()
+        Dim 파일 As String = Path.Combine(strWork, "두번.xls")
+        File.WriteAllText(파일, "\SSheet1" & vbLf & "가나다" & vbTab & "라마바" & vbLf)
+        열파일 = 파일
+        대화(Of frmJusoExcelim)(Sub() FreeScheduler.My.MyProject.Forms.frmJusoExcelim.ShowDialog(f),
+            Sub(d)
+                d.btn파일열기.PerformClick()
+                d.Cmb0.SelectedIndex = 2
+                d.Cmb1.SelectedIndex = 2
+                d.btn저장.PerformClick()
+            End Sub)
+        Assert.Contains(메시지, Function(m) m.Contains("두번 선택"))
+        Assert.Equal("0", 값("select count(*) from T_Juso where f_성명 in ('가나다','라마바')"))
+    End Sub
+
+    <Fact>
+    Public Sub Label_ReportShowsOnlyTheChosenPeople()
+        Dim f As frmJusoMain = 주소록()
+        사람추가(f, "라벨하나", "거래처", "", "", "", False)
+        사람추가(f, "라벨둘", "거래처", "", "", "", False)
+        사람추가(f, "라벨셋", "거래처", "", "", "", False)
+        ' Choose 라벨하나 and 라벨셋 in the address grid.
+        f.GrdJuso.ClearSelection()
+        For Each r As DataGridViewRow In f.GrdJuso.Rows
+            If CStr(r.Cells(1).Value) <> "라벨둘" Then r.Selected = True
+        Next
+
+        Dim 이름들 As String() = Nothing
+        Dim 매개변수 As String = Nothing
+        보고서 = Sub(rpt)
+                  Dim grd = DirectCast(rpt.ReportViewer1.Controls.Find("grdRows", True)(0), DataGridView)
+                  이름들 = grd.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("f_성명").Value)).ToArray()
+                  매개변수 = rpt.ReportViewer1.Controls.Find("txtParameters", True)(0).Text
+              End Sub
+        대화(Of frmLabelPrint)(Sub() FreeScheduler.My.MyProject.Forms.frmLabelPrint.ShowDialog(f),
+            Sub(d)
+                d.rbtn선택영역출력.Checked = True
+                d.btn출력.PerformClick()
+            End Sub)
+
+        Assert.Equal({"라벨셋", "라벨하나"}, 이름들)
+        ' RptLabel1 takes no title parameters, so the viewer has no error to show.
+        Assert.Equal("", 매개변수)
+    End Sub
+End Class

@@ -1,0 +1,17 @@
+#!/bin/bash
+# Starts FreeScheduler.exe or AutoUpdate.exe from bin/ (build first: ./test.sh) under Mono, in Xvfb
+# where no display is set, with MONO_IOMAP=all and stubs/bin on PATH.
+# AutoUpdate first starts the update server of stubs/ on 127.0.0.1:18930 and points its
+# UpdateServer setting there.   Usage: ./start.sh FreeScheduler|AutoUpdate
+set -u
+cd "$(dirname "$0")"
+root="$PWD"; prog="${1:-FreeScheduler}"
+export MONO_IOMAP=all PATH="$root/stubs/bin:$PATH"
+if [ "$prog" = AutoUpdate ]; then
+    stubs/update-server/serve.sh "$root/bin" 18930 >/dev/null 2>&1 & server=$!
+    trap 'kill $server' EXIT
+    sed -i 's|key="UpdateServer" value="[^"]*"|key="UpdateServer" value="http://127.0.0.1:18930/"|' bin/AutoUpdate.exe.config
+    sleep 1
+fi
+cd bin
+if [ -n "${DISPLAY:-}" ]; then mono "$prog.exe"; else xvfb-run -a -s "-screen 0 1280x1024x24" mono "$prog.exe"; fi

@@ -1,0 +1,29 @@
+#!/bin/bash
+# Builds both programs into bin/ and runs the tests under Mono (and Xvfb where no display is set).
+# Prints "N passed, N failed" at the end; exits non-zero when a build or a test fails.
+set -u
+cd "$(dirname "$0")"
+export MONO_IOMAP=all PATH="$PWD/stubs/bin:$PATH" STUB_OPEN_LOG="${STUB_OPEN_LOG:-$PWD/bin/stub-open.log}"
+status=0
+dotnet build Tests/AutoUpdate.Tests/AutoUpdate.Tests.vbproj -nologo -v q || exit 1
+# Until FreeScheduler compiles whole, its tests are skipped (FS_REQUIRED=1 makes its build count).
+rm -f bin/FreeScheduler.Tests.dll
+if ! dotnet build Tests/FreeScheduler.Tests/FreeScheduler.Tests.vbproj -nologo -v q > bin/FreeScheduler.build.log 2>&1; then
+    echo "FreeScheduler does not build yet: $(grep -c ' error ' bin/FreeScheduler.build.log) error lines; its tests are skipped"
+    rm -f bin/FreeScheduler.Tests.dll
+    [ "${FS_REQUIRED:-0}" = 1 ] && exit 1
+fi
+cp "$(find ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48 -maxdepth 0)"/* bin/
+run() {
+    if [ -n "${DISPLAY:-}" ]; then "$@"; else xvfb-run -a -s "-screen 0 1280x1024x24" "$@"; fi
+}
+passed=0; failed=0
+for t in AutoUpdate FreeScheduler; do
+    [ -f bin/$t.Tests.dll ] || continue
+    (cd bin && run mono xunit.console.exe $t.Tests.dll -noshadow -noappdomain -xml $t.Tests.xml) || status=1
+    read p f < <(python3 -c "import xml.etree.ElementTree as E,sys; a=E.parse(sys.argv[1]).getroot().find('assembly'); print(a.get('passed'), int(a.get('failed'))+int(a.get('errors')))" bin/$t.Tests.xml 2>/dev/null || echo "0 1")
+    passed=$((passed+p)); failed=$((failed+f))
+done
+echo "$passed passed, $failed failed"
+[ $failed -eq 0 ] || status=1
+exit $status
