@@ -175,6 +175,10 @@ Partial Public Class FrmMain
             HelpMenu.Enabled = False
             ToolStrip.Enabled = False
 
+            '0.옛 키 이름의 설정파일(fsched_old.ini)만 있으면 새 설정파일로 옮긴다
+            IniFileName_old = System.IO.Path.Combine(System.IO.Path.GetDirectoryName(IniFileName), "fsched_old.ini")
+            If Not My.Computer.FileSystem.FileExists(IniFileName) AndAlso My.Computer.FileSystem.FileExists(IniFileName_old) Then IniFileDataChange()
+
             Mnu자료파일활성화()
 
             '1.자료파일 결정

@@ -33,7 +33,7 @@ Partial Public Class frmMemo
                         Else
                             lbl보호중.Visible = False
                         End If
-                        rtxtMemo.Rtf = DesPr.UnProtectSt(reader("f_본문"), "YOUR_MEMO_PASSWORD")
+                        rtxtMemo.Rtf = DesPr.UnProtectSt(reader("f_본문"), "YOUR_PROTECT_PASSWORD")
                     Else
                         chk암호화.Checked = False
                         lbl보호중.Visible = False
@@ -70,7 +70,7 @@ Partial Public Class frmMemo
                         Else
                             lbl보호중.Visible = False
                         End If
-                        rtxtMemo.Rtf = DesPr.UnProtectSt(reader("f_본문"), "YOUR_MEMO_PASSWORD")
+                        rtxtMemo.Rtf = DesPr.UnProtectSt(reader("f_본문"), "YOUR_PROTECT_PASSWORD")
                     Else
                         chk암호화.Checked = False
                         lbl보호중.Visible = False

@@ -2,7 +2,7 @@ Imports System.Threading
 Imports AutoUpdate
 
 ' The updater's jobs, run as AutoUpdate.exe runs them: Starter.Main against the update server of
-' stubs/ (python3 -m http.server on 127.0.0.1:18931). The runner runs in bin/ without an app
+' stubs/ (Debian's python3 -m http.server on 127.0.0.1:18931). The runner runs in bin/ without an app
 ' domain of its own, so the UpdateServer setting is written to the running exe's config.
 Public Class UpdaterTests
     Implements IDisposable
@@ -40,7 +40,7 @@ Public Class UpdaterTests
     End Sub
 
     Private Sub StartServer()
-        Dim psi As New ProcessStartInfo("python3", "-m http.server 18931 --bind 127.0.0.1 --directory """ & strServerDir & """")
+        Dim psi As New ProcessStartInfo("/usr/bin/python3", "-m http.server 18931 --bind 127.0.0.1 --directory """ & strServerDir & """")
         psi.UseShellExecute = False
         psi.RedirectStandardError = True
         psi.RedirectStandardOutput = True

@@ -78,8 +78,11 @@ Public Class AddressBookTests
     Private Sub 대화(Of T As Form)(show As Action, script As Action(Of T))
         Dim acted As Boolean = False
         Dim 시작 As DateTime = DateTime.Now
-        Dim tmr As New System.Windows.Forms.Timer With {.Interval = 100}
-        AddHandler tmr.Tick,
+        ' Two timers: the script's own tick waits while a dialog it opened is modal, the other
+        ' works that dialog meanwhile.
+        Dim tmrMsg As New System.Windows.Forms.Timer With {.Interval = 100}
+        Dim tmrForm As New System.Windows.Forms.Timer With {.Interval = 150}
+        AddHandler tmrMsg.Tick,
             Sub()
                 For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
                     If Not frm.Visible Then Continue For
@@ -100,24 +103,41 @@ Public Class AddressBookTests
                         보고서 = Nothing
                         할일(DirectCast(frm, frmReport))
                         frm.Close()
-                    ElseIf TypeOf frm Is T AndAlso Not acted Then
-                        acted = True
-                        script(DirectCast(frm, T))
-                        If Not frm.IsDisposed AndAlso frm.Visible Then frm.Close()
                     ElseIf DateTime.Now > 시작.AddSeconds(60) AndAlso frm.Modal Then
+                        ' A dialog nobody works: closing it keeps the run from hanging.
                         메시지.Add("timeout: " & frm.Text)
                         frm.DialogResult = DialogResult.Cancel
                     End If
                 Next
             End Sub
-        tmr.Start()
+        AddHandler tmrForm.Tick,
+            Sub()
+                If acted OrElse script Is Nothing Then Exit Sub
+                For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
+                    If TypeOf frm Is T AndAlso frm.Visible Then
+                        acted = True
+                        script(DirectCast(frm, T))
+                        If Not frm.IsDisposed AndAlso frm.Visible Then frm.Close()
+                        Exit For
+                    End If
+                Next
+            End Sub
+        tmrMsg.Start()
+        tmrForm.Start()
         Try
             show()
         Finally
-            tmr.Stop()
-            tmr.Dispose()
+            tmrMsg.Stop()
+            tmrForm.Stop()
+            tmrMsg.Dispose()
+            tmrForm.Dispose()
         End Try
-        Assert.True(acted, GetType(T).Name & " was not shown")
+        If script IsNot Nothing Then Assert.True(acted, GetType(T).Name & " was not shown")
+    End Sub
+
+    ' Runs show while its message boxes are recorded and answered.
+    Private Sub 메시지답(show As Action)
+        대화(Of Form)(show, Nothing)
     End Sub
 
     <Fact>
@@ -143,7 +163,7 @@ Public Class AddressBookTests
         Assert.Equal("두 번째 만남", 값("select f_메모 from T_Juso where f_id = " & id))
 
         ' Trash: after the Yes, the row stays but is stamped with the time of deletion.
-        대화(Of Form)(Sub() f.btnDelete.PerformClick(), Sub(x) Exit Sub)
+        메시지답(Sub() f.btnDelete.PerformClick())
         Assert.Contains(메시지, Function(m) m.Contains("휴지통"))
         Assert.Equal(14, 값("select f_삭제여부 from T_Juso where f_id = " & id).Length)
         Assert.DoesNotContain(f.GrdJuso.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(0).Value) = id)

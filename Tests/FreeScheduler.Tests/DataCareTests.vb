@@ -104,7 +104,7 @@ Public Class DataCareTests
             Sub(f)
                 f.rbtn일별시작.Checked = True
                 f.chk트레이비번.Checked = True
-                f.Lbl글자색.BackColor = Color.FromArgb(255, 10, 20, 30)
+                f.Lbl글자색.BackColor = Drawing.Color.FromArgb(255, 10, 20, 30)
                 f.txt자동백업폴더.Text = strWork
                 f.BtnOk.PerformClick()
             End Sub)
@@ -116,7 +116,7 @@ Public Class DataCareTests
             Sub(f)
                 Assert.True(f.rbtn일별시작.Checked)
                 Assert.True(f.chk트레이비번.Checked)
-                Assert.Equal(Color.FromArgb(255, 10, 20, 30).ToArgb(), f.Lbl글자색.BackColor.ToArgb())
+                Assert.Equal(Drawing.Color.FromArgb(255, 10, 20, 30).ToArgb(), f.Lbl글자색.BackColor.ToArgb())
                 Assert.Equal(strWork, f.txt자동백업폴더.Text)
                 f.BtnCancel.PerformClick()
             End Sub)
@@ -233,8 +233,11 @@ Public Class DataCareTests
 
     ' The tables and columns of a v2.82 schedule.mdb and schedmem.mdb that the transfer reads.
     Private Sub 이전자료만들기(schedule As String, schedmem As String)
+        ' An empty file is an empty data file to the stand-in.
+        File.WriteAllBytes(schedule, New Byte() {})
+        File.WriteAllBytes(schedmem, New Byte() {})
         Dim 옛1 As New Clscdb("Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & schedule & "' ;Mode=Share Deny None")
-        For Each sql In {
+        For Each 문장 As String In {
             "create table T_Option (db수정일자 text, db비밀번호 text, db대기상태 text)",
             "insert into T_Option values ('20070325', '', '1')",
             "create table T_Alarm (db순서 text, db사용 text, db설명 text, db일요일 text, db월요일 text, db화요일 text, db수요일 text, db목요일 text, db금요일 text, db토요일 text, db시분초 text, db시분초2 text, db시분초3 text, db시분초4 text, db시분초5 text)",
@@ -252,18 +255,18 @@ Public Class DataCareTests
             "insert into T_TodoTask values ('옛추진', '0', '', '', '', '0')",
             "create table T_Holiday (db년월일 text, db기념일제목 text, db음력 text, db반복 text, db주순서 text, db요일 text, db종류 text, db예고일 text, db주년표시 text, db특기연결1 text, db특기연결2 text)",
             "insert into T_Holiday values ('20070303', '옛특기', '0', '1', '', '9', 'T5', '0', '0', '', '')"}
-            옛1.ExecuteNonQuery(sql)
+            옛1.ExecuteNonQuery(문장)
         Next
         옛1.Close()
         Dim 옛2 As New Clscdb("Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & schedmem & "' ;Mode=Share Deny None")
-        For Each sql In {
+        For Each 문장 As String In {
             "create table T_Group (db그룹코드 text, db그룹이름 text)",
             "insert into T_Group values ('G1', '옛그룹')",
             "create table T_Juso (db입력일자 text, db그룹코드 text, db성명 text, db호칭 text, db직책 text, db회사 text, db회사전화 text, db자택전화 text, db휴대폰 text, db팩스 text, db홈페이지 text, db이메일 text, db생일 text, db생일음력 text, db기념일 text, db기념일음력 text, db회사우편 text, db회사주소 text, db회사주소2 text, db자택우편 text, db자택주소 text, db자택주소2 text, db우편라벨위치 text, db사용자정의1 text, db사용자정의2 text, db메모 text, db특기연결1 text, db특기연결2 text)",
             "insert into T_Juso values ('20070101', 'G1', '옛사람', '님', '과장', '옛회사', '02-000-0000', '', '010-0000-0000', '', '', '', '', '0', '', '0', '', '', '', '', '', '', '0', '', '', '옛메모', '', '')",
             "create table T_Memochul (dbMemochulCode text, dbMemochulTitle text, dbmemochulbonmun text, db상위그룹 text)",
             "create table T_Memo (dbMemochulcode text, dbTitle text, dbbonmun text, dbrtf text)"}
-            옛2.ExecuteNonQuery(sql)
+            옛2.ExecuteNonQuery(문장)
         Next
         옛2.Close()
     End Sub

@@ -194,7 +194,7 @@ Namespace Global.System.Data.OleDb
         [Date] = 7
         BSTR = 8
         [Boolean] = 11
-        Variant = 12
+        [Variant] = 12
         [Decimal] = 14
         TinyInt = 16
         UnsignedTinyInt = 17

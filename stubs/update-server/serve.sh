@@ -13,4 +13,4 @@ cat > "$dir/UpdateList.xml" <<XML
   <File><Name>FreeScheduler.ex_</Name><Path></Path><Type>exe</Type><Length>$(stat -c %s "$dir/FreeScheduler.ex_")</Length><LastWriteTime>$(date -d '+1 minute' +%Y%m%d%H%M%S)</LastWriteTime></File>
 </UpdateList>
 XML
-exec python3 -m http.server "$port" --bind 127.0.0.1 --directory "$dir"
+exec /usr/bin/python3 -m http.server "$port" --bind 127.0.0.1 --directory "$dir"
