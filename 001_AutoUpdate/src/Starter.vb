@@ -59,7 +59,10 @@ Module Starter
 			End If
 
 			Dim wc = New WebClient()
-			wc.DownloadFile(strServerFilePath & strVersionFileName, Path() & strVersionFileName)
+			'받지 못하면 WebClient 가 받던 파일을 지우므로, 받은 뒤에 바꿔서 전에 받은 목록을 남긴다.
+			wc.DownloadFile(strServerFilePath & strVersionFileName, Path() & strVersionFileName & ".tmp")
+			System.IO.File.Copy(Path() & strVersionFileName & ".tmp", Path() & strVersionFileName, True)
+			System.IO.File.Delete(Path() & strVersionFileName & ".tmp")
 
 		Catch ex As Exception
 			MsgBox(ex.Message, MsgBoxStyle.Exclamation, "서버 연결 및 UpdateList.xml 다운로드 블럭 오류 메시지")

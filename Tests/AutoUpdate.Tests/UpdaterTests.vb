@@ -156,13 +156,9 @@ Public Class UpdaterTests
 
     <Fact>
     Public Sub NoServerShowsTheErrorAndStartsTheProgramNamedBefore()
-        ' A first run against the server leaves UpdateList.xml; the second finds no server.
+        ' An earlier run left its UpdateList.xml; now no server answers.
         ServeList()
-        StartServer()
-        RunStarter(Sub(frm) frm.ProCommandCtlBox("PictureBoxCls"))
-        StopServer()
-        File.Delete(strRunLog)
-        messages.Clear()
+        File.Copy(IO.Path.Combine(strServerDir, "UpdateList.xml"), IO.Path.Combine(strBin, "UpdateList.xml"))
 
         RunStarter(Sub(frm) frm.ProCommandCtlBox("PictureBoxCls"))
 
