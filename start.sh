@@ -6,6 +6,8 @@
 set -u
 cd "$(dirname "$0")"
 root="$PWD"; prog="${1:-FreeScheduler}"
+# Windows always has the Run key that the options screen reads; Mono's registry starts empty.
+mkdir -p ~/.mono/registry/CurrentUser/software/microsoft/windows/currentversion/run
 export MONO_IOMAP=all PATH="$root/stubs/bin:$PATH"
 if [ "$prog" = AutoUpdate ]; then
     stubs/update-server/serve.sh "$root/bin" 18930 >/dev/null 2>&1 & server=$!

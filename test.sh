@@ -3,6 +3,8 @@
 # Prints "N passed, N failed" at the end; exits non-zero when a build or a test fails.
 set -u
 cd "$(dirname "$0")"
+# Windows always has the Run key that the options screen reads; Mono's registry starts empty.
+mkdir -p ~/.mono/registry/CurrentUser/software/microsoft/windows/currentversion/run
 export MONO_IOMAP=all PATH="$PWD/stubs/bin:$PATH" STUB_OPEN_LOG="${STUB_OPEN_LOG:-$PWD/bin/stub-open.log}"
 status=0
 dotnet build Tests/AutoUpdate.Tests/AutoUpdate.Tests.vbproj -nologo -v q || exit 1
@@ -20,7 +22,8 @@ run() {
 passed=0; failed=0
 for t in AutoUpdate FreeScheduler; do
     [ -f bin/$t.Tests.dll ] || continue
-    (cd bin && run mono xunit.console.exe $t.Tests.dll -noshadow -noappdomain -xml $t.Tests.xml)
+    rm -f bin/$t.Tests.xml
+    (cd bin && run timeout 1800 mono xunit.console.exe $t.Tests.dll -noshadow -noappdomain -verbose -xml $t.Tests.xml)
     read p f < <(python3 -c "import xml.etree.ElementTree as E,sys; a=E.parse(sys.argv[1]).getroot().find('assembly'); print(a.get('passed'), int(a.get('failed'))+int(a.get('errors')))" bin/$t.Tests.xml 2>/dev/null || echo "0 1")
     passed=$((passed+p)); failed=$((failed+f))
     # While FreeScheduler's parts are joined, its failures count only with FS_REQUIRED=1.

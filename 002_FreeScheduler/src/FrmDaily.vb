@@ -307,8 +307,6 @@ Partial Friend Class FrmDaily
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
-        Finally
-            f.Dispose()
 
         End Try
 

@@ -40,15 +40,13 @@ Partial Public Class FrmMain
                 If Mid(Trim(oReader.Item("f_필터유무")), 1, 1) = "1" Then       '필터유무 저장이 0 : 해제 1: 적용 20100204
                     FilterMenu.Text = "필터ON(&C)"
                     FilterMenu.BackColor = Color.Pink
-                    Using newFont As New Font(FilterMenu.Font.FontFamily, 12, Drawing.FontStyle.Bold)
-                        FilterMenu.Font = newFont
-                    End Using
+                    Dim newFont As New Font(FilterMenu.Font.FontFamily, 12, Drawing.FontStyle.Bold)
+                    FilterMenu.Font = newFont
                 Else
                     FilterMenu.Text = "필터(&C)"
                     FilterMenu.BackColor = Color.Transparent
-                    Using newFont As New Font(FilterMenu.Font.FontFamily, 9, Drawing.FontStyle.Regular)
-                        FilterMenu.Font = newFont
-                    End Using
+                    Dim newFont As New Font(FilterMenu.Font.FontFamily, 9, Drawing.FontStyle.Regular)
+                    FilterMenu.Font = newFont
                 End If
 
                 Dim strLastDateCheck As String

@@ -79,13 +79,11 @@ Partial Public Class FrmMain
             End If
 
             If ReadIni(IniFileName, "fsched", "blnMaximLetterBold", "") = "True" Then
-                Using objFont As New Font(Lbl경구.Font.FontFamily, 9.5, FontStyle.Bold)
-                    Me.Lbl경구.Font = objFont
-                End Using
+                Dim objFont As New Font(Lbl경구.Font.FontFamily, 9.5, FontStyle.Bold)
+                Me.Lbl경구.Font = objFont
             Else
-                Using objFont As New Font(Lbl경구.Font.FontFamily, 9.5, FontStyle.Regular)
-                    Me.Lbl경구.Font = objFont
-                End Using
+                Dim objFont As New Font(Lbl경구.Font.FontFamily, 9.5, FontStyle.Regular)
+                Me.Lbl경구.Font = objFont
             End If
 
             IntLineNumber = intOrder

@@ -110,6 +110,7 @@ Partial Public Class FrmRecycle
         Try
             For Each L As Label In 라벨
                 L.Text = ""
+                L.Visible = False
             Next
             txt22.Text = ""
             lbl종류.Text = ""
@@ -149,6 +150,8 @@ Partial Public Class FrmRecycle
             For i = 0 To 7
                 If 제목(i) <> "" Then
                     라벨(줄).Text = 제목(i) & " : " & Convert.ToString(GrdRecycle(i + 2, 행).Value)
+                    라벨(줄).AutoSize = True
+                    라벨(줄).Visible = True
                     줄 += 1
                 End If
             Next

@@ -311,8 +311,6 @@ Partial Class FrmWeekly
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
-        Finally
-            Font_Data.Dispose()
         End Try
 
     End Sub

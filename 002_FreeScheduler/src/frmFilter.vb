@@ -348,15 +348,11 @@ Public Class frmFilter
         If strFilterPlag = "1" Then
             FrmMain.FilterMenu.Text = "필터ON(&C)"
             FrmMain.FilterMenu.BackColor = Color.Pink
-            Using fn As Font = New Font(FrmMain.FilterMenu.Font.FontFamily, 12, FontStyle.Bold)
-                FrmMain.FilterMenu.Font = fn
-            End Using
+            FrmMain.FilterMenu.Font = New Font(FrmMain.FilterMenu.Font.FontFamily, 12, FontStyle.Bold)
         Else
             FrmMain.FilterMenu.Text = "필터(&C)"
             FrmMain.FilterMenu.BackColor = Color.Transparent
-            Using fn As Font = New Font(FrmMain.FilterMenu.Font.FontFamily, 9, FontStyle.Regular)
-                FrmMain.FilterMenu.Font = fn
-            End Using
+            FrmMain.FilterMenu.Font = New Font(FrmMain.FilterMenu.Font.FontFamily, 9, FontStyle.Regular)
         End If
 
         Save_DateHourUpdate()

@@ -288,7 +288,7 @@ Partial Public Class frmFind
     ''' </summary>
     Private Shared Function RtfText(value As Object) As String
         Dim sb As New System.Text.StringBuilder
-        For Each ch As Char In Replace(Replace(Convert.ToString(value), vbCrLf, vbLf), vbCr, vbLf)
+        For Each ch As Char In Convert.ToString(value).Replace(vbCrLf, vbLf).Replace(vbCr, vbLf)
             Select Case ch
                 Case "\"c, "{"c, "}"c
                     sb.Append("\" & ch)

@@ -161,11 +161,12 @@ Out:    sSelectorder = " order by " & sSelectorder
             DR.Close()
 
             B버튼 = New DataGridViewLinkColumn
+            ' Inserted before its colours are set: Mono's link column repaints its grid on each set.
+            GrdJuso.Columns.Insert(10, B버튼)
             B버튼.ActiveLinkColor = System.Drawing.Color.White
             B버튼.LinkBehavior = Windows.Forms.LinkBehavior.SystemDefault
             B버튼.LinkColor = System.Drawing.Color.Blue
             B버튼.TrackVisitedState = True
-            GrdJuso.Columns.Insert(10, B버튼)
 
             With GrdJuso
                 .Name = "GrdJuso"

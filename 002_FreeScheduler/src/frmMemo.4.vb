@@ -272,7 +272,11 @@ Partial Public Class frmMemo
                     str폴더이름 = reader2("f_메모철제목")
                 End If
                 reader2.Close()
-                GrdTitle.Rows.Add(reader("f_id"), str폴더이름, reader("f_제목"))
+                ' The row gets its cells before it is added: Mono raises SelectionChanged for the
+                ' first row inside Rows.Add(values), before the values are set.
+                Dim rowTitle As New DataGridViewRow
+                rowTitle.CreateCells(GrdTitle, reader("f_id"), str폴더이름, reader("f_제목"))
+                GrdTitle.Rows.Add(rowTitle)
             End While
             reader.Close()
 
@@ -343,6 +347,8 @@ Partial Public Class frmMemo
             reader.Close()
 
         End If
+        ' Mono leaves no node selected once the selected one is removed: the first book takes it.
+        If TreeView1.SelectedNode Is Nothing Then BonmunChange = False : TreeView1.SelectedNode = TreeView1.Nodes(0)
         PreNodeKey = TreeView1.SelectedNode.Name
 
         BonmunChange = False
@@ -489,6 +495,8 @@ Partial Public Class frmMemo
     Private Sub GrdTitle_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles GrdTitle.SelectionChanged
 
         If iMJuso칼럼순서조정 = True Then Exit Sub
+        ' No row selected: Mono clears the selection when the grid is disposed.
+        If GrdTitle.Rows.GetFirstRow(DataGridViewElementStates.Selected) < 0 Then Exit Sub
 
         If BonmunChange = True And lbl보호중.Visible = False And TreeView1.Visible = False And GrdTitle.RowCount > 0 Then
             If MsgBox("메모 : [" & Trim(Me.GrdTitle.Item(2, Me.GrdTitle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) & "]의 내용이 변경되었습니다." & vbCrLf & vbCrLf & "변경된 내용을 저장하시겠습니까?", vbQuestion + vbYesNo, "저장") = MsgBoxResult.Yes Then

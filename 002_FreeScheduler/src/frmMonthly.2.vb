@@ -402,8 +402,6 @@ Partial Public Class FrmMonthly
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
-        Finally
-            fonttoDraw.Dispose()
         End Try
 
     End Sub

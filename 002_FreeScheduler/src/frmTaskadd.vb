@@ -234,7 +234,7 @@ Public Class frmTaskadd
                 rdr = SqlCommand("Select f_알람몇분전, f_알람소리 from T_Halalarm where f_일정코드 = ? and f_알람몇분전 <> '000n'", CInt(Val(SujungiD))).ExecuteReader()
                 If rdr.Read Then
                     chk알람.Checked = True
-                    num알람분.Value = Math.Min(num알람분.Maximum, Math.Max(num알람분.Minimum, Val(rdr("f_알람몇분전"))))
+                    num알람분.Value = Math.Min(num알람분.Maximum, Math.Max(num알람분.Minimum, Val(Mid(rdr("f_알람몇분전"), 1, 2)) * 60 + Val(Mid(rdr("f_알람몇분전"), 3, 2))))
                     tt1.SetToolTip(btn알람소리, IIf(Trim(rdr("f_알람소리") & "") = "", "기본소리", Trim(rdr("f_알람소리") & "")))
                 End If
                 rdr.Close()
@@ -278,13 +278,48 @@ Public Class frmTaskadd
                     Dtp일자.Enabled = False
                 End If
             Else
-                ' A new task starts from the default text of T_Option.
-                rdr = db.ExecuteReader("Select f_일정기본내용 from T_Option")
+                ' A new task starts from the task defaults of the options (f_일추…): all day, bold,
+                ' colour, notice days (0 for none), alarm lead time (HHmm, "000n" for none),
+                ' category code, and the default text.
+                rdr = db.ExecuteReader("Select f_일정기본내용, f_일추하루종일, f_일추글자굵게, f_일추글자색, f_일추이전예고일, f_일추이후예고일, f_일추알람, f_일추카테고리 from T_Option")
                 If rdr.Read Then
                     If Not IsDBNull(rdr("f_일정기본내용")) Then txt일정내용.Text = rdr("f_일정기본내용")
+                    chk하루종일.Checked = (Trim(rdr("f_일추하루종일") & "") = "1")
+                    chk글자굵게.Checked = (Trim(rdr("f_일추글자굵게") & "") = "1")
+                    Try
+                        Lbl글자색.BackColor = Color.FromArgb(CInt(rdr("f_일추글자색")))
+                    Catch ex As Exception
+                        Exit Try
+                    End Try
+                    If Val(rdr("f_일추이전예고일") & "") > 0 Then
+                        chk이전예고.Checked = True
+                        num이전예고.Value = Math.Min(num이전예고.Maximum, Val(rdr("f_일추이전예고일") & ""))
+                    End If
+                    If Val(rdr("f_일추이후예고일") & "") > 0 Then
+                        chk이후예고.Checked = True
+                        num이후예고.Value = Math.Min(num이후예고.Maximum, Val(rdr("f_일추이후예고일") & ""))
+                    End If
+                    strValue = Trim(rdr("f_일추알람") & "")
+                    If strValue <> "000n" And strValue <> "" Then
+                        chk알람.Checked = True
+                        num알람분.Value = Math.Min(num알람분.Maximum, Val(Mid(strValue, 1, 2)) * 60 + Val(Mid(strValue, 3, 2)))
+                    End If
+                    strCategori = Trim(rdr("f_일추카테고리") & "")
                 End If
                 rdr.Close()
-                If cmb카테고리.Items.Count > 0 Then cmb카테고리.SelectedIndex = 0
+
+                i = 0
+                rdr = SqlCommand("Select f_이름 from T_Categori where f_소속 = '일정' and f_코드 = ?", strCategori).ExecuteReader()
+                If rdr.Read Then
+                    For iCategoriCount = 1 To cmb카테고리.Items.Count - 1
+                        If Trim(cmb카테고리.Items(iCategoriCount)) = rdr("f_이름") Then
+                            i = iCategoriCount
+                            Exit For
+                        End If
+                    Next
+                End If
+                rdr.Close()
+                If cmb카테고리.Items.Count > 0 Then cmb카테고리.SelectedIndex = i
             End If
 
             txt일정내용.SelectionStart = 0
@@ -402,7 +437,8 @@ Public Class frmTaskadd
             Stg_링크유무 = "1"
         End If
         Stg_알람유무 = IIf(chk알람.Checked, "1", "0")
-        Stg_알람몇분전 = Format(num알람분.Value, "0000")
+        ' The lead time is kept as hours and minutes, HHmm: 90 minutes is "0130", a day "2400".
+        Stg_알람몇분전 = Format(num알람분.Value \ 60, "00") & Format(num알람분.Value Mod 60, "00")
         Stg_알람소리 = Trim(tt1.GetToolTip(btn알람소리))
         If Stg_알람소리 = "" Then Stg_알람소리 = "기본소리"
 

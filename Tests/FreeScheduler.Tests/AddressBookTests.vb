@@ -27,9 +27,9 @@ Public Class AddressBookTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If frm.Visible Then frm.Close()
-        Next
+        ' Disposed, not closed: its closing looks at the main window's active child, and the main
+        ' window is not open here.
+        FreeScheduler.My.MyProject.Forms.frmJusoMain.Dispose()
         FreeScheduler.My.MyProject.Forms.frmJusoMain = Nothing
         If Db_Open_Plag Then DbClose()
         Try
@@ -39,7 +39,7 @@ Public Class AddressBookTests
     End Sub
 
     Private Sub 그룹추가(코드 As String, 이름 As String)
-        db.ExecuteNonQuery("insert into T_Categori (f_코드,f_소속,f_이름) values ('" & 코드 & "','주소록','" & 이름 & "')")
+        db.ExecuteNonQuery("insert into T_Categori (f_코드,f_소속,f_이름,f_필터,f_카테고리색,f_카테고리글자색,f_카테고리순서) values ('" & 코드 & "','주소록','" & 이름 & "','1','-1','-16777216',9)")
     End Sub
 
     Private Function 값(sql As String) As String

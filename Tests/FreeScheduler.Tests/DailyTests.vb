@@ -46,36 +46,48 @@ Public Class DailyTests
         End Try
     End Sub
 
-    ' Runs show (which opens a modal dialog of the program, or a message box) while a timer works
+    ' Runs show (which opens a modal dialog of the program, or a message box) while timers work
     ' it: script gets the dialog of type T once it is shown, and every message box is recorded and
-    ' answered.
+    ' answered (by a timer of its own, so boxes the script opens are answered too).
     Private Sub 대화(Of T As Form)(show As Action, Optional script As Action(Of T) = Nothing)
         Dim acted As Boolean = False
         Dim 시작 As DateTime = DateTime.Now
-        Dim tmr As New System.Windows.Forms.Timer With {.Interval = 100}
-        AddHandler tmr.Tick,
+        Dim tmrMsg As New System.Windows.Forms.Timer With {.Interval = 100}
+        Dim tmrForm As New System.Windows.Forms.Timer With {.Interval = 150}
+        AddHandler tmrMsg.Tick,
             Sub()
                 For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
                     If frm.GetType().Name = "MessageBoxForm" AndAlso frm.Visible Then
                         Dim fld = frm.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                         메시지.Add(CStr(fld.GetValue(frm)))
                         frm.DialogResult = If(답.Count > 0, 답.Dequeue(), DialogResult.Yes)
-                    ElseIf Not acted AndAlso script IsNot Nothing AndAlso TypeOf frm Is T AndAlso frm.Visible Then
-                        acted = True
-                        script(DirectCast(frm, T))
-                        If Not frm.IsDisposed AndAlso frm.Visible AndAlso frm.Modal Then frm.Close()
                     ElseIf DateTime.Now > 시작.AddSeconds(60) AndAlso frm.Modal Then
                         메시지.Add("timeout: " & frm.Text)
                         frm.DialogResult = DialogResult.Cancel
                     End If
                 Next
             End Sub
-        tmr.Start()
+        AddHandler tmrForm.Tick,
+            Sub()
+                If acted OrElse script Is Nothing Then Exit Sub
+                For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
+                    If TypeOf frm Is T AndAlso frm.Visible Then
+                        acted = True
+                        script(DirectCast(frm, T))
+                        If Not frm.IsDisposed AndAlso frm.Visible AndAlso frm.Modal Then frm.Close()
+                        Exit For
+                    End If
+                Next
+            End Sub
+        tmrMsg.Start()
+        tmrForm.Start()
         Try
             show()
         Finally
-            tmr.Stop()
-            tmr.Dispose()
+            tmrMsg.Stop()
+            tmrForm.Stop()
+            tmrMsg.Dispose()
+            tmrForm.Dispose()
         End Try
         If script IsNot Nothing Then Assert.True(acted, GetType(T).Name & " was not shown")
     End Sub
@@ -240,6 +252,25 @@ Public Class DailyTests
         daily.MCalen.SetDate(New Date(2024, 6, 8))
         Application.DoEvents()
         Assert.Equal("", daily.txt일별메모.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Print_TheDaysTasksGoToTheTaskReport()
+        Dim daily As FrmDaily = 일별화면(New Date(2024, 5, 2))
+        대화(Of frmTaskadd)(Sub() daily.Mnu일정추가.PerformClick(),
+            Sub(f)
+                f.txt일정내용.Text = "인쇄할 일정"
+                f.btn저장.PerformClick()
+            End Sub)
+        Dim 행들 As New List(Of String)
+        대화(Of frmReport)(Sub() daily.Mnu오늘일정인쇄.PerformClick(),
+            Sub(f)
+                Dim 표 As DataTable = CType(f.ReportViewer1.LocalReport.DataSources("DataSet1").Value, DataTable)
+                행들.AddRange(표.Rows.Cast(Of DataRow)().Select(Function(r) r("f_년월일") & " " & r("f_일정내용")))
+                Assert.EndsWith("RptTask.rdlc", f.ReportViewer1.LocalReport.ReportPath)
+                Assert.Equal("(2024년 5월 2일)", f.txtTitle2.Text)
+            End Sub)
+        Assert.Equal({"20240502 인쇄할 일정"}, 행들)
     End Sub
 
     <Fact>

@@ -16,6 +16,8 @@ Public Class DataCareTests
 
     Public Sub New()
         Directory.CreateDirectory(strWork)
+        ' The options screen reads the start-with-Windows value under this key, which Windows has.
+        Microsoft.Win32.Registry.CurrentUser.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run").Close()
         If Db_Open_Plag Then DbClose()
         File.Copy(Path.Combine(strBin, "fsched.mdb"), Path.Combine(strWork, "fsched.mdb"))
         IniFileName = Path.Combine(strWork, "fsched.ini")
@@ -38,6 +40,8 @@ Public Class DataCareTests
     ' dialog of type T once it is shown, and every message box is recorded and answered.
     Private Sub 대화(Of T As Form)(show As Action, script As Action(Of T))
         Dim acted As Boolean = False
+        Dim 실패 As Exception = Nothing
+        Dim 대상 As Form = Nothing
         Dim 시작 As DateTime = DateTime.Now
         Dim tmrMsg As New System.Windows.Forms.Timer With {.Interval = 100}
         Dim tmrForm As New System.Windows.Forms.Timer With {.Interval = 150}
@@ -58,10 +62,17 @@ Public Class DataCareTests
         AddHandler tmrForm.Tick,
             Sub()
                 If acted Then Exit Sub
+                ' A message box still open means the dialog is still loading or busy.
+                If Application.OpenForms.Cast(Of Form).Any(Function(m) m.GetType().Name = "MessageBoxForm") Then Exit Sub
                 For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
                     If TypeOf frm Is T AndAlso frm.Visible Then
                         acted = True
-                        script(DirectCast(frm, T))
+                        대상 = frm
+                        Try
+                            script(DirectCast(frm, T))
+                        Catch ex As Exception
+                            실패 = ex
+                        End Try
                         If Not frm.IsDisposed AndAlso frm.Visible Then frm.Close()
                         Exit For
                     End If
@@ -71,13 +82,19 @@ Public Class DataCareTests
         tmrForm.Start()
         Try
             show()
+        Catch ex As Exception
+            Throw New Exception(ex.Message & " | " & String.Join(" | ", 메시지), ex)
         Finally
             tmrMsg.Stop()
             tmrForm.Stop()
             tmrMsg.Dispose()
             tmrForm.Dispose()
+            ' A dialog is not disposed by closing it; left to the finalizer it would be disposed
+            ' off this thread.
+            If 대상 IsNot Nothing AndAlso Not 대상.IsDisposed Then 대상.Dispose()
         End Try
-        Assert.True(acted, GetType(T).Name & " was not shown")
+        If 실패 IsNot Nothing Then Throw New Exception(GetType(T).Name & ": " & 실패.Message & " | " & String.Join(" | ", 메시지), 실패)
+        Assert.True(acted, GetType(T).Name & " was not shown | " & String.Join(" | ", 메시지))
     End Sub
 
     Private Function 값(sql As String) As String
@@ -238,34 +255,34 @@ Public Class DataCareTests
         File.WriteAllBytes(schedmem, New Byte() {})
         Dim 옛1 As New Clscdb("Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & schedule & "' ;Mode=Share Deny None")
         For Each 문장 As String In {
-            "create table T_Option (db수정일자 text, db비밀번호 text, db대기상태 text)",
-            "insert into T_Option values ('20070325', '', '1')",
-            "create table T_Alarm (db순서 text, db사용 text, db설명 text, db일요일 text, db월요일 text, db화요일 text, db수요일 text, db목요일 text, db금요일 text, db토요일 text, db시분초 text, db시분초2 text, db시분초3 text, db시분초4 text, db시분초5 text)",
-            "insert into T_Alarm values ('0', '1', '옛알람', '0', '1', '1', '1', '1', '1', '0', '090000', '00000n', '00000n', '00000n', '00000n')",
-            "create table T_Categori (dbCode text, db소속 text, db이름 text)",
-            "insert into T_Categori values ('T5', '특기', '옛기념일')",
-            "create table T_Daymemo (db년월일 text, db일메모 text)",
-            "insert into T_Daymemo values ('20070301', '옛일메모')",
-            "create table T_Monmemo (db년월 text, db메모 text)",
-            "create table T_Task (db일정코드 text, db년월일 text, db시분초 text, db일정내용 text, db연결문자 text, db완료 text, db알람 text, db링크유무 text, db항목강조 text, db이전예고일 text, db이후예고일 text)",
-            "insert into T_Task values ('1', '20070302', '100000', '옛일정', '', '0', '0', '0', '0', '0', '0')",
-            "create table T_Link (db일정코드 text, db링크1 text, db링크2 text, db링크3 text)",
-            "create table T_HalAlarm (db일정코드 text, db알람시간1 text, db알람몇분전1 text)",
-            "create table T_TodoTask (db내용 text, db완료 text, db링크 text, db링크2 text, db링크3 text, db항목강조 text)",
-            "insert into T_TodoTask values ('옛추진', '0', '', '', '', '0')",
-            "create table T_Holiday (db년월일 text, db기념일제목 text, db음력 text, db반복 text, db주순서 text, db요일 text, db종류 text, db예고일 text, db주년표시 text, db특기연결1 text, db특기연결2 text)",
-            "insert into T_Holiday values ('20070303', '옛특기', '0', '1', '', '9', 'T5', '0', '0', '', '')"}
+            "create table T_Option (id integer primary key autoincrement, db수정일자 text, db비밀번호 text, db대기상태 text)",
+            "insert into T_Option select null, '20070325', '', '1'",
+            "create table T_Alarm (id integer primary key autoincrement, db순서 text, db사용 text, db설명 text, db일요일 text, db월요일 text, db화요일 text, db수요일 text, db목요일 text, db금요일 text, db토요일 text, db시분초 text, db시분초2 text, db시분초3 text, db시분초4 text, db시분초5 text)",
+            "insert into T_Alarm select null, '0', '1', '옛알람', '0', '1', '1', '1', '1', '1', '0', '090000', '00000n', '00000n', '00000n', '00000n'",
+            "create table T_Categori (id integer primary key autoincrement, dbCode text, db소속 text, db이름 text)",
+            "insert into T_Categori select null, 'T5', '특기', '옛기념일'",
+            "create table T_Daymemo (id integer primary key autoincrement, db년월일 text, db일메모 text)",
+            "insert into T_Daymemo select null, '20070301', '옛일메모'",
+            "create table T_Monmemo (id integer primary key autoincrement, db년월 text, db메모 text)",
+            "create table T_Task (id integer primary key autoincrement, db일정코드 text, db년월일 text, db시분초 text, db일정내용 text, db연결문자 text, db완료 text, db알람 text, db링크유무 text, db항목강조 text, db이전예고일 text, db이후예고일 text)",
+            "insert into T_Task select null, '1', '20070302', '100000', '옛일정', '', '0', '0', '0', '0', '0', '0'",
+            "create table T_Link (id integer primary key autoincrement, db일정코드 text, db링크1 text, db링크2 text, db링크3 text)",
+            "create table T_HalAlarm (id integer primary key autoincrement, db일정코드 text, db알람시간1 text, db알람몇분전1 text)",
+            "create table T_TodoTask (id integer primary key autoincrement, db내용 text, db완료 text, db링크 text, db링크2 text, db링크3 text, db항목강조 text)",
+            "insert into T_TodoTask select null, '옛추진', '0', '', '', '', '0'",
+            "create table T_Holiday (id integer primary key autoincrement, db년월일 text, db기념일제목 text, db음력 text, db반복 text, db주순서 text, db요일 text, db종류 text, db예고일 text, db주년표시 text, db특기연결1 text, db특기연결2 text)",
+            "insert into T_Holiday select null, '20070303', '옛특기', '0', '1', '', '9', 'T5', '0', '0', '', ''"}
             옛1.ExecuteNonQuery(문장)
         Next
         옛1.Close()
         Dim 옛2 As New Clscdb("Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & schedmem & "' ;Mode=Share Deny None")
         For Each 문장 As String In {
-            "create table T_Group (db그룹코드 text, db그룹이름 text)",
-            "insert into T_Group values ('G1', '옛그룹')",
-            "create table T_Juso (db입력일자 text, db그룹코드 text, db성명 text, db호칭 text, db직책 text, db회사 text, db회사전화 text, db자택전화 text, db휴대폰 text, db팩스 text, db홈페이지 text, db이메일 text, db생일 text, db생일음력 text, db기념일 text, db기념일음력 text, db회사우편 text, db회사주소 text, db회사주소2 text, db자택우편 text, db자택주소 text, db자택주소2 text, db우편라벨위치 text, db사용자정의1 text, db사용자정의2 text, db메모 text, db특기연결1 text, db특기연결2 text)",
-            "insert into T_Juso values ('20070101', 'G1', '옛사람', '님', '과장', '옛회사', '02-000-0000', '', '010-0000-0000', '', '', '', '', '0', '', '0', '', '', '', '', '', '', '0', '', '', '옛메모', '', '')",
-            "create table T_Memochul (dbMemochulCode text, dbMemochulTitle text, dbmemochulbonmun text, db상위그룹 text)",
-            "create table T_Memo (dbMemochulcode text, dbTitle text, dbbonmun text, dbrtf text)"}
+            "create table T_Group (id integer primary key autoincrement, db그룹코드 text, db그룹이름 text)",
+            "insert into T_Group select null, 'G1', '옛그룹'",
+            "create table T_Juso (id integer primary key autoincrement, db입력일자 text, db그룹코드 text, db성명 text, db호칭 text, db직책 text, db회사 text, db회사전화 text, db자택전화 text, db휴대폰 text, db팩스 text, db홈페이지 text, db이메일 text, db생일 text, db생일음력 text, db기념일 text, db기념일음력 text, db회사우편 text, db회사주소 text, db회사주소2 text, db자택우편 text, db자택주소 text, db자택주소2 text, db우편라벨위치 text, db사용자정의1 text, db사용자정의2 text, db메모 text, db특기연결1 text, db특기연결2 text)",
+            "insert into T_Juso select null, '20070101', 'G1', '옛사람', '님', '과장', '옛회사', '02-000-0000', '', '010-0000-0000', '', '', '', '', '0', '', '0', '', '', '', '', '', '', '0', '', '', '옛메모', '', ''",
+            "create table T_Memochul (id integer primary key autoincrement, dbMemochulCode text, dbMemochulTitle text, dbmemochulbonmun text, db상위그룹 text)",
+            "create table T_Memo (id integer primary key autoincrement, dbMemochulcode text, dbTitle text, dbbonmun text, dbrtf text)"}
             옛2.ExecuteNonQuery(문장)
         Next
         옛2.Close()
@@ -276,6 +293,8 @@ Public Class DataCareTests
         Dim schedule As String = Path.Combine(strWork, "schedule.mdb")
         Dim schedmem As String = Path.Combine(strWork, "schedmem.mdb")
         이전자료만들기(schedule, schedmem)
+        ' The transfer fills daily-alarm slots the file already has, as one whose alarms were saved.
+        실행("insert into T_Mailalarm (f_순서, f_사용, f_내용) values ('1', '0', '')")
 
         대화(Of frmFileTran)(Sub() Call New frmFileTran().ShowDialog(),
             Sub(f)

@@ -12,6 +12,7 @@ Public Class MemoAlarmTests
     ' Every message box text, in order, and the answers to give (Yes when the queue is empty).
     Private ReadOnly 메시지 As New List(Of String)
     Private ReadOnly 답 As New Queue(Of DialogResult)
+    Private ReadOnly tmr응답 As New System.Windows.Forms.Timer With {.Interval = 100}
 
     Private Shared ReadOnly Property 폼 As FreeScheduler.My.MyProject.MyForms
         Get
@@ -30,17 +31,29 @@ Public Class MemoAlarmTests
         ' The main window's clock tick also turns the quotes; they stay off here.
         WriteIni(IniFileName, "fsched", "blnMaximVisible", "False")
         DbOpen()
+        AddHandler tmr응답.Tick, AddressOf 응답
+        tmr응답.Start()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
-            frm.Dispose()
+            Try
+                frm.Close()
+                frm.Dispose()
+            Catch
+            End Try
         Next
+        ' Dialogs only hidden (frmLogin) are disposed too: a form left to the finalizer after
+        ' its owner is gone takes the process down under Mono.
+        폼.frmLogin = Nothing
+        폼.frmMemoAdd = Nothing
         폼.frmMemo = Nothing
         폼.frmAlarm = Nothing
         폼.frmMemoFind = Nothing
         폼.frmmailalarm = Nothing
         폼.FrmMain = Nothing
+        tmr응답.Stop()
+        tmr응답.Dispose()
         If Db_Open_Plag Then DbClose()
         Try
             Directory.Delete(strWork, True)
@@ -48,25 +61,43 @@ Public Class MemoAlarmTests
         End Try
     End Sub
 
-    ' Runs show (which opens a modal dialog of the program, or a message box) while timers work
-    ' it: script gets the dialog of type T once it is shown, and every message box is recorded and
-    ' answered.
-    Private Sub 대화(Of T As Form)(show As Action, Optional script As Action(Of T) = Nothing)
+    ' Every message box the program shows while a test runs is recorded and answered (Yes, or the
+    ' next queued answer).
+    Private Sub 응답(sender As Object, e As EventArgs)
+        For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If frm.GetType().Name = "MessageBoxForm" AndAlso frm.Visible Then
+                Dim fld = frm.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                메시지.Add(CStr(fld.GetValue(frm)))
+                frm.DialogResult = If(답.Count > 0, 답.Dequeue(), DialogResult.Yes)
+            End If
+        Next
+    End Sub
+
+    ' Runs show (which opens a modal dialog of the program) while a timer works it: script gets the
+    ' dialog of type T once it is shown, run from the message loop so that the message boxes it
+    ' raises are answered too.
+    Private Sub 대화(Of T As Form)(show As Action, script As Action(Of T))
         Dim acted As Boolean = False
+        Dim 오류 As Exception = Nothing
         Dim 시작 As DateTime = DateTime.Now
-        Dim tmr As New System.Windows.Forms.Timer With {.Interval = 100}
+        Dim tmr As New System.Windows.Forms.Timer With {.Interval = 150}
         AddHandler tmr.Tick,
             Sub()
                 For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
-                    If frm.GetType().Name = "MessageBoxForm" AndAlso frm.Visible Then
-                        Dim fld = frm.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                        메시지.Add(CStr(fld.GetValue(frm)))
-                        frm.DialogResult = If(답.Count > 0, 답.Dequeue(), DialogResult.Yes)
-                    ElseIf Not acted AndAlso script IsNot Nothing AndAlso TypeOf frm Is T AndAlso frm.Visible Then
+                    If Not acted AndAlso TypeOf frm Is T AndAlso frm.Visible Then
                         acted = True
-                        script(DirectCast(frm, T))
-                        If Not frm.IsDisposed AndAlso frm.Visible AndAlso frm.Modal Then frm.Close()
+                        Dim f As T = DirectCast(frm, T)
+                        f.BeginInvoke(New MethodInvoker(
+                            Sub()
+                                Try
+                                    script(f)
+                                Catch ex As Exception
+                                    오류 = ex
+                                End Try
+                                If Not f.IsDisposed AndAlso f.Visible AndAlso f.Modal Then f.Close()
+                            End Sub))
                     ElseIf DateTime.Now > 시작.AddSeconds(60) AndAlso frm.Modal Then
+                        ' A dialog nobody works: closing it keeps the run from hanging.
                         메시지.Add("timeout: " & frm.Text)
                         frm.DialogResult = DialogResult.Cancel
                     End If
@@ -79,7 +110,8 @@ Public Class MemoAlarmTests
             tmr.Stop()
             tmr.Dispose()
         End Try
-        If script IsNot Nothing Then Assert.True(acted, GetType(T).Name & " was not shown")
+        If 오류 IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(오류).Throw()
+        Assert.True(acted, GetType(T).Name & " was not shown")
     End Sub
 
     Private Function 값(sql As String) As String
@@ -97,6 +129,7 @@ Public Class MemoAlarmTests
         Dim memo As frmMemo = 폼.frmMemo
         memo.Show()
         Application.DoEvents()
+        memo.TreeView1.SelectedNode = memo.TreeView1.Nodes(0)
         대화(Of frmMemoAdd)(Sub() memo.tbtnNewmemo.PerformClick(),
             Sub(f)
                 f.txtMemo.Text = 제목
@@ -107,26 +140,73 @@ Public Class MemoAlarmTests
         Return memo
     End Function
 
+    ' Memo bodies here are Latin text: Mono's RichTextBox writes a character above U+00FF into its
+    ' RTF as \'XXXX, which its own reader (and Windows) reads back as other characters. Reloaded
+    ' RTF also ends in a line break under Mono, hence the TrimEnd.
     <Fact>
     Public Sub Memo_SavedWithItsPlainTextAndFoundAcrossMemos()
-        메모추가("장보기", "사과 세 개와 배")
-        메모추가("회의", "오후 세 시 회의")
-        Assert.Equal("사과 세 개와 배", 값("select f_본문텍스트 from T_Memo where f_제목 = '장보기'"))
+        메모추가("장보기", "apples and pears")
+        메모추가("회의", "meeting at three")
+        Assert.Equal("apples and pears", 값("select f_본문텍스트 from T_Memo where f_제목 = '장보기'"))
         Assert.Equal("0", 값("select f_비밀글 from T_Memo where f_제목 = '장보기'"))
         Assert.StartsWith("{\rtf", 값("select f_본문 from T_Memo where f_제목 = '장보기'"))
 
         ' The search mode lists the memos whose title or text hold the words, and shows the first.
         Dim memo As frmMemo = 폼.frmMemo
         memo.btn검색모드.PerformClick()
-        memo.txtFind.Text = "사과"
+        memo.txtFind.Text = "pears"
         memo.btnFind.PerformClick()
         Assert.Equal(1, memo.GrdTitle.RowCount)
         Assert.Equal("장보기", memo.GrdTitle.Item(2, 0).Value)
-        Assert.Equal("사과 세 개와 배", memo.rtxtMemo.Text)
+        Assert.Equal("apples and pears", memo.rtxtMemo.Text.TrimEnd())
 
-        memo.txtFind.Text = "세"
+        memo.txtFind.Text = "a"
         memo.btnFind.PerformClick()
         Assert.Equal(2, memo.GrdTitle.RowCount)
+        memo.txtFind.Text = "회의"
+        memo.btnFind.PerformClick()
+        Assert.Equal(1, memo.GrdTitle.RowCount)
+        Assert.Equal("meeting at three", memo.rtxtMemo.Text.TrimEnd())
+    End Sub
+
+    <Fact>
+    Public Sub MemoBook_AddedRenamedAndDeletedWithItsMemos()
+        Dim memo As frmMemo = 폼.frmMemo
+        memo.Show()
+        Application.DoEvents()
+        memo.TreeView1.SelectedNode = memo.TreeView1.Nodes(0)
+        대화(Of frmMemoAdd)(Sub() memo.tbtnNewFolder.PerformClick(),
+            Sub(f)
+                f.txtMemo.Text = "여행"
+                f.btnOk.PerformClick()
+            End Sub)
+        Dim 코드 As String = 값("select f_메모철코드 from T_MemoChul where f_메모철제목 = '여행'")
+        Assert.Equal(값("select f_메모철코드 from T_MemoChul where f_상위메모철 = '0'"), 값("select f_상위메모철 from T_MemoChul where f_메모철제목 = '여행'"))
+        Assert.Equal("여행", memo.TreeView1.SelectedNode.Text)
+
+        ' A memo made in the new book belongs to it.
+        대화(Of frmMemoAdd)(Sub() memo.tbtnNewmemo.PerformClick(),
+            Sub(f)
+                f.txtMemo.Text = "준비물"
+                f.btnOk.PerformClick()
+            End Sub)
+        Assert.Equal(코드, 값("select f_메모철코드 from T_Memo where f_제목 = '준비물'"))
+
+        memo.TreeView1.SelectedNode = memo.TreeView1.SelectedNode.Parent
+        대화(Of frmMemoAdd)(Sub() memo.Mnu이름변경.PerformClick(),
+            Sub(f)
+                f.txtMemo.Text = "가족 여행"
+                f.btnOk.PerformClick()
+            End Sub)
+        Assert.Equal("가족 여행", 값("select f_메모철제목 from T_MemoChul where f_메모철코드 = '" & 코드 & "'"))
+        Assert.Equal("가족 여행", memo.TreeView1.SelectedNode.Text)
+
+        ' Deleting the book removes it and puts its memos in the recycle bin.
+        Dim 노드 As String = "G" & 값("select f_id from T_MemoChul where f_메모철코드 = '" & 코드 & "'")
+        memo.tbtnDelete.PerformClick()
+        Assert.Equal("0", 값("select count(*) from T_MemoChul where f_메모철코드 = '" & 코드 & "'"))
+        Assert.NotEqual("0", 값("select f_삭제여부 from T_Memo where f_제목 = '준비물'"))
+        Assert.Empty(memo.TreeView1.Nodes.Find(노드, True))
     End Sub
 
     <Fact>
@@ -151,7 +231,206 @@ Public Class MemoAlarmTests
         find.txtFindorReplace.Text = "Apple"
         find.btnFind.PerformClick()
         Assert.Equal(16, memo.rtxtMemo.SelectionStart)
-        대화(Of Form)(Sub() find.btnFind.PerformClick())
+        find.btnFind.PerformClick()
         Assert.Contains(메시지, Function(m) m.Contains("더 이상 발견되지"))
+    End Sub
+
+    <Fact>
+    Public Sub LockedMemo_OpensOnlyWithThePassword()
+        ' The program's password, and the memo check switched on.
+        실행("update T_Option set f_비번 = '" & New Protects.DesPr("YOUR_DES_KEY").ProtectSt("열쇠1", "YOUR_PROTECT_KEY") & "'")
+        실행("update T_JusoOption set f_메모인증여부 = '1'")
+        Dim memo As frmMemo = 메모추가("일기", "a secret")
+        memo.chk암호화.Checked = True
+        memo.tlsSave.PerformClick()
+        Dim id As String = 값("select f_id from T_Memo where f_제목 = '일기'")
+        Assert.Equal("1", 값("select f_비밀글 from T_Memo where f_id = " & id))
+        Assert.DoesNotContain("secret", 값("select f_본문 from T_Memo where f_id = " & id))
+
+        Dim node As TreeNode = memo.TreeView1.Nodes.Find("M" & id, True)(0)
+        ' A wrong password is refused; cancelling leaves the memo shut.
+        memo.TreeView1.SelectedNode = node.Parent
+        대화(Of frmLogin)(Sub() memo.TreeView1.SelectedNode = node,
+            Sub(f)
+                f.txt비밀번호.Text = "틀린열쇠"
+                f.btn확인.PerformClick()
+                f.btn취소.PerformClick()
+            End Sub)
+        Assert.Contains(메시지, Function(m) m.Contains("비밀번호가 맞지 않습니다"))
+        Assert.True(memo.lbl보호중.Visible)
+        Assert.Equal("", memo.rtxtMemo.Text)
+
+        ' The right one opens it.
+        memo.TreeView1.SelectedNode = node.Parent
+        대화(Of frmLogin)(Sub() memo.TreeView1.SelectedNode = node,
+            Sub(f)
+                f.txt비밀번호.Text = "열쇠1"
+                f.btn확인.PerformClick()
+            End Sub)
+        Assert.False(memo.lbl보호중.Visible)
+        Assert.Equal("a secret", memo.rtxtMemo.Text.TrimEnd())
+    End Sub
+
+    <Fact>
+    Public Sub Links_OpenThroughTheBrowserAndTheShell()
+        Dim 기록 As String = If(Environment.GetEnvironmentVariable("STUB_OPEN_LOG"), Path.Combine(Path.GetTempPath(), "stub-open.log"))
+        Dim 전 As Integer = If(File.Exists(기록), File.ReadAllLines(기록).Length, 0)
+        ' A web address in a memo opens in the browser (IExplore.exe).
+        Dim memo As frmMemo = 메모추가("주소", "see http://example.com/memo")
+        GetType(frmMemo).GetMethod("rtxtMemo_LinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Invoke(memo, {memo.rtxtMemo, New LinkClickedEventArgs("http://example.com/memo")})
+        memo.p.WaitForExit(10000)
+        ' A link of the link dialog opens through the shell.
+        대화(Of frmLink)(Sub() 폼.frmLink.ShowDialog(Nothing, "추진", Nothing),
+            Sub(f)
+                f.txtLink1.Text = "www.example.com/link"
+                f.btnLinkOpen1.PerformClick()
+            End Sub)
+        Dim until As DateTime = DateTime.Now.AddSeconds(10)
+        Dim 새줄 As String() = {}
+        Do While DateTime.Now < until
+            If File.Exists(기록) Then 새줄 = File.ReadAllLines(기록).Skip(전).ToArray()
+            If 새줄.Length >= 2 Then Exit Do
+            Threading.Thread.Sleep(100)
+        Loop
+        Assert.Contains("http://example.com/memo", 새줄)
+        Assert.Contains("http://www.example.com/link", 새줄)
+    End Sub
+
+    Private Sub 매일알람(순서 As String, 내용 As String, 시분초 As String, 소리 As String)
+        실행("insert into T_Mailalarm (f_순서, f_사용, f_내용, f_일, f_월, f_화, f_수, f_목, f_금, f_토, f_소리, f_시분초1, f_시분초2, f_시분초3, f_시분초4, f_시분초5) values ('" &
+             순서 & "','1','" & 내용 & "','1','1','1','1','1','1','1','" & 소리 & "','" & 시분초 & "','00000n','00000n','00000n','00000n')")
+    End Sub
+
+    ' A one-second WAV file (8 kHz, 8 bit, silent).
+    Private Function 소리파일() As String
+        Dim strWav As String = Path.Combine(strWork, "bell1.wav")
+        Using w As New BinaryWriter(File.Create(strWav))
+            w.Write(Text.Encoding.ASCII.GetBytes("RIFF")) : w.Write(36 + 8000)
+            w.Write(Text.Encoding.ASCII.GetBytes("WAVEfmt ")) : w.Write(16) : w.Write(CShort(1)) : w.Write(CShort(1))
+            w.Write(8000) : w.Write(8000) : w.Write(CShort(1)) : w.Write(CShort(8))
+            w.Write(Text.Encoding.ASCII.GetBytes("data")) : w.Write(8000) : w.Write(New Byte(7999) {})
+        End Using
+        Return strWav
+    End Function
+
+    ' The main window's clock (Tmr알람) ticks until the alarm window opens, as it does every second.
+    Private Function 알람대기() As frmAlarm
+        Dim main As FrmMain = 폼.FrmMain
+        main.Grd오늘알람조회()
+        Dim tick = GetType(FrmMain).GetMethod("Tmr알람_Tick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim until As DateTime = DateTime.Now.AddSeconds(5)
+        Do While DateTime.Now < until
+            tick.Invoke(main, {Nothing, EventArgs.Empty})
+            Application.DoEvents()
+            Dim alarm As frmAlarm = Application.OpenForms.OfType(Of frmAlarm)().FirstOrDefault()
+            If alarm IsNot Nothing AndAlso alarm.Visible Then Return alarm
+            Threading.Thread.Sleep(100)
+        Loop
+        Return Nothing
+    End Function
+
+    Private Function 재생기(alarm As frmAlarm) As clsMp3
+        Return CType(GetType(frmAlarm).GetField("norrarixMP3", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(alarm), clsMp3)
+    End Function
+
+    <Fact>
+    Public Sub DailyAlarm_SavedToTheTableAndLoadedBack()
+        대화(Of frmmailalarm)(Sub() 폼.frmmailalarm.ShowDialog(),
+            Sub(f)
+                f.chk사용1.Checked = True
+                f.txt내용1.Text = "물 마시기"
+                f.chk월1.Checked = True
+                f.chk수1.Checked = True
+                f.dtp시간a1.Checked = True
+                f.dtp시간a1.Value = New DateTime(2007, 8, 1, 10, 30, 0)
+                f.btn저장.PerformClick()
+            End Sub)
+        Dim id As String = 값("select f_id from T_Mailalarm where f_순서 = '1'")
+        Assert.Equal("물 마시기", 값("select f_내용 from T_Mailalarm where f_id = " & id))
+        Assert.Equal("0101000", 값("select f_일 from T_Mailalarm where f_id = " & id) & 값("select f_월 from T_Mailalarm where f_id = " & id) &
+                     값("select f_화 from T_Mailalarm where f_id = " & id) & 값("select f_수 from T_Mailalarm where f_id = " & id) &
+                     값("select f_목 from T_Mailalarm where f_id = " & id) & 값("select f_금 from T_Mailalarm where f_id = " & id) &
+                     값("select f_토 from T_Mailalarm where f_id = " & id))
+        Assert.Equal("103000", 값("select f_시분초1 from T_Mailalarm where f_id = " & id))
+        Assert.Equal("00000n", 값("select f_시분초2 from T_Mailalarm where f_id = " & id))
+
+        ' Opened again it shows the alarm; switched off, it is saved so and its snooze is dropped.
+        실행("insert into T_Mailalarmdelay (f_매일알람코드, f_알람시간, f_설정시간) values ('" & id & "','20990101103000','20990101100000')")
+        대화(Of frmmailalarm)(Sub() 폼.frmmailalarm.ShowDialog(),
+            Sub(f)
+                Assert.True(f.chk사용1.Checked)
+                Assert.Equal("물 마시기", f.txt내용1.Text)
+                Assert.True(f.chk수1.Checked)
+                Assert.False(f.chk화1.Checked)
+                Assert.Equal(New TimeSpan(10, 30, 0), f.dtp시간a1.Value.TimeOfDay)
+                Assert.False(f.dtp시간b1.Checked)
+                Assert.Contains("1/17", f.TabPage1.Text)
+                f.chk사용1.Checked = False
+                f.btn저장.PerformClick()
+            End Sub)
+        Assert.Equal("0", 값("select f_사용 from T_Mailalarm where f_id = " & id))
+        Assert.Equal("0", 값("select count(*) from T_Mailalarmdelay"))
+    End Sub
+
+    <Fact>
+    Public Sub DailyAlarm_InUseNeedsADay()
+        대화(Of frmmailalarm)(Sub() 폼.frmmailalarm.ShowDialog(),
+            Sub(f)
+                f.chk사용2.Checked = True
+                f.txt내용2.Text = "요일없음"
+                f.dtp시간a2.Checked = True
+                f.btn저장.PerformClick()
+                Assert.True(f.Visible)
+            End Sub)
+        Assert.Contains(메시지, Function(m) m.Contains("2번째줄의 요일이 하나도 선택되지 않았습니다"))
+        Assert.Equal("0", 값("select count(*) from T_Mailalarm where f_순서 = '2'"))
+    End Sub
+
+    <Fact>
+    Public Sub Alarm_DueNowPopsUpWithItsMessageAndSound()
+        Dim 소리 As String = 소리파일()
+        매일알람("1", "물 마시기", DateTime.Now.AddSeconds(2).ToString("HHmmss"), 소리)
+        Dim alarm As frmAlarm = 알람대기()
+        Assert.NotNull(alarm)
+        Assert.Equal("물 마시기", alarm.Lbl내용.Text)
+        Assert.Equal("매일의알람", alarm.grdAlarm.Item(5, 0).Value)
+        ' Its sound, the one-second file, plays.
+        Assert.Equal(Player_Status.Running, 재생기(alarm).playerStatus)
+        Assert.Equal(1000L, 재생기(alarm).Get_TotalDuration())
+        Assert.EndsWith("/00:01", alarm.lblCurPos.Text)
+        alarm.btnStop.PerformClick()
+        Assert.Equal(Player_Status.Stopped, 재생기(alarm).playerStatus)
+    End Sub
+
+    <Fact>
+    Public Sub Snooze_StoresTheDelayAndTheAlarmsComeBackLater()
+        Dim 시각 As DateTime = DateTime.Now.AddSeconds(2)
+        매일알람("1", "스트레칭", 시각.ToString("HHmmss"), "기본소리")
+        ' A task's alarm due at the same moment.
+        실행("insert into T_Task (f_년월일,f_시분초,f_종료시간,f_일정내용,f_하루종일,f_알람유무,f_완료,f_카테고리,f_연결문자,f_삭제여부) values ('" &
+             시각.ToString("yyyyMMdd") & "','" & 시각.ToString("HHmmss") & "','','보고서 내기','0','1','0','i0','','0')")
+        Dim 일정 As String = 값("select max(f_id) from T_Task")
+        실행("insert into T_Halalarm (f_일정코드, f_알람시간, f_알람소리) values ('" & 일정 & "','" & 시각.ToString("yyyyMMddHHmmss") & "','기본소리')")
+
+        Dim alarm As frmAlarm = 알람대기()
+        Assert.NotNull(alarm)
+        Assert.Equal(2, alarm.grdAlarm.RowCount)
+        alarm.grdAlarm.SelectAll()
+        alarm.cmbAlarmDelay.SelectedIndex = 1      ' 10분뒤
+        Dim 기준 As DateTime = DateTime.Now
+        alarm.btn연기확인.PerformClick()
+
+        ' Both are stored ten minutes on, and the window closes with nothing left in it.
+        Dim 매일 As String = 값("select f_id from T_Mailalarm where f_순서 = '1'")
+        Dim 연기 As String = 값("select f_알람시간 from T_Mailalarmdelay where f_매일알람코드 = '" & 매일 & "'")
+        Assert.InRange(DateTime.ParseExact(연기, "yyyyMMddHHmmss", Nothing), 기준.AddMinutes(10).AddSeconds(-2), 기준.AddMinutes(10).AddSeconds(2))
+        Assert.Equal(시각.ToString("yyyyMMddHHmmss"), 값("select f_설정시간 from T_Mailalarmdelay where f_매일알람코드 = '" & 매일 & "'"))
+        Assert.Equal(연기, 값("select f_알람시간 from T_Halalarm where f_일정코드 = '" & 일정 & "'"))
+        Assert.False(alarm.Visible)
+
+        ' The main window's list of today's alarms holds both again at the later time.
+        Dim grd As DataGridView = 폼.FrmMain.Grd오늘알람
+        Assert.Equal(2, grd.Rows.Cast(Of DataGridViewRow).Count(Function(r) CStr(r.Cells(1).Value) = 연기))
     End Sub
 End Class
