@@ -29,6 +29,9 @@ Public Class DailyTests
         m_strConn2 = m_strConn
         WriteIni(IniFileName, "fsched", "blnMaximVisible", "False")
         WriteIni(IniFileName, "fsched", "strFirstscreen", "day")
+        ' The main window opens the data file the settings name: the copy, as data file 2.
+        WriteIni(IniFileName, "fsched", "fsDbPathStart", "2")
+        WriteIni(IniFileName, "fsched", "fsDbPath2", DbFile_Path)
         DbOpen()
     End Sub
 
@@ -224,6 +227,27 @@ Public Class DailyTests
     End Sub
 
     <Fact>
+    Public Sub Task_NoticeDaysPutItAmongTheSpecialDaysBeforeItsDay()
+        Dim daily As FrmDaily = 일별화면(New Date(2024, 7, 10))
+        대화(Of frmTaskadd)(Sub() daily.Mnu일정추가.PerformClick(),
+            Sub(f)
+                f.txt일정내용.Text = "계약 만료"
+                f.chk이전예고.Checked = True
+                f.num이전예고.Value = 3
+                f.btn저장.PerformClick()
+            End Sub)
+        Assert.Equal("20240707", 값("select f_이전예고일 from T_Task where f_일정내용 = '계약 만료'"))
+
+        Dim 특기 = Function() daily.Grd특기사항.Rows.Cast(Of DataGridViewRow)().Select(Function(r) Convert.ToString(r.Cells(1).Value)).Where(Function(t) t.Contains("계약 만료")).ToList()
+        daily.MCalen.SetDate(New Date(2024, 7, 8))
+        Application.DoEvents()
+        Assert.Contains("예고 D-2] 계약 만료", 특기().Single())
+        daily.MCalen.SetDate(New Date(2024, 7, 6))
+        Application.DoEvents()
+        Assert.Empty(특기())
+    End Sub
+
+    <Fact>
     Public Sub Todo_AddedAndShownInTheDailyView()
         Dim daily As FrmDaily = 일별화면(New Date(2024, 5, 2))
         대화(Of frmTodoadd)(Sub() daily.Mnu추진추가.PerformClick(),
@@ -263,13 +287,16 @@ Public Class DailyTests
                 f.btn저장.PerformClick()
             End Sub)
         Dim 행들 As New List(Of String)
+        Dim 양식 As String = "", 부제목 As String = ""
         대화(Of frmReport)(Sub() daily.Mnu오늘일정인쇄.PerformClick(),
             Sub(f)
                 Dim 표 As DataTable = CType(f.ReportViewer1.LocalReport.DataSources("DataSet1").Value, DataTable)
-                행들.AddRange(표.Rows.Cast(Of DataRow)().Select(Function(r) r("f_년월일") & " " & r("f_일정내용")))
-                Assert.EndsWith("RptTask.rdlc", f.ReportViewer1.LocalReport.ReportPath)
-                Assert.Equal("(2024년 5월 2일)", f.txtTitle2.Text)
+                행들.AddRange(표.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("f_년월일")) & " " & CStr(r("f_일정내용"))))
+                양식 = f.ReportViewer1.LocalReport.ReportPath
+                부제목 = f.txtTitle2.Text
             End Sub)
+        Assert.EndsWith("RptTask.rdlc", 양식)
+        Assert.Equal("(2024년 5월 2일)", 부제목)
         Assert.Equal({"20240502 인쇄할 일정"}, 행들)
     End Sub
 

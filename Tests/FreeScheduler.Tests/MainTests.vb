@@ -176,8 +176,9 @@ Public Class MainTests
 
     ' A task of today in a data file.
     Private Sub 일정추가(파일 As String, 내용 As String, 삭제여부 As String)
-        실행(파일, "insert into T_Task (f_년월일,f_시분초,f_종료시간,f_일정내용,f_하루종일,f_알람유무,f_완료,f_카테고리,f_연결문자,f_삭제여부) values ('" &
-             Format(Now, "yyyyMMdd") & "','090000','100000','" & 내용 & "','0','0','0','i0','','" & 삭제여부 & "')")
+        실행(파일, "insert into T_Task (f_년월일,f_시분초,f_일정내용,f_카테고리,f_연결문자,f_완료,f_이전예고일,f_이후예고일,f_글자굵게,f_글자색,f_글자색여부," &
+             "f_알람유무,f_링크유무,f_종료시간,f_하루종일,f_우선순위,f_입력일시,f_삭제여부,f_인명참여여부) values ('" & Format(Now, "yyyyMMdd") &
+             "','090000','" & 내용 & "','i0','','0','0','0','0','-16777216','0','0','0','100000','0','2','20240101090000','" & 삭제여부 & "','0')")
     End Sub
 
     <Fact>
@@ -185,7 +186,7 @@ Public Class MainTests
         실행(자료2, "update T_Option set f_스케줄러이름 = '둘'")
         실행(자료3, "update T_Option set f_스케줄러이름 = '셋'")
         Dim main = 시작()
-        Assert.Equal("둘프리스케줄러", main.Text)
+        Assert.Equal("둘프리스케줄러", main.Tag)
 
         작업(Sub() main.MMnu자료파일3.PerformClick())
 
@@ -193,7 +194,7 @@ Public Class MainTests
         Assert.Equal(자료3, DbFile_Path)
         Assert.True(main.MMnu자료파일3.Checked)
         Assert.False(main.MMnu자료파일2.Checked)
-        Assert.Equal("셋프리스케줄러", main.Text)
+        Assert.Equal("셋프리스케줄러", main.Tag)
         Assert.True(폼.FrmMonthly.Visible)
         Assert.True(main.ToolStrip.Enabled)
         ' File 2 was closed with the exit steps: its copy went into the rotating backup folder.
@@ -348,13 +349,13 @@ Public Class MainTests
         설정("strFirstscreen", "day")
         Dim main = 시작()
         Dim 내용들 = Function() 폼.FrmDaily.Grd할일.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(5).Value)).ToList()
-        Assert.Equal(2, 내용들().Count)
+        Assert.True(내용들().Count = 2, String.Join(" | ", 메시지) & " // " & String.Join(" | ", 오류.Select(Function(x) x.ToString())))
 
         작업(Sub() main.TsTxtFilter.Text = "사과")
-        Assert.Equal(Drawing.Color.Yellow, main.TsTxtFilter.BackColor)
-        ' The view is read again one delay after typing starts.
+        ' The view is read again one delay after typing starts; the box turns yellow.
         Assert.True(기다림(Function() 내용들().Count = 1), String.Join(",", 내용들()))
         Assert.Contains("사과", 내용들()(0))
+        Assert.Equal(Drawing.Color.Yellow, main.TsTxtFilter.BackColor)
     End Sub
 
     <Fact>

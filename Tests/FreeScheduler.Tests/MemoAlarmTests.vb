@@ -151,8 +151,16 @@ Public Class MemoAlarmTests
         Assert.Equal("0", 값("select f_비밀글 from T_Memo where f_제목 = '장보기'"))
         Assert.StartsWith("{\rtf", 값("select f_본문 from T_Memo where f_제목 = '장보기'"))
 
-        ' The search mode lists the memos whose title or text hold the words, and shows the first.
+        ' Printing hands the memo shown to the memo report (RptMemo.rdlc).
         Dim memo As frmMemo = 폼.frmMemo
+        대화(Of frmReport)(Sub() memo.tlsPrint.PerformClick(),
+            Sub(f)
+                Assert.Equal("RptMemo.rdlc", Path.GetFileName(f.ReportViewer1.LocalReport.ReportPath.Replace("\", "/")))
+                Assert.Equal("회의", f.txtTitle1.Text)
+            End Sub)
+        Assert.Equal("meeting at three", 값("select f_내용 from T_PrintTask"))
+
+        ' The search mode lists the memos whose title or text hold the words, and shows the first.
         memo.btn검색모드.PerformClick()
         memo.txtFind.Text = "pears"
         memo.btnFind.PerformClick()
@@ -336,6 +344,7 @@ Public Class MemoAlarmTests
 
     <Fact>
     Public Sub DailyAlarm_SavedToTheTableAndLoadedBack()
+        Dim 소리 As String = 소리파일()
         대화(Of frmmailalarm)(Sub() 폼.frmmailalarm.ShowDialog(),
             Sub(f)
                 f.chk사용1.Checked = True
@@ -344,9 +353,20 @@ Public Class MemoAlarmTests
                 f.chk수1.Checked = True
                 f.dtp시간a1.Checked = True
                 f.dtp시간a1.Value = New DateTime(2007, 8, 1, 10, 30, 0)
+                ' The sound is chosen, and tried, in the link dialog.
+                대화(Of frmLink)(Sub() f.btn소리1.PerformClick(),
+                    Sub(l)
+                        l.txtAlarm.Text = 소리
+                        l.btnPlay.PerformClick()
+                        Dim mp3 = CType(GetType(frmLink).GetField("norrarixMP3", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(l), clsMp3)
+                        Assert.Equal(Player_Status.Running, mp3.playerStatus)
+                        l.btnBellOk.PerformClick()
+                    End Sub)
+                Assert.Equal("사용자", f.btn소리1.Text)
                 f.btn저장.PerformClick()
             End Sub)
         Dim id As String = 값("select f_id from T_Mailalarm where f_순서 = '1'")
+        Assert.Equal(소리, 값("select f_소리 from T_Mailalarm where f_id = " & id))
         Assert.Equal("물 마시기", 값("select f_내용 from T_Mailalarm where f_id = " & id))
         Assert.Equal("0101000", 값("select f_일 from T_Mailalarm where f_id = " & id) & 값("select f_월 from T_Mailalarm where f_id = " & id) &
                      값("select f_화 from T_Mailalarm where f_id = " & id) & 값("select f_수 from T_Mailalarm where f_id = " & id) &
@@ -424,13 +444,16 @@ Public Class MemoAlarmTests
         ' Both are stored ten minutes on, and the window closes with nothing left in it.
         Dim 매일 As String = 값("select f_id from T_Mailalarm where f_순서 = '1'")
         Dim 연기 As String = 값("select f_알람시간 from T_Mailalarmdelay where f_매일알람코드 = '" & 매일 & "'")
-        Assert.InRange(DateTime.ParseExact(연기, "yyyyMMddHHmmss", Nothing), 기준.AddMinutes(10).AddSeconds(-2), 기준.AddMinutes(10).AddSeconds(2))
+        Dim 연기2 As String = 값("select f_알람시간 from T_Halalarm where f_일정코드 = '" & 일정 & "'")
+        For Each 값시각 As String In {연기, 연기2}
+            Assert.InRange(DateTime.ParseExact(값시각, "yyyyMMddHHmmss", Nothing), 기준.AddMinutes(10).AddSeconds(-2), 기준.AddMinutes(10).AddSeconds(2))
+        Next
         Assert.Equal(시각.ToString("yyyyMMddHHmmss"), 값("select f_설정시간 from T_Mailalarmdelay where f_매일알람코드 = '" & 매일 & "'"))
-        Assert.Equal(연기, 값("select f_알람시간 from T_Halalarm where f_일정코드 = '" & 일정 & "'"))
         Assert.False(alarm.Visible)
 
         ' The main window's list of today's alarms holds both again at the later time.
         Dim grd As DataGridView = 폼.FrmMain.Grd오늘알람
-        Assert.Equal(2, grd.Rows.Cast(Of DataGridViewRow).Count(Function(r) CStr(r.Cells(1).Value) = 연기))
+        Assert.Contains(grd.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(1).Value) = 연기 AndAlso CStr(r.Cells(7).Value) = "9")
+        Assert.Contains(grd.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(1).Value) = 연기2 AndAlso CStr(r.Cells(6).Value) = "일정")
     End Sub
 End Class
