@@ -67,8 +67,8 @@ Public Class FindReportTests
 
     ' Runs act while a timer works what it opens: message boxes are recorded and answered Yes, a
     ' file dialog saves to 저장파일, and script gets the first shown form of type T (a modal one is
-    ' closed afterwards).
-    Private Sub 작업(Of T As Form)(act As Action, Optional script As Action(Of T) = Nothing)
+    ' closed afterwards unless 닫기 is False).
+    Private Sub 작업(Of T As Form)(act As Action, Optional script As Action(Of T) = Nothing, Optional 닫기 As Boolean = True)
         Dim acted As Boolean = False
         Dim 시작 As DateTime = DateTime.Now
         Dim tmr As New System.Windows.Forms.Timer With {.Interval = 100}
@@ -85,7 +85,7 @@ Public Class FindReportTests
                     ElseIf Not acted AndAlso script IsNot Nothing AndAlso TypeOf frm Is T AndAlso frm.Visible Then
                         acted = True
                         script(DirectCast(frm, T))
-                        If Not frm.IsDisposed AndAlso frm.Visible AndAlso frm.Modal Then frm.Close()
+                        If 닫기 AndAlso Not frm.IsDisposed AndAlso frm.Visible AndAlso frm.Modal Then frm.Close()
                     ElseIf DateTime.Now > 시작.AddSeconds(60) AndAlso frm.Modal Then
                         메시지.Add("timeout: " & frm.Text)
                         frm.DialogResult = DialogResult.Cancel
@@ -223,73 +223,48 @@ Public Class FindReportTests
     <Fact>
     Public Sub Find_ResultsEditedCompletedRecategorizedDeletedAndShownInDailyView()
         실행("insert into T_Categori (f_소속,f_코드,f_이름,f_카테고리순서,f_카테고리색,f_카테고리글자색,f_필터) values ('일정','i92','출장비','92','-1','0','1')")
-        Console.WriteLine("STEP 1 " & Now.ToString("HH:mm:ss") & " " & String.Join("|", 메시지))
         일정("출장 준비", "20240305")
-        Console.WriteLine("STEP 2 " & Now.ToString("HH:mm:ss") & " " & String.Join("|", 메시지))
         일정("출장 정산", "20240308")
-        Console.WriteLine("STEP 3 " & Now.ToString("HH:mm:ss") & " " & String.Join("|", 메시지))
         Dim find = 검색창()
-        Console.WriteLine("STEP 4 " & Now.ToString("HH:mm:ss") & " " & String.Join("|", 메시지))
         검색(find, "출장")
-        Console.WriteLine("STEP 5 " & Now.ToString("HH:mm:ss") & " " & String.Join("|", 메시지))
 
         ' Edit opens the task in its own dialog.
         선택(find, 0)
-        Console.WriteLine("STEP 8 " & Now.ToString("HH:mm:ss") & " " & String.Join("|", 메시지))
         Dim 내용 As String = ""
         작업(Of frmTaskadd)(Sub() find.Mnu검색수정.PerformClick(), Sub(f) 내용 = f.txt일정내용.Text)
-        Console.WriteLine("STEP 10 " & Now.ToString("HH:mm:ss") & " " & String.Join("|", 메시지))
         Assert.Equal("출장 준비", 내용)
-        Console.WriteLine("STEP 11 " & Now.ToString("HH:mm:ss") & " " & String.Join("|", 메시지))
 
         ' Complete marks it with today's date, and the search shows that.
         선택(find, 0)
-        Console.WriteLine("STEP 14 " & Now.ToString("HH:mm:ss") & " " & String.Join("|", 메시지))
         작업(Sub() find.Mnu검색완료표시.PerformClick())
-        Console.WriteLine("STEP 15 " & Now.ToString("HH:mm:ss") & " " & String.Join("|", 메시지))
         Assert.Equal(Format(Now, "yyyyMMdd"), 값("select f_완료 from T_Task where f_일정내용 = '출장 준비'"))
-        Console.WriteLine("STEP 16 " & Now.ToString("HH:mm:ss") & " " & String.Join("|", 메시지))
         Assert.Equal(Format(Now, "yy.MM.dd"), find.GrdFind.Item(8, 0).Value)
-        Console.WriteLine("STEP 17 " & Now.ToString("HH:mm:ss") & " " & String.Join("|", 메시지))
 
         ' The category of the chosen row changes.
         선택(find, 1)
-        Console.WriteLine("STEP 20 " & Now.ToString("HH:mm:ss") & " " & String.Join("|", 메시지))
         작업(Of frmCategoriChage)(Sub() find.Mnu검색카테고리변경.PerformClick(),
             Sub(f)
-                Console.WriteLine("CAT rows " & f.GrdCategori.RowCount)
                 Dim r = f.GrdCategori.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells(2).Value) = "출장비")
                 f.GrdCategori.CurrentCell = r.Cells(2)
-                작업(Sub() f.btnOk.PerformClick())
-            End Sub)
+                ' OK is pressed from the dialog's own loop; its question is answered by the timer.
+                f.BeginInvoke(New Action(Sub() f.btnOk.PerformClick()))
+            End Sub, 닫기:=False)
         Assert.Equal("i92", 값("select f_카테고리 from T_Task where f_일정내용 = '출장 정산'"))
-        Console.WriteLine("STEP 27 " & Now.ToString("HH:mm:ss") & " " & String.Join("|", 메시지))
         Assert.Equal("출장비", find.GrdFind.Item(4, 1).Value)
-        Console.WriteLine("STEP 28 " & Now.ToString("HH:mm:ss") & " " & String.Join("|", 메시지))
 
         ' Delete puts it in the recycle bin; it is found no more.
         선택(find, 1)
-        Console.WriteLine("STEP 31 " & Now.ToString("HH:mm:ss") & " " & String.Join("|", 메시지))
         작업(Sub() find.Mnu검색삭제.PerformClick())
-        Console.WriteLine("STEP 32 " & Now.ToString("HH:mm:ss") & " " & String.Join("|", 메시지))
         Assert.NotEqual("0", 값("select f_삭제여부 from T_Task where f_일정내용 = '출장 정산'"))
-        Console.WriteLine("STEP 33 " & Now.ToString("HH:mm:ss") & " " & String.Join("|", 메시지))
         Assert.Equal(1, find.GrdFind.RowCount)
-        Console.WriteLine("STEP 34 " & Now.ToString("HH:mm:ss") & " " & String.Join("|", 메시지))
 
         ' The daily view opens at the found day.
         선택(find, 0)
-        Console.WriteLine("STEP 37 " & Now.ToString("HH:mm:ss") & " " & String.Join("|", 메시지))
         작업(Sub() find.Mnu검색일별이동.PerformClick())
-        Console.WriteLine("STEP 38 " & Now.ToString("HH:mm:ss") & " " & String.Join("|", 메시지))
         Assert.False(find.Visible)
-        Console.WriteLine("STEP 39 " & Now.ToString("HH:mm:ss") & " " & String.Join("|", 메시지))
         Assert.True(폼.FrmDaily.Visible)
-        Console.WriteLine("STEP 40 " & Now.ToString("HH:mm:ss") & " " & String.Join("|", 메시지))
         Assert.Equal(#3/5/2024#, 폼.FrmDaily.MCalen.SelectionStart.Date)
-        Console.WriteLine("STEP 41 " & Now.ToString("HH:mm:ss") & " " & String.Join("|", 메시지))
         Assert.Empty(메시지.Where(Function(m) Not m.Contains("변경하시겠습니까") AndAlso Not m.Contains("휴지통")))
-        Console.WriteLine("STEP 42 " & Now.ToString("HH:mm:ss") & " " & String.Join("|", 메시지))
     End Sub
 
     <Fact>

@@ -47,6 +47,8 @@ Public Class MemoAlarmTests
         ' its owner is gone takes the process down under Mono.
         폼.frmLogin = Nothing
         폼.frmMemoAdd = Nothing
+        폼.frmLink = Nothing
+        폼.frmTodoadd = Nothing
         폼.frmMemo = Nothing
         폼.frmAlarm = Nothing
         폼.frmMemoFind = Nothing
@@ -124,7 +126,7 @@ Public Class MemoAlarmTests
         db.ExecuteNonQuery(sql)
     End Sub
 
-    ' The memo manager as the main window opens it, with one new memo holding text.
+    ' The memo manager (the form the main window shows), with one new memo holding text in its first book.
     Private Function 메모추가(제목 As String, 본문 As String) As frmMemo
         Dim memo As frmMemo = 폼.frmMemo
         memo.Show()

@@ -46,34 +46,47 @@ Public Class WeeklyMonthlyTests
     End Sub
 
     ' Runs show while timers work what it opens: script gets the dialog of type T once it is shown,
-    ' and every message box is recorded and answered.
+    ' and every message box is recorded and answered. Two timers, so that the boxes a script's own
+    ' click opens are answered too.
     Private Sub 대화(Of T As Form)(show As Action, Optional script As Action(Of T) = Nothing)
         Dim acted As Boolean = False
         Dim 시작 As DateTime = DateTime.Now
-        Dim tmr As New System.Windows.Forms.Timer With {.Interval = 100}
-        AddHandler tmr.Tick,
+        Dim tmrMsg As New System.Windows.Forms.Timer With {.Interval = 100}
+        Dim tmrForm As New System.Windows.Forms.Timer With {.Interval = 150}
+        AddHandler tmrMsg.Tick,
             Sub()
                 For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
                     If frm.GetType().Name = "MessageBoxForm" AndAlso frm.Visible Then
                         Dim fld = frm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                         메시지.Add(CStr(fld.GetValue(frm)))
                         frm.DialogResult = If(답.Count > 0, 답.Dequeue(), DialogResult.Yes)
-                    ElseIf Not acted AndAlso script IsNot Nothing AndAlso TypeOf frm Is T AndAlso frm.Visible Then
-                        acted = True
-                        script(DirectCast(frm, T))
-                        If Not frm.IsDisposed AndAlso frm.Visible AndAlso frm.Modal Then frm.Close()
                     ElseIf DateTime.Now > 시작.AddSeconds(60) AndAlso frm.Modal Then
                         메시지.Add("timeout: " & frm.Text)
                         frm.DialogResult = DialogResult.Cancel
                     End If
                 Next
             End Sub
-        tmr.Start()
+        AddHandler tmrForm.Tick,
+            Sub()
+                If acted OrElse script Is Nothing Then Exit Sub
+                For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
+                    If TypeOf frm Is T AndAlso frm.Visible Then
+                        acted = True
+                        script(DirectCast(frm, T))
+                        If Not frm.IsDisposed AndAlso frm.Visible AndAlso frm.Modal Then frm.Close()
+                        Exit For
+                    End If
+                Next
+            End Sub
+        tmrMsg.Start()
+        tmrForm.Start()
         Try
             show()
         Finally
-            tmr.Stop()
-            tmr.Dispose()
+            tmrMsg.Stop()
+            tmrForm.Stop()
+            tmrMsg.Dispose()
+            tmrForm.Dispose()
         End Try
         If script IsNot Nothing Then Assert.True(acted, GetType(T).Name & " was not shown")
     End Sub
@@ -275,6 +288,14 @@ Public Class WeeklyMonthlyTests
             End Sub)
         Assert.Equal("20251120", 값("select f_년월일 from T_Task where f_일정내용 = '분기 결산'"))
         Assert.True(있다(날짜칸(f, "20251120"), "분기 결산"))
+
+        ' The print of the chosen day: the report lists that day's tasks.
+        대화(Of frmReport)(Sub() f.Mnu선택일인쇄.PerformClick(),
+            Sub(r)
+                Assert.Equal("(2025년 11월 20일)", r.txtTitle2.Text)
+                Dim dt As DataTable = DirectCast(r.ReportViewer1.LocalReport.DataSources("DataSet1").Value, DataTable)
+                Assert.Equal({"분기 결산"}, dt.Rows.Cast(Of DataRow).Select(Function(x) CStr(x("f_일정내용"))).ToArray())
+            End Sub)
 
         ' The go-to-date dialog moves the active view.
         대화(Of frmDateMove)(Sub() 폼.frmDateMove.ShowDialog(),
