@@ -20,14 +20,19 @@ run() {
     if [ -n "${DISPLAY:-}" ]; then "$@"; else xvfb-run -a -s "-screen 0 1280x1024x24" "$@"; fi
 }
 passed=0; failed=0
+# Each test class runs in a process of its own: the programs keep their state in shared modules
+# and default form instances, as one run of a program does.
 for t in AutoUpdate FreeScheduler; do
     [ -f bin/$t.Tests.dll ] || continue
-    rm -f bin/$t.Tests.xml
-    (cd bin && run timeout 1800 mono xunit.console.exe $t.Tests.dll -noshadow -noappdomain -verbose -xml $t.Tests.xml)
-    read p f < <(python3 -c "import xml.etree.ElementTree as E,sys; a=E.parse(sys.argv[1]).getroot().find('assembly'); print(a.get('passed'), int(a.get('failed'))+int(a.get('errors')))" bin/$t.Tests.xml 2>/dev/null || echo "0 1")
-    passed=$((passed+p)); failed=$((failed+f))
-    # While FreeScheduler's parts are joined, its failures count only with FS_REQUIRED=1.
-    [ $t = FreeScheduler ] && [ "${FS_REQUIRED:-0}" != 1 ] && { echo "FreeScheduler: $p passed, $f failed (not counted yet)"; failed=$((failed-f)); }
+    for f in Tests/$t.Tests/*Tests.vb; do
+        c=$(basename "$f" .vb); x=bin/$t.Tests.$c.xml
+        rm -f $x
+        (cd bin && run timeout 900 mono xunit.console.exe $t.Tests.dll -noshadow -noappdomain -verbose -class $t.Tests.$c -xml $t.Tests.$c.xml)
+        read p nf < <(python3 -c "import xml.etree.ElementTree as E,sys; a=E.parse(sys.argv[1]).getroot().find('assembly'); print(a.get('passed'), int(a.get('failed'))+int(a.get('errors')))" $x 2>/dev/null || echo "0 1")
+        passed=$((passed+p))
+        # While FreeScheduler's parts are joined, its failures count only with FS_REQUIRED=1.
+        if [ $t = FreeScheduler ] && [ "${FS_REQUIRED:-0}" != 1 ]; then echo "$c: $p passed, $nf failed (not counted yet)"; else failed=$((failed+nf)); fi
+    done
 done
 echo "$passed passed, $failed failed"
 [ $failed -eq 0 ] || status=1
