@@ -107,7 +107,7 @@ Partial Public Class frmJusoMain
 
     Private Sub btnMail_Click(sender As Object, e As EventArgs) Handles btnMail.Click
         Try
-            System.Diagnostics.Process.Start("mailto:" + Trim(txt이메일.Text))
+            Process_Start_Link("mailto:" + Trim(txt이메일.Text))
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
             Exit Sub
@@ -172,7 +172,7 @@ Partial Public Class frmJusoMain
 
                     If Mid(fromAddress, 1, 1) = ";" Then fromAddress = Microsoft.VisualBasic.Right(fromAddress, Len(fromAddress) - 1)
                     If InInoEmailCount <> 0 Then MsgBox("선택한 대상 중에 " & InInoEmailCount & "명이 메일 주소가 없어 누락되었습니다.")
-                    System.Diagnostics.Process.Start("mailto:" + fromAddress)
+                    Process_Start_Link("mailto:" + fromAddress)
                 End If
             End If
 

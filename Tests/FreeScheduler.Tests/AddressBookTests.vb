@@ -12,6 +12,8 @@ Public Class AddressBookTests
     ' Every message box text, in order, and the answers to give (Yes when the queue is empty).
     Private ReadOnly 메시지 As New List(Of String)
     Private ReadOnly 답 As New Queue(Of DialogResult)
+    Private ReadOnly 원래기록 As String = Environment.GetEnvironmentVariable("STUB_OPEN_LOG")
+    Private ReadOnly 원래경로 As String = Environment.GetEnvironmentVariable("PATH")
 
     Public Sub New()
         Directory.CreateDirectory(strWork)
@@ -29,9 +31,12 @@ Public Class AddressBookTests
     Public Sub Dispose() Implements IDisposable.Dispose
         ' Disposed, not closed: its closing looks at the main window's active child, and the main
         ' window is not open here.
+        FreeScheduler.My.MyProject.Forms.frmJusoMain.GrdSelectChangeStop = True
         FreeScheduler.My.MyProject.Forms.frmJusoMain.Dispose()
         FreeScheduler.My.MyProject.Forms.frmJusoMain = Nothing
         If Db_Open_Plag Then DbClose()
+        Environment.SetEnvironmentVariable("STUB_OPEN_LOG", 원래기록)
+        Environment.SetEnvironmentVariable("PATH", 원래경로)
         Try
             Directory.Delete(strWork, True)
         Catch
@@ -286,11 +291,13 @@ Public Class AddressBookTests
         사람추가(f, "라벨하나", "거래처", "", "", "", False)
         사람추가(f, "라벨둘", "거래처", "", "", "", False)
         사람추가(f, "라벨셋", "거래처", "", "", "", False)
-        ' Choose 라벨하나 and 라벨셋 in the address grid.
+        ' Choose 라벨하나 and 라벨셋 in the address grid (the grid's own way of selecting from code).
+        f.GrdSelectChangeStop = True
         f.GrdJuso.ClearSelection()
         For Each r As DataGridViewRow In f.GrdJuso.Rows
             If CStr(r.Cells(1).Value) <> "라벨둘" Then r.Selected = True
         Next
+        f.GrdSelectChangeStop = False
 
         Dim 이름들 As String() = Nothing
         Dim 매개변수 As String = Nothing
@@ -308,5 +315,60 @@ Public Class AddressBookTests
         Assert.Equal({"라벨셋", "라벨하나"}, 이름들)
         ' RptLabel1 takes no title parameters, so the viewer has no error to show.
         Assert.Equal("", 매개변수)
+    End Sub
+    <Fact>
+    Public Sub Mail_ChosenPeopleWithAnAddressGoToTheMailProgram()
+        ' The mail program is the opener of stubs/bin, which logs what it was asked to open.
+        Dim 기록 As String = Path.Combine(strWork, "open.log")
+        Environment.SetEnvironmentVariable("STUB_OPEN_LOG", 기록)
+        Environment.SetEnvironmentVariable("PATH", Path.GetFullPath(Path.Combine(strBin, "..", "stubs", "bin")) & ":" & Environment.GetEnvironmentVariable("PATH"))
+        Dim f As frmJusoMain = 주소록()
+        사람추가(f, "메일하나", "거래처", "", "one@example.com", "", False)
+        사람추가(f, "메일없음", "거래처", "", "", "", False)
+        사람추가(f, "메일둘", "거래처", "", "two@example.com", "", False)
+        f.GrdSelectChangeStop = True
+        f.GrdJuso.SelectAll()
+        f.GrdSelectChangeStop = False
+
+        메시지답(Sub() f.선택한대상에메일보내기ToolStripMenuItem.PerformClick())
+
+        Assert.Contains(메시지, Function(m) m.Contains("1명이 메일 주소가 없어"))
+        Dim 끝 As DateTime = DateTime.Now.AddSeconds(10)
+        Do Until File.Exists(기록) OrElse DateTime.Now > 끝
+            Threading.Thread.Sleep(100)
+        Loop
+        Dim 주소 As String = File.ReadAllText(기록).Trim()
+        Assert.StartsWith("mailto:", 주소)
+        Assert.Equal({"one@example.com", "two@example.com"}, 주소.Substring(7).Split(";"c).OrderBy(Function(x) x).ToArray())
+    End Sub
+    <Fact>
+    Public Sub Tasks_OfAPersonNarrowByTheFilterBoxAndOpenForEditing()
+        Dim f As frmJusoMain = 주소록()
+        사람추가(f, "일정사람", "거래처", "", "", "", False)
+        Dim id As String = f.txtiMiD.Text
+        Dim 오늘 As String = Format(Now, "yyyyMMdd")
+        For Each 내용 In {"거래처 미팅", "점심 약속"}
+            db.ExecuteNonQuery("insert into T_Task (f_년월일,f_시분초,f_종료시간,f_일정내용,f_카테고리,f_연결문자,f_완료,f_이전예고일,f_이후예고일,f_글자굵게,f_글자색,f_글자색여부,f_알람유무,f_링크유무,f_하루종일,f_우선순위,f_입력일시,f_삭제여부,f_인명참여여부) values ('" &
+                               오늘 & "','090000','100000','" & 내용 & "','i0','','0','0','0','0','-16777216','0','0','0','0','0','" & 오늘 & "090000','0','1')")
+            db.ExecuteNonQuery("insert into T_TaskJuso (f_일정코드,f_주소록코드,f_이름,f_그룹,f_구분) values (" &
+                               값("select max(f_id) from T_Task") & "," & id & ",'일정사람','j901','일정')")
+        Next
+        f.FilterTextChange()
+        Assert.Equal(2, f.grdiLjung.Rows.Count)
+
+        ' Typing in the filter box narrows the person's tasks after the box's short delay.
+        f.TxtFilter.Text = "미팅"
+        Dim 끝 As DateTime = DateTime.Now.AddSeconds(10)
+        Do While f.grdiLjung.Rows.Count <> 1 AndAlso DateTime.Now < 끝
+            Application.DoEvents()
+            Threading.Thread.Sleep(50)
+        Loop
+        Assert.Equal({"거래처 미팅"}, f.grdiLjung.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(2).Value)).ToArray())
+
+        ' The task opens in the task dialog for editing.
+        Dim 열린내용 As String = Nothing
+        f.grdiLjung.Rows(0).Selected = True
+        대화(Of frmTaskadd)(Sub() f.Mnu선택일정수정.PerformClick(), Sub(d) 열린내용 = d.txt일정내용.Text)
+        Assert.Equal("거래처 미팅", 열린내용)
     End Sub
 End Class

@@ -118,6 +118,11 @@ Public Class MainTests
         작업(Of Form)(act)
     End Sub
 
+    ' Runs act and checks that it showed a dialog of type T (which is then closed).
+    Private Sub 대화확인(Of T As Form)(act As Action)
+        작업(Of T)(act, Sub(f) 메시지.Add("shown: " & f.Name))
+    End Sub
+
     ' Lets the message loop run (timers included) until cond holds or the time is up.
     Private Function 기다림(cond As Func(Of Boolean), Optional 초 As Integer = 10) As Boolean
         Dim until = DateTime.Now.AddSeconds(초)
@@ -172,6 +177,11 @@ Public Class MainTests
         Assert.True(폼.frmFind.Visible)
         Assert.False(폼.FrmMonthly.Visible)
         Assert.False(main.FilterMenu.Enabled)
+
+        ' Backup, special days and the daily alarm open as dialogs.
+        대화확인(Of frmBackup)(Sub() main.TbtnBackup.PerformClick())
+        대화확인(Of frmHoliday)(Sub() main.TbtnHoliday.PerformClick())
+        대화확인(Of frmmailalarm)(Sub() main.TbtnAlarm.PerformClick())
     End Sub
 
     ' A task of today in a data file.
@@ -326,7 +336,7 @@ Public Class MainTests
         Assert.True(폼.frmJusoMain.Visible)
         작업(Sub() main.Mnu메모관리.PerformClick())
         Assert.True(폼.frmMemo.Visible)
-        작업(Of FrmRecycle)(Sub() main.Menu휴지통.PerformClick(), Sub(f) Assert.True(f.Visible))
+        대화확인(Of FrmRecycle)(Sub() main.Menu휴지통.PerformClick())
     End Sub
 
     <Fact>

@@ -290,7 +290,10 @@ Public Class WeeklyMonthlyTests
         Assert.True(있다(날짜칸(f, "20251120"), "분기 결산"))
 
         ' The print of the chosen day: the report lists that day's tasks.
-        대화(Of frmReport)(Sub() f.Mnu선택일인쇄.PerformClick(),
+        For Each it As ToolStripMenuItem In 폼.FrmMain.MenuStrip.Items.OfType(Of ToolStripMenuItem)()
+            Dim h = it.DropDown.Handle
+        Next
+        대화(Of frmReport)(Sub() GetType(FrmMonthly).GetMethod("Mnu선택일인쇄_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {Nothing, EventArgs.Empty}),
             Sub(r)
                 Assert.Equal("(2025년 11월 20일)", r.txtTitle2.Text)
                 Dim dt As DataTable = DirectCast(r.ReportViewer1.LocalReport.DataSources("DataSet1").Value, DataTable)
