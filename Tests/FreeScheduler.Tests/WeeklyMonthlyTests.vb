@@ -28,6 +28,9 @@ Public Class WeeklyMonthlyTests
         m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & DbFile_Path & "' ;Mode=Share Deny None"
         m_strConn2 = m_strConn
         WriteIni(IniFileName, "fsched", "blnMaximVisible", "False")
+        ' The main window opens this copy too (its data file 2), not the one beside the exe.
+        WriteIni(IniFileName, "fsched", "fsDbPathStart", "2")
+        WriteIni(IniFileName, "fsched", "fsDbPath2", DbFile_Path)
         DbOpen()
     End Sub
 
@@ -45,9 +48,9 @@ Public Class WeeklyMonthlyTests
         End Try
     End Sub
 
-    ' Runs show while timers work what it opens: script gets the dialog of type T once it is shown,
-    ' and every message box is recorded and answered. Two timers, so that the boxes a script's own
-    ' click opens are answered too.
+    ' Runs show while timers work what it opens: script gets the dialog of type T once it is shown
+    ' (it only reads and clicks; the test asserts afterwards), and every message box is recorded
+    ' and answered. Two timers, so that the boxes a script's own click opens are answered too.
     Private Sub 대화(Of T As Form)(show As Action, Optional script As Action(Of T) = Nothing)
         Dim acted As Boolean = False
         Dim 시작 As DateTime = DateTime.Now
@@ -134,6 +137,8 @@ Public Class WeeklyMonthlyTests
         대화(Of Form)(Sub()
                            main.Go월별보기()
                            Application.DoEvents()
+                           ' As a user's pick does: the date box's GotFocus clears the day-click flag first.
+                           폼.FrmMonthly.DayClick_plag = False
                            폼.FrmMonthly.DtpMdate.Value = 날짜
                            Application.DoEvents()
                        End Sub)
@@ -230,12 +235,14 @@ Public Class WeeklyMonthlyTests
         Dim g As DataGridView = 날짜칸(f, "20240509")
         누름(g, "OnClick")
         g.ClearSelection()
+        Dim 일자 As Date
         대화(Of frmTaskadd)(Sub() 누름(g, "OnDoubleClick"),
             Sub(d)
-                Assert.Equal(New Date(2024, 5, 9), d.Dtp일자.Value.Date)
+                일자 = d.Dtp일자.Value.Date
                 d.txt일정내용.Text = "거래처 방문"
                 d.btn저장.PerformClick()
             End Sub)
+        Assert.Equal(New Date(2024, 5, 9), 일자)
         Dim id As String = 값("select f_id from T_Task where f_일정내용 = '거래처 방문' and f_삭제여부 = '0'")
         Assert.Equal("20240509", 값("select f_년월일 from T_Task where f_id = " & id))
         Assert.True(있다(날짜칸(f, "20240509"), "거래처 방문"), String.Join(" | ", 메시지))
@@ -243,12 +250,14 @@ Public Class WeeklyMonthlyTests
         ' A double click on the task's row opens it for editing.
         g = 날짜칸(f, "20240509")
         줄선택(g, "거래처 방문")
+        Dim 원래 As String = ""
         대화(Of frmTaskadd)(Sub() 누름(g, "OnDoubleClick"),
             Sub(d)
-                Assert.Equal("거래처 방문", d.txt일정내용.Text)
+                원래 = d.txt일정내용.Text
                 d.txt일정내용.Text = "거래처 방문 (변경)"
                 d.btn저장.PerformClick()
             End Sub)
+        Assert.Equal("거래처 방문", 원래)
         Assert.Equal("거래처 방문 (변경)", 값("select f_일정내용 from T_Task where f_id = " & id))
         Assert.Equal("1", 값("select count(*) from T_Task"))
         Assert.True(있다(날짜칸(f, "20240509"), "거래처 방문 (변경)"))
@@ -290,15 +299,16 @@ Public Class WeeklyMonthlyTests
         Assert.True(있다(날짜칸(f, "20251120"), "분기 결산"))
 
         ' The print of the chosen day: the report lists that day's tasks.
-        For Each it As ToolStripMenuItem In 폼.FrmMain.MenuStrip.Items.OfType(Of ToolStripMenuItem)()
-            Dim h = it.DropDown.Handle
-        Next
-        대화(Of frmReport)(Sub() GetType(FrmMonthly).GetMethod("Mnu선택일인쇄_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {Nothing, EventArgs.Empty}),
+        Dim 제목 As String = ""
+        Dim 인쇄 As String() = Nothing
+        대화(Of frmReport)(Sub() f.Mnu선택일인쇄.PerformClick(),
             Sub(r)
-                Assert.Equal("(2025년 11월 20일)", r.txtTitle2.Text)
+                제목 = r.txtTitle2.Text
                 Dim dt As DataTable = DirectCast(r.ReportViewer1.LocalReport.DataSources("DataSet1").Value, DataTable)
-                Assert.Equal({"분기 결산"}, dt.Rows.Cast(Of DataRow).Select(Function(x) CStr(x("f_일정내용"))).ToArray())
+                인쇄 = dt.Rows.Cast(Of DataRow).Select(Function(x) CStr(x("f_일정내용"))).ToArray()
             End Sub)
+        Assert.Equal("(2025년 11월 20일)", 제목)
+        Assert.Equal({"분기 결산"}, 인쇄)
 
         ' The go-to-date dialog moves the active view.
         대화(Of frmDateMove)(Sub() 폼.frmDateMove.ShowDialog(),
@@ -320,14 +330,17 @@ Public Class WeeklyMonthlyTests
 
         ' Move: the task goes to the 10th with its notice two days before, its alarm and its link.
         줄선택(날짜칸(f, "20240508"), "보고서 제출")
+        Dim 설명 As String = "", 날짜상태 As String = ""
         대화(Of frmMove)(Sub() f.Mnu일정이동및복사.PerformClick(),
             Sub(d)
-                Assert.Contains("보고서 제출", d.lbl설명.Text)
+                설명 = d.lbl설명.Text
                 d.dtp이동일자.Value = New Date(2024, 5, 10)
-                Assert.Equal("설정일 2일 후", d.lbl날짜상태.Text)
+                날짜상태 = d.lbl날짜상태.Text
                 d.rbtnMove.Checked = True
                 d.btnOk.PerformClick()
             End Sub)
+        Assert.Contains("보고서 제출", 설명)
+        Assert.Equal("설정일 2일 후", 날짜상태)
         Assert.Equal("0", 값("select count(*) from T_Task where f_id = " & id))
         Dim newId As String = 값("select f_id from T_Task where f_일정내용 = '보고서 제출'")
         Assert.Equal("20240510", 값("select f_년월일 from T_Task where f_id = " & newId))
