@@ -354,15 +354,11 @@ Partial Public Class FrmMonthly
         If FilterResult = "1" Then
             FrmMain.FilterMenu.Text = "필터ON(&C)"
             FrmMain.FilterMenu.BackColor = Color.Pink
-            Using font_black As New Font(FrmMain.FilterMenu.Font.FontFamily, 12, FontStyle.Bold)
-                FrmMain.FilterMenu.Font = font_black
-            End Using
+            FrmMain.FilterMenu.Font = New Font(FrmMain.FilterMenu.Font.FontFamily, 12, FontStyle.Bold)
         Else
             FrmMain.FilterMenu.Text = "필터(&C)"
             FrmMain.FilterMenu.BackColor = Color.Transparent
-            Using font_black As New Font(FrmMain.FilterMenu.Font.FontFamily, 9, FontStyle.Regular)
-                FrmMain.FilterMenu.Font = font_black
-            End Using
+            FrmMain.FilterMenu.Font = New Font(FrmMain.FilterMenu.Font.FontFamily, 9, FontStyle.Regular)
         End If
         ' The refreshes run after all filter writes, so anything re-read from the database sees
         ' the new values.

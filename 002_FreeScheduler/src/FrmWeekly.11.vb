@@ -347,15 +347,11 @@ Partial Public Class FrmWeekly
         If Str필터 = "1" Then
             FrmMain.FilterMenu.Text = "필터ON(&C)"
             FrmMain.FilterMenu.BackColor = Color.Pink
-            Using aFont = New Font(FrmMain.FilterMenu.Font.FontFamily, 12, FontStyle.Bold)
-                FrmMain.FilterMenu.Font = aFont
-            End Using
+            FrmMain.FilterMenu.Font = New Font(FrmMain.FilterMenu.Font.FontFamily, 12, FontStyle.Bold)
         Else
             FrmMain.FilterMenu.Text = "필터(&C)"
             FrmMain.FilterMenu.BackColor = Color.Transparent
-            Using aFont = New Font(FrmMain.FilterMenu.Font.FontFamily, 9, FontStyle.Regular)
-                FrmMain.FilterMenu.Font = aFont
-            End Using
+            FrmMain.FilterMenu.Font = New Font(FrmMain.FilterMenu.Font.FontFamily, 9, FontStyle.Regular)
         End If
 
         Call mdl1.Save_DateHourUpdate()

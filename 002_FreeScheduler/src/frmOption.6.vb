@@ -25,13 +25,9 @@ Partial Public Class frmOption
                 FrmMain.Lbl경구.Visible = False
             End If
             If Chk경구글자굵게.Checked = True Then
-                Using sampleFont As New Font(FrmMain.Lbl경구.Font.FontFamily, 9.5, FontStyle.Bold)
-                    FrmMain.Lbl경구.Font = sampleFont
-                End Using
+                FrmMain.Lbl경구.Font = New Font(FrmMain.Lbl경구.Font.FontFamily, 9.5, FontStyle.Bold)
             Else
-                Using sampleFont As New Font(FrmMain.Lbl경구.Font.FontFamily, 9.5, FontStyle.Regular)
-                    FrmMain.Lbl경구.Font = sampleFont
-                End Using
+                FrmMain.Lbl경구.Font = New Font(FrmMain.Lbl경구.Font.FontFamily, 9.5, FontStyle.Regular)
             End If
 
         Catch ex As Exception
