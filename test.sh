@@ -8,13 +8,7 @@ mkdir -p ~/.mono/registry/CurrentUser/software/microsoft/windows/currentversion/
 export MONO_IOMAP=all PATH="$PWD/stubs/bin:$PATH" STUB_OPEN_LOG="${STUB_OPEN_LOG:-$PWD/bin/stub-open.log}"
 status=0
 dotnet build Tests/AutoUpdate.Tests/AutoUpdate.Tests.vbproj -nologo -v q || exit 1
-# Until FreeScheduler compiles whole, its tests are skipped (FS_REQUIRED=1 makes its build count).
-rm -f bin/FreeScheduler.Tests.dll
-if ! dotnet build Tests/FreeScheduler.Tests/FreeScheduler.Tests.vbproj -nologo -v q > bin/FreeScheduler.build.log 2>&1; then
-    echo "FreeScheduler does not build yet: $(grep -c ' error ' bin/FreeScheduler.build.log) error lines; its tests are skipped"
-    rm -f bin/FreeScheduler.Tests.dll
-    [ "${FS_REQUIRED:-0}" = 1 ] && exit 1
-fi
+dotnet build Tests/FreeScheduler.Tests/FreeScheduler.Tests.vbproj -nologo -v q || exit 1
 cp "$(find ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48 -maxdepth 0)"/* bin/
 run() {
     if [ -n "${DISPLAY:-}" ]; then "$@"; else xvfb-run -a -s "-screen 0 1280x1024x24" "$@"; fi
@@ -29,9 +23,7 @@ for t in AutoUpdate FreeScheduler; do
         rm -f $x
         (cd bin && run timeout 900 mono xunit.console.exe $t.Tests.dll -noshadow -noappdomain -verbose -class $t.Tests.$c -xml $t.Tests.$c.xml)
         read p nf < <(python3 -c "import xml.etree.ElementTree as E,sys; a=E.parse(sys.argv[1]).getroot().find('assembly'); print(a.get('passed'), int(a.get('failed'))+int(a.get('errors')))" $x 2>/dev/null || echo "0 1")
-        passed=$((passed+p))
-        # While FreeScheduler's parts are joined, its failures count only with FS_REQUIRED=1.
-        if [ $t = FreeScheduler ] && [ "${FS_REQUIRED:-0}" != 1 ]; then echo "$c: $p passed, $nf failed (not counted yet)"; else failed=$((failed+nf)); fi
+        passed=$((passed+p)); failed=$((failed+nf))
     done
 done
 echo "$passed passed, $failed failed"

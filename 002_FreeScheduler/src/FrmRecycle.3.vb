@@ -124,25 +124,25 @@ Partial Public Class FrmRecycle
             Select Case 종류
                 Case "일정"
                     제목 = {"종류", "삭제일자", "카테고리", "일자", "내용", "알람", "완료", ""}
-                    SQL = "Select f_일정내용 from T_Task where str(f_id) = '" & Str(아이디) & "'"
+                    SQL = "Select f_일정내용 from T_Task where f_id = ?"
                 Case "추진"
                     제목 = {"종류", "삭제일자", "카테고리", "시작일", "내용", "", "", ""}
-                    SQL = "Select f_추진내용 from T_TodoTask where str(f_id) = '" & Str(아이디) & "'"
+                    SQL = "Select f_추진내용 from T_TodoTask where f_id = ?"
                 Case "일메모"
                     제목 = {"종류", "삭제일자", "", "일자", "메모", "", "", ""}
-                    SQL = "Select f_일메모 from T_Daymemo where str(f_id) = '" & Str(아이디) & "'"
+                    SQL = "Select f_일메모 from T_Daymemo where f_id = ?"
                 Case "월메모"
                     제목 = {"종류", "삭제일자", "", "년월", "메모", "", "", ""}
-                    SQL = "Select f_월메모 from T_Monthmemo where str(f_id) = '" & Str(아이디) & "'"
+                    SQL = "Select f_월메모 from T_Monthmemo where f_id = ?"
                 Case "특기"
                     제목 = {"종류", "삭제일자", "카테고리", "일자", "내용", "", "", ""}
-                    SQL = "Select f_특기내용 from T_Holiday where str(f_id) = '" & Str(아이디) & "'"
+                    SQL = "Select f_특기내용 from T_Holiday where f_id = ?"
                 Case "주소록"
                     제목 = {"종류", "삭제일자", "그룹", "", "성명", "휴대폰", "회사명", "직책"}
-                    SQL = "Select f_메모 from T_Juso where str(f_id) = '" & Str(아이디) & "'"
+                    SQL = "Select f_메모 from T_Juso where f_id = ?"
                 Case Else
                     제목 = {"종류", "삭제일자", "제목", "", "내용", "", "", ""}
-                    SQL = "Select f_본문텍스트 from T_Memo where str(f_id) = '" & Str(아이디) & "'"
+                    SQL = "Select f_본문텍스트 from T_Memo where f_id = ?"
             End Select
 
             ' Columns 2 to 9 become caption and value lines; blank captions are skipped.
@@ -157,7 +157,9 @@ Partial Public Class FrmRecycle
             Next
 
             If Db_Open_Plag = False Then DbOpen()
-            txt22.Text = Convert.ToString(db.ExecuteScalar(SQL))
+            Dim cmd As New OleDb.OleDbCommand(SQL, db.Conn)
+            cmd.Parameters.AddWithValue("@id", 아이디)
+            txt22.Text = Convert.ToString(cmd.ExecuteScalar())
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
         End Try

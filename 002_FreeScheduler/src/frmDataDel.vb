@@ -65,7 +65,6 @@ Public Class frmDataDel
         Dim i건수 As Integer
         Dim Reader As OleDb.OleDbDataReader
         Dim SanghoCode As String
-        Dim strSql As String
 
         Try
             Select Case str종류
@@ -111,13 +110,12 @@ Public Class frmDataDel
                 Do While Reader.Read
                     SanghoCode = Reader("f_id")
                     If str종류 = "일정" Then
-                        strSql = "delete from T_Halalarm where str(f_일정코드) = '" & Str(SanghoCode) & "'"
-                        db.ExecuteNonQuery(strSql)
-                        strSql = "delete from T_TaskJuso where str(f_일정코드) = '" & Str(SanghoCode) & "' and f_구분 = '일정'"
-                        db.ExecuteNonQuery(strSql)
+                        자료명령("delete from T_Halalarm where f_일정코드 = ?", SanghoCode).ExecuteNonQuery()
+                        자료명령("delete from T_TaskJuso where f_일정코드 = ? and f_구분 = '일정'", SanghoCode).ExecuteNonQuery()
                     End If
-                    strSql = "delete from T_Link where str(f_코드) = '" & Str(SanghoCode) & "' and f_구분 = '" & str종류 & "'"
-                    db.ExecuteNonQuery(strSql)
+                    Dim cmd As OleDb.OleDbCommand = 자료명령("delete from T_Link where f_코드 = ? and f_구분 = ?", SanghoCode)
+                    cmd.Parameters.AddWithValue("@구분", str종류)
+                    cmd.ExecuteNonQuery()
                 Loop
                 Reader.Close()
             End If
