@@ -8,7 +8,7 @@ Public Class AddressBookTests
     Implements IDisposable
 
     Private ReadOnly strBin As String = AppDomain.CurrentDomain.BaseDirectory
-    Private ReadOnly strWork As String = Path.Combine(Path.GetTempPath(), "juso-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly strWork As String = 작업폴더("juso")
     ' Every message box text, in order, and the answers to give (Yes when the queue is empty).
     Private ReadOnly 메시지 As New List(Of String)
     Private ReadOnly 답 As New Queue(Of DialogResult)
@@ -16,13 +16,8 @@ Public Class AddressBookTests
     Private ReadOnly 원래경로 As String = Environment.GetEnvironmentVariable("PATH")
 
     Public Sub New()
-        Directory.CreateDirectory(strWork)
-        If Db_Open_Plag Then DbClose()
-        File.Copy(Path.Combine(strBin, "fsched.mdb"), Path.Combine(strWork, "fsched.mdb"))
-        IniFileName = Path.Combine(strWork, "fsched.ini")
-        DbFile_Path = Path.Combine(strWork, "fsched.mdb")
-        m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & DbFile_Path & "' ;Mode=Share Deny None"
-        m_strConn2 = m_strConn
+        작업준비(strWork)
+        자료연결(자료사본(Path.Combine(strWork, "fsched.mdb")))
         DbOpen()
         그룹추가("j901", "거래처")
         그룹추가("j902", "친구")
@@ -37,20 +32,12 @@ Public Class AddressBookTests
         If Db_Open_Plag Then DbClose()
         Environment.SetEnvironmentVariable("STUB_OPEN_LOG", 원래기록)
         Environment.SetEnvironmentVariable("PATH", 원래경로)
-        Try
-            Directory.Delete(strWork, True)
-        Catch
-        End Try
+        폴더삭제(strWork)
     End Sub
 
     Private Sub 그룹추가(코드 As String, 이름 As String)
         db.ExecuteNonQuery("insert into T_Categori (f_코드,f_소속,f_이름,f_필터,f_카테고리색,f_카테고리글자색,f_카테고리순서) values ('" & 코드 & "','주소록','" & 이름 & "','1','-1','-16777216',9)")
     End Sub
-
-    Private Function 값(sql As String) As String
-        If Not Db_Open_Plag Then DbOpen()
-        Return Convert.ToString(db.ExecuteScalar(sql))
-    End Function
 
     ' The address book window as the main window opens it, shown and loaded.
     Private Function 주소록() As frmJusoMain
@@ -91,9 +78,8 @@ Public Class AddressBookTests
             Sub()
                 For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
                     If Not frm.Visible Then Continue For
-                    If frm.GetType().Name = "MessageBoxForm" Then
-                        Dim fld = frm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                        메시지.Add(CStr(fld.GetValue(frm)))
+                    If 메시지상자(frm) Then
+                        메시지.Add(메시지글(frm))
                         frm.DialogResult = If(답.Count > 0, 답.Dequeue(), DialogResult.Yes)
                     ElseIf frm.GetType().Name = "DialogForm" AndAlso 열파일 IsNot Nothing Then
                         ' Mono's file dialog: the name typed in its file name box, then Open.

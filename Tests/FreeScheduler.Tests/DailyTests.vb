@@ -7,98 +7,37 @@ Imports FreeScheduler
 Public Class DailyTests
     Implements IDisposable
 
-    Private ReadOnly strBin As String = AppDomain.CurrentDomain.BaseDirectory
-    Private ReadOnly strWork As String = Path.Combine(Path.GetTempPath(), "daily-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly strWork As String = 작업폴더("daily")
     ' Every message box text, in order, and the answers to give (Yes when the queue is empty).
     Private ReadOnly 메시지 As New List(Of String)
     Private ReadOnly 답 As New Queue(Of DialogResult)
 
-    Private Shared ReadOnly Property 폼 As FreeScheduler.My.MyProject.MyForms
-        Get
-            Return FreeScheduler.My.MyProject.Forms
-        End Get
-    End Property
-
     Public Sub New()
-        Directory.CreateDirectory(strWork)
-        If Db_Open_Plag Then DbClose()
-        File.Copy(Path.Combine(strBin, "fsched.mdb"), Path.Combine(strWork, "fsched.mdb"))
-        IniFileName = Path.Combine(strWork, "fsched.ini")
-        DbFile_Path = Path.Combine(strWork, "fsched.mdb")
-        m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & DbFile_Path & "' ;Mode=Share Deny None"
-        m_strConn2 = m_strConn
-        WriteIni(IniFileName, "fsched", "blnMaximVisible", "False")
-        WriteIni(IniFileName, "fsched", "strFirstscreen", "day")
+        작업준비(strWork)
+        자료연결(자료사본(Path.Combine(strWork, "fsched.mdb")))
+        설정("blnMaximVisible", "False")
+        설정("strFirstscreen", "day")
         ' The main window opens the data file the settings name: the copy, as data file 2.
-        WriteIni(IniFileName, "fsched", "fsDbPathStart", "2")
-        WriteIni(IniFileName, "fsched", "fsDbPath2", DbFile_Path)
+        설정("fsDbPathStart", "2")
+        설정("fsDbPath2", DbFile_Path)
         DbOpen()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
-            frm.Dispose()
-        Next
+        폼정리()
         폼.FrmDaily = Nothing
         폼.frmDayMemo = Nothing
         폼.FrmMain = Nothing
         If Db_Open_Plag Then DbClose()
-        Try
-            Directory.Delete(strWork, True)
-        Catch
-        End Try
+        폴더삭제(strWork)
     End Sub
 
     ' Runs show (which opens a modal dialog of the program, or a message box) while timers work
     ' it: script gets the dialog of type T once it is shown, and every message box is recorded and
     ' answered (by a timer of its own, so boxes the script opens are answered too).
     Private Sub 대화(Of T As Form)(show As Action, Optional script As Action(Of T) = Nothing)
-        Dim acted As Boolean = False
-        Dim 시작 As DateTime = DateTime.Now
-        Dim tmrMsg As New System.Windows.Forms.Timer With {.Interval = 100}
-        Dim tmrForm As New System.Windows.Forms.Timer With {.Interval = 150}
-        AddHandler tmrMsg.Tick,
-            Sub()
-                For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
-                    If frm.GetType().Name = "MessageBoxForm" AndAlso frm.Visible Then
-                        Dim fld = frm.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                        메시지.Add(CStr(fld.GetValue(frm)))
-                        frm.DialogResult = If(답.Count > 0, 답.Dequeue(), DialogResult.Yes)
-                    ElseIf DateTime.Now > 시작.AddSeconds(60) AndAlso frm.Modal Then
-                        메시지.Add("timeout: " & frm.Text)
-                        frm.DialogResult = DialogResult.Cancel
-                    End If
-                Next
-            End Sub
-        AddHandler tmrForm.Tick,
-            Sub()
-                If acted OrElse script Is Nothing Then Exit Sub
-                For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
-                    If TypeOf frm Is T AndAlso frm.Visible Then
-                        acted = True
-                        script(DirectCast(frm, T))
-                        If Not frm.IsDisposed AndAlso frm.Visible AndAlso frm.Modal Then frm.Close()
-                        Exit For
-                    End If
-                Next
-            End Sub
-        tmrMsg.Start()
-        tmrForm.Start()
-        Try
-            show()
-        Finally
-            tmrMsg.Stop()
-            tmrForm.Stop()
-            tmrMsg.Dispose()
-            tmrForm.Dispose()
-        End Try
-        If script IsNot Nothing Then Assert.True(acted, GetType(T).Name & " was not shown")
+        TestSupport.대화(Of T)(메시지, 답, show, script)
     End Sub
-
-    Private Function 값(sql As String) As String
-        If Not Db_Open_Plag Then DbOpen()
-        Return Convert.ToString(db.ExecuteScalar(sql))
-    End Function
 
     ' The main window and its daily view, on the given day.
     Private Function 일별화면(날짜 As Date) As FrmDaily

@@ -7,33 +7,24 @@ Imports FreeScheduler
 Public Class DataCareTests
     Implements IDisposable
 
-    Private ReadOnly strBin As String = AppDomain.CurrentDomain.BaseDirectory
-    Private ReadOnly strWork As String = Path.Combine(Path.GetTempPath(), "care-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly strWork As String = 작업폴더("care")
     ' Every message box text, in order, and the answers to give (Yes when the queue is empty).
     Private ReadOnly 메시지 As New List(Of String)
     Private ReadOnly 답 As New Queue(Of DialogResult)
     Private ftp서버 As Process
 
     Public Sub New()
-        Directory.CreateDirectory(strWork)
         ' The options screen reads the start-with-Windows value under this key, which Windows has.
         Microsoft.Win32.Registry.CurrentUser.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run").Close()
-        If Db_Open_Plag Then DbClose()
-        File.Copy(Path.Combine(strBin, "fsched.mdb"), Path.Combine(strWork, "fsched.mdb"))
-        IniFileName = Path.Combine(strWork, "fsched.ini")
-        DbFile_Path = Path.Combine(strWork, "fsched.mdb")
-        m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & DbFile_Path & "' ;Mode=Share Deny None"
-        m_strConn2 = m_strConn
+        작업준비(strWork)
+        자료연결(자료사본(Path.Combine(strWork, "fsched.mdb")))
         DbOpen()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         If ftp서버 IsNot Nothing AndAlso Not ftp서버.HasExited Then ftp서버.Kill() : ftp서버.WaitForExit()
         If Db_Open_Plag Then DbClose()
-        Try
-            Directory.Delete(strWork, True)
-        Catch
-        End Try
+        폴더삭제(strWork)
     End Sub
 
     ' Runs show (which opens a modal dialog of the program) while timers work it: script gets the
@@ -48,9 +39,8 @@ Public Class DataCareTests
         AddHandler tmrMsg.Tick,
             Sub()
                 For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
-                    If frm.GetType().Name = "MessageBoxForm" AndAlso frm.Visible Then
-                        Dim fld = frm.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                        메시지.Add(CStr(fld.GetValue(frm)))
+                    If 메시지상자(frm) AndAlso frm.Visible Then
+                        메시지.Add(메시지글(frm))
                         frm.DialogResult = If(답.Count > 0, 답.Dequeue(), DialogResult.Yes)
                     ElseIf DateTime.Now > 시작.AddSeconds(60) AndAlso frm.Modal Then
                         ' A dialog nobody works: closing it keeps the run from hanging.
@@ -63,7 +53,7 @@ Public Class DataCareTests
             Sub()
                 If acted Then Exit Sub
                 ' A message box still open means the dialog is still loading or busy.
-                If Application.OpenForms.Cast(Of Form).Any(Function(m) m.GetType().Name = "MessageBoxForm") Then Exit Sub
+                If Application.OpenForms.Cast(Of Form).Any(Function(m) 메시지상자(m)) Then Exit Sub
                 For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
                     If TypeOf frm Is T AndAlso frm.Visible Then
                         acted = True

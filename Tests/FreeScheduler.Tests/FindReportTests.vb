@@ -8,24 +8,15 @@ Imports Microsoft.Reporting.WinForms
 Public Class FindReportTests
     Implements IDisposable
 
-    Private ReadOnly strBin As String = AppDomain.CurrentDomain.BaseDirectory
-    Private ReadOnly strWork As String = Path.Combine(Path.GetTempPath(), "find-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly strWork As String = 작업폴더("find")
     Private ReadOnly 자료 As String = Path.Combine(strWork, "fsched.mdb")
     ' Every message box text, in order; file dialogs are answered with 저장파일.
     Private ReadOnly 메시지 As New List(Of String)
     Private 저장파일 As String = ""
 
-    Private Shared ReadOnly Property 폼 As FreeScheduler.My.MyProject.MyForms
-        Get
-            Return FreeScheduler.My.MyProject.Forms
-        End Get
-    End Property
-
     Public Sub New()
-        Directory.CreateDirectory(strWork)
-        If Db_Open_Plag Then DbClose()
-        File.Copy(Path.Combine(strBin, "fsched.mdb"), 자료)
-        IniFileName = Path.Combine(strWork, "fsched.ini")
+        작업준비(strWork)
+        자료사본(자료)
         설정("fsDbPathStart", "2")
         설정("fsDbPath2", 자료)
         설정("strFirstscreen", "day")
@@ -36,16 +27,12 @@ Public Class FindReportTests
             설정(키, "True")
         Next
         Environment.SetEnvironmentVariable("STUB_OPEN_LOG", Path.Combine(strWork, "open.log"))
-        DbFile_Path = 자료
-        m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & 자료 & "' ;Mode=Share Deny None"
-        m_strConn2 = m_strConn
+        자료연결(자료)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Bln_DB처음연결 = False
-        For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
-            frm.Dispose()
-        Next
+        폼정리()
         폼.FrmMain = Nothing
         폼.FrmDaily = Nothing
         폼.FrmWeekly = Nothing
@@ -55,14 +42,7 @@ Public Class FindReportTests
         폼.frmPrint = Nothing
         폼.frmFilter = Nothing
         If Db_Open_Plag Then DbClose()
-        Try
-            Directory.Delete(strWork, True)
-        Catch
-        End Try
-    End Sub
-
-    Private Sub 설정(키 As String, 값 As String)
-        WriteIni(IniFileName, "fsched", 키, 값)
+        폴더삭제(strWork)
     End Sub
 
     ' Runs act while a timer works what it opens: message boxes are recorded and answered Yes, a
@@ -75,9 +55,8 @@ Public Class FindReportTests
         AddHandler tmr.Tick,
             Sub()
                 For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
-                    If frm.GetType().Name = "MessageBoxForm" AndAlso frm.Visible Then
-                        Dim fld = frm.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                        메시지.Add(CStr(fld.GetValue(frm)))
+                    If 메시지상자(frm) AndAlso frm.Visible Then
+                        메시지.Add(메시지글(frm))
                         frm.DialogResult = DialogResult.Yes
                     ElseIf frm.GetType().Name = "DialogForm" AndAlso frm.Visible Then
                         frm.Controls.OfType(Of ComboBox).First(Function(c) c.Text.StartsWith("통합검색")).Text = 저장파일
@@ -107,24 +86,8 @@ Public Class FindReportTests
         작업(Of Form)(act)
     End Sub
 
-    Private Function 기다림(cond As Func(Of Boolean), Optional 초 As Integer = 10) As Boolean
-        Dim until = DateTime.Now.AddSeconds(초)
-        Do Until cond() OrElse DateTime.Now > until
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
-        Return cond()
-    End Function
-
-    Private Function 값(sql As String) As String
-        If Not Db_Open_Plag Then DbOpen()
-        Return Convert.ToString(db.ExecuteScalar(sql))
-    End Function
-
     Private Sub 실행(sql As String)
-        Dim c As New Clscdb("Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & 자료 & "' ;Mode=Share Deny None")
-        c.ExecuteNonQuery(sql)
-        c.Close()
+        연결실행(연결문자열(자료), sql)
     End Sub
 
     Private Sub 일정(내용 As String, 년월일 As String, Optional 카테고리 As String = "i0", Optional 연결문자 As String = "", Optional 삭제여부 As String = "0")

@@ -7,95 +7,40 @@ Imports FreeScheduler
 Public Class FoundationTests
     Implements IDisposable
 
-    Private ReadOnly strBin As String = AppDomain.CurrentDomain.BaseDirectory
-    Private ReadOnly strWork As String = Path.Combine(Path.GetTempPath(), "found-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly strWork As String = 작업폴더("found")
     Private ReadOnly 자료 As String = Path.Combine(strWork, "data2.mdb")
     ' Every message box text, in order.
     Private ReadOnly 메시지 As New List(Of String)
 
-    Private Shared ReadOnly Property 폼 As FreeScheduler.My.MyProject.MyForms
-        Get
-            Return FreeScheduler.My.MyProject.Forms
-        End Get
-    End Property
-
     Public Sub New()
-        Directory.CreateDirectory(strWork)
-        If Db_Open_Plag Then DbClose()
-        File.Copy(Path.Combine(strBin, "fsched.mdb"), 자료)
-        IniFileName = Path.Combine(strWork, "fsched.ini")
-        DbFile_Path = 자료
-        m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & 자료 & "' ;Jet OLEDB:Database Password=YOUR_DB_PASSWORD; Mode=Share Deny None"
-        m_strConn2 = m_strConn
-        WriteIni(IniFileName, "fsched", "MainRunYmd", Format(Now, "yyyyMMdd"))
-        WriteIni(IniFileName, "fsched", "blnMaximVisible", "False")
+        작업준비(strWork)
+        자료연결(자료사본(자료), 암호:="YOUR_DB_PASSWORD")
+        설정("MainRunYmd", Format(Now, "yyyyMMdd"))
+        설정("blnMaximVisible", "False")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Bln_DB처음연결 = False
-        For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
-            frm.Dispose()
-        Next
+        폼정리()
         폼.FrmMain = Nothing
         폼.FrmDaily = Nothing
         폼.FrmWeekly = Nothing
         폼.FrmMonthly = Nothing
         폼.frmLogin = Nothing
         If Db_Open_Plag Then DbClose()
-        Try
-            Directory.Delete(strWork, True)
-        Catch
-        End Try
+        폴더삭제(strWork)
     End Sub
 
     ' Runs act while timers work what it opens: every message box is recorded and answered OK, and
     ' script gets the first shown form of type T. Two timers, since a timer's tick does not come
     ' again while its handler waits on a message box.
     Private Sub 작업(Of T As Form)(act As Action, Optional script As Action(Of T) = Nothing)
-        Dim acted As Boolean = False
-        Dim tmrMsg As New System.Windows.Forms.Timer With {.Interval = 100}
-        Dim tmrForm As New System.Windows.Forms.Timer With {.Interval = 150}
-        AddHandler tmrMsg.Tick,
-            Sub()
-                For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
-                    If frm.GetType().Name = "MessageBoxForm" AndAlso frm.Visible Then
-                        Dim fld = frm.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                        메시지.Add(CStr(fld.GetValue(frm)))
-                        frm.DialogResult = DialogResult.OK
-                    End If
-                Next
-            End Sub
-        AddHandler tmrForm.Tick,
-            Sub()
-                If acted OrElse script Is Nothing Then Exit Sub
-                For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
-                    If TypeOf frm Is T AndAlso frm.Visible Then
-                        acted = True
-                        script(DirectCast(frm, T))
-                        Exit For
-                    End If
-                Next
-            End Sub
-        tmrMsg.Start()
-        tmrForm.Start()
-        Try
-            act()
-            Application.DoEvents()
-        Finally
-            tmrMsg.Stop()
-            tmrForm.Stop()
-            tmrMsg.Dispose()
-            tmrForm.Dispose()
-        End Try
-        If script IsNot Nothing Then Assert.True(acted, GetType(T).Name & " was not shown: " & String.Join(" | ", 메시지))
+        TestSupport.대화(Of T)(메시지, Nothing, act, script, 끝에DoEvents:=True, 기본답:=DialogResult.OK,
+                               제한초:=0, 모달닫기:=False, 실패에메시지:=True)
     End Sub
 
     Private Sub 실행(ParamArray sqls As String())
-        Dim c As New Clscdb(m_strConn)
-        For Each strSql As String In sqls
-            c.ExecuteNonQuery(strSql)
-        Next
-        c.Close()
+        연결실행(m_strConn, sqls)
     End Sub
 
     <Fact>

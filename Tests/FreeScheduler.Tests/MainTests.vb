@@ -7,8 +7,7 @@ Imports FreeScheduler
 Public Class MainTests
     Implements IDisposable
 
-    Private ReadOnly strBin As String = AppDomain.CurrentDomain.BaseDirectory
-    Private ReadOnly strWork As String = Path.Combine(Path.GetTempPath(), "main-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly strWork As String = 작업폴더("main")
     Private ReadOnly 자료2 As String = Path.Combine(strWork, "data2.mdb")
     Private ReadOnly 자료3 As String = Path.Combine(strWork, "data3.mdb")
     Private ReadOnly 백업폴더 As String = Path.Combine(strWork, "backup")
@@ -20,19 +19,12 @@ Public Class MainTests
     Private ReadOnly 오류 As New List(Of Exception)
     Private ReadOnly 오류처리 As Threading.ThreadExceptionEventHandler = Sub(s, e) 오류.Add(e.Exception)
 
-    Private Shared ReadOnly Property 폼 As FreeScheduler.My.MyProject.MyForms
-        Get
-            Return FreeScheduler.My.MyProject.Forms
-        End Get
-    End Property
-
     Public Sub New()
         AddHandler Application.ThreadException, 오류처리
         Directory.CreateDirectory(백업폴더)
-        If Db_Open_Plag Then DbClose()
-        File.Copy(Path.Combine(strBin, "fsched.mdb"), 자료2)
-        File.Copy(Path.Combine(strBin, "fsched.mdb"), 자료3)
-        IniFileName = Path.Combine(strWork, "fsched.ini")
+        작업준비(strWork)
+        자료사본(자료2)
+        자료사본(자료3)
         설정("fsDbPathStart", "2")
         설정("fsDbPath2", 자료2)
         설정("fsDbPath3", 자료3)
@@ -45,9 +37,7 @@ Public Class MainTests
     Public Sub Dispose() Implements IDisposable.Dispose
         ' With the connection flag off the main window's closing does nothing (no exit steps, no End).
         Bln_DB처음연결 = False
-        For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
-            frm.Dispose()
-        Next
+        폼정리()
         폼.FrmMain = Nothing
         폼.FrmDaily = Nothing
         폼.FrmWeekly = Nothing
@@ -57,61 +47,14 @@ Public Class MainTests
         폼.frmMemo = Nothing
         If Db_Open_Plag Then DbClose()
         RemoveHandler Application.ThreadException, 오류처리
-        Try
-            Directory.Delete(strWork, True)
-        Catch
-        End Try
-    End Sub
-
-    Private Sub 설정(키 As String, 값 As String)
-        WriteIni(IniFileName, "fsched", 키, 값)
+        폴더삭제(strWork)
     End Sub
 
     ' Runs act while timers work what it opens: every message box is recorded and answered, and
     ' script gets the first shown form of type T (a modal one is closed afterwards). Two timers, since
     ' a timer's tick does not come again while its handler waits in a message box of script.
     Private Sub 작업(Of T As Form)(act As Action, Optional script As Action(Of T) = Nothing)
-        Dim acted As Boolean = False
-        Dim 시작 As DateTime = DateTime.Now
-        Dim tmrMsg As New System.Windows.Forms.Timer With {.Interval = 100}
-        Dim tmrForm As New System.Windows.Forms.Timer With {.Interval = 150}
-        AddHandler tmrMsg.Tick,
-            Sub()
-                For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
-                    If frm.GetType().Name = "MessageBoxForm" AndAlso frm.Visible Then
-                        Dim fld = frm.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                        메시지.Add(CStr(fld.GetValue(frm)))
-                        frm.DialogResult = If(답.Count > 0, 답.Dequeue(), DialogResult.Yes)
-                    ElseIf DateTime.Now > 시작.AddSeconds(60) AndAlso frm.Modal Then
-                        메시지.Add("timeout: " & frm.Text)
-                        frm.DialogResult = DialogResult.Cancel
-                    End If
-                Next
-            End Sub
-        AddHandler tmrForm.Tick,
-            Sub()
-                If acted OrElse script Is Nothing Then Exit Sub
-                For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
-                    If TypeOf frm Is T AndAlso frm.Visible Then
-                        acted = True
-                        script(DirectCast(frm, T))
-                        If Not frm.IsDisposed AndAlso frm.Visible AndAlso frm.Modal Then frm.Close()
-                        Exit For
-                    End If
-                Next
-            End Sub
-        tmrMsg.Start()
-        tmrForm.Start()
-        Try
-            act()
-            Application.DoEvents()
-        Finally
-            tmrMsg.Stop()
-            tmrForm.Stop()
-            tmrMsg.Dispose()
-            tmrForm.Dispose()
-        End Try
-        If script IsNot Nothing Then Assert.True(acted, GetType(T).Name & " was not shown: " & String.Join(" | ", 메시지))
+        TestSupport.대화(Of T)(메시지, 답, act, script, 끝에DoEvents:=True, 실패에메시지:=True)
     End Sub
 
     Private Sub 작업(act As Action)
@@ -123,16 +66,6 @@ Public Class MainTests
         작업(Of T)(act, Sub(f) 메시지.Add("shown: " & f.Name))
     End Sub
 
-    ' Lets the message loop run (timers included) until cond holds or the time is up.
-    Private Function 기다림(cond As Func(Of Boolean), Optional 초 As Integer = 10) As Boolean
-        Dim until = DateTime.Now.AddSeconds(초)
-        Do Until cond() OrElse DateTime.Now > until
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
-        Return cond()
-    End Function
-
     ' Shows the main window as the program's start does; its Load opens the data file.
     Private Function 시작() As FrmMain
         Dim main As FrmMain = 폼.FrmMain
@@ -140,17 +73,8 @@ Public Class MainTests
         Return main
     End Function
 
-    Private Function 값(sql As String) As String
-        If Not Db_Open_Plag Then DbOpen()
-        Return Convert.ToString(db.ExecuteScalar(sql))
-    End Function
-
     Private Sub 실행(파일 As String, ParamArray sqls As String())
-        Dim c As New Clscdb("Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & 파일 & "' ;Mode=Share Deny None")
-        For Each 문 In sqls
-            c.ExecuteNonQuery(문)
-        Next
-        c.Close()
+        연결실행(연결문자열(파일), sqls)
     End Sub
 
     <Fact>

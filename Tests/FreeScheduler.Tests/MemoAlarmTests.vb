@@ -7,29 +7,17 @@ Imports FreeScheduler
 Public Class MemoAlarmTests
     Implements IDisposable
 
-    Private ReadOnly strBin As String = AppDomain.CurrentDomain.BaseDirectory
-    Private ReadOnly strWork As String = Path.Combine(Path.GetTempPath(), "memo-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly strWork As String = 작업폴더("memo")
     ' Every message box text, in order, and the answers to give (Yes when the queue is empty).
     Private ReadOnly 메시지 As New List(Of String)
     Private ReadOnly 답 As New Queue(Of DialogResult)
     Private ReadOnly tmr응답 As New System.Windows.Forms.Timer With {.Interval = 100}
 
-    Private Shared ReadOnly Property 폼 As FreeScheduler.My.MyProject.MyForms
-        Get
-            Return FreeScheduler.My.MyProject.Forms
-        End Get
-    End Property
-
     Public Sub New()
-        Directory.CreateDirectory(strWork)
-        If Db_Open_Plag Then DbClose()
-        File.Copy(Path.Combine(strBin, "fsched.mdb"), Path.Combine(strWork, "fsched.mdb"))
-        IniFileName = Path.Combine(strWork, "fsched.ini")
-        DbFile_Path = Path.Combine(strWork, "fsched.mdb")
-        m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & DbFile_Path & "' ;Mode=Share Deny None"
-        m_strConn2 = m_strConn
+        작업준비(strWork)
+        자료연결(자료사본(Path.Combine(strWork, "fsched.mdb")))
         ' The main window's clock tick also turns the quotes; they stay off here.
-        WriteIni(IniFileName, "fsched", "blnMaximVisible", "False")
+        설정("blnMaximVisible", "False")
         DbOpen()
         AddHandler tmr응답.Tick, AddressOf 응답
         tmr응답.Start()
@@ -57,19 +45,15 @@ Public Class MemoAlarmTests
         tmr응답.Stop()
         tmr응답.Dispose()
         If Db_Open_Plag Then DbClose()
-        Try
-            Directory.Delete(strWork, True)
-        Catch
-        End Try
+        폴더삭제(strWork)
     End Sub
 
     ' Every message box the program shows while a test runs is recorded and answered (Yes, or the
     ' next queued answer).
     Private Sub 응답(sender As Object, e As EventArgs)
         For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If frm.GetType().Name = "MessageBoxForm" AndAlso frm.Visible Then
-                Dim fld = frm.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                메시지.Add(CStr(fld.GetValue(frm)))
+            If 메시지상자(frm) AndAlso frm.Visible Then
+                메시지.Add(메시지글(frm))
                 frm.DialogResult = If(답.Count > 0, 답.Dequeue(), DialogResult.Yes)
             End If
         Next
@@ -115,11 +99,6 @@ Public Class MemoAlarmTests
         If 오류 IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(오류).Throw()
         Assert.True(acted, GetType(T).Name & " was not shown")
     End Sub
-
-    Private Function 값(sql As String) As String
-        If Not Db_Open_Plag Then DbOpen()
-        Return Convert.ToString(db.ExecuteScalar(sql))
-    End Function
 
     Private Sub 실행(sql As String)
         If Not Db_Open_Plag Then DbOpen()

@@ -7,97 +7,36 @@ Imports FreeScheduler
 Public Class WeeklyMonthlyTests
     Implements IDisposable
 
-    Private ReadOnly strBin As String = AppDomain.CurrentDomain.BaseDirectory
-    Private ReadOnly strWork As String = Path.Combine(Path.GetTempPath(), "wm-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly strWork As String = 작업폴더("wm")
     ' Every message box text, in order, and the answers to give (Yes when the queue is empty).
     Private ReadOnly 메시지 As New List(Of String)
     Private ReadOnly 답 As New Queue(Of DialogResult)
 
-    Private Shared ReadOnly Property 폼 As FreeScheduler.My.MyProject.MyForms
-        Get
-            Return FreeScheduler.My.MyProject.Forms
-        End Get
-    End Property
-
     Public Sub New()
-        Directory.CreateDirectory(strWork)
-        If Db_Open_Plag Then DbClose()
-        File.Copy(Path.Combine(strBin, "fsched.mdb"), Path.Combine(strWork, "fsched.mdb"))
-        IniFileName = Path.Combine(strWork, "fsched.ini")
-        DbFile_Path = Path.Combine(strWork, "fsched.mdb")
-        m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & DbFile_Path & "' ;Mode=Share Deny None"
-        m_strConn2 = m_strConn
-        WriteIni(IniFileName, "fsched", "blnMaximVisible", "False")
+        작업준비(strWork)
+        자료연결(자료사본(Path.Combine(strWork, "fsched.mdb")))
+        설정("blnMaximVisible", "False")
         ' The main window opens this copy too (its data file 2), not the one beside the exe.
-        WriteIni(IniFileName, "fsched", "fsDbPathStart", "2")
-        WriteIni(IniFileName, "fsched", "fsDbPath2", DbFile_Path)
+        설정("fsDbPathStart", "2")
+        설정("fsDbPath2", DbFile_Path)
         DbOpen()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
-            frm.Dispose()
-        Next
+        폼정리()
         폼.FrmWeekly = Nothing
         폼.FrmMonthly = Nothing
         폼.FrmMain = Nothing
         If Db_Open_Plag Then DbClose()
-        Try
-            Directory.Delete(strWork, True)
-        Catch
-        End Try
+        폴더삭제(strWork)
     End Sub
 
     ' Runs show while timers work what it opens: script gets the dialog of type T once it is shown
     ' (it only reads and clicks; the test asserts afterwards), and every message box is recorded
     ' and answered. Two timers, so that the boxes a script's own click opens are answered too.
     Private Sub 대화(Of T As Form)(show As Action, Optional script As Action(Of T) = Nothing)
-        Dim acted As Boolean = False
-        Dim 시작 As DateTime = DateTime.Now
-        Dim tmrMsg As New System.Windows.Forms.Timer With {.Interval = 100}
-        Dim tmrForm As New System.Windows.Forms.Timer With {.Interval = 150}
-        AddHandler tmrMsg.Tick,
-            Sub()
-                For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
-                    If frm.GetType().Name = "MessageBoxForm" AndAlso frm.Visible Then
-                        Dim fld = frm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                        메시지.Add(CStr(fld.GetValue(frm)))
-                        frm.DialogResult = If(답.Count > 0, 답.Dequeue(), DialogResult.Yes)
-                    ElseIf DateTime.Now > 시작.AddSeconds(60) AndAlso frm.Modal Then
-                        메시지.Add("timeout: " & frm.Text)
-                        frm.DialogResult = DialogResult.Cancel
-                    End If
-                Next
-            End Sub
-        AddHandler tmrForm.Tick,
-            Sub()
-                If acted OrElse script Is Nothing Then Exit Sub
-                For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
-                    If TypeOf frm Is T AndAlso frm.Visible Then
-                        acted = True
-                        script(DirectCast(frm, T))
-                        If Not frm.IsDisposed AndAlso frm.Visible AndAlso frm.Modal Then frm.Close()
-                        Exit For
-                    End If
-                Next
-            End Sub
-        tmrMsg.Start()
-        tmrForm.Start()
-        Try
-            show()
-        Finally
-            tmrMsg.Stop()
-            tmrForm.Stop()
-            tmrMsg.Dispose()
-            tmrForm.Dispose()
-        End Try
-        If script IsNot Nothing Then Assert.True(acted, GetType(T).Name & " was not shown")
+        TestSupport.대화(Of T)(메시지, 답, show, script)
     End Sub
-
-    Private Function 값(sql As String) As String
-        If Not Db_Open_Plag Then DbOpen()
-        Return Convert.ToString(db.ExecuteScalar(sql))
-    End Function
 
     Private Function 일정추가(내용 As String, 년월일 As String) As String
         db.ExecuteNonQuery("insert into T_Task (f_년월일,f_시분초,f_일정내용,f_카테고리,f_연결문자,f_완료,f_이전예고일,f_이후예고일,f_글자굵게,f_글자색,f_글자색여부,f_알람유무,f_링크유무,f_종료시간,f_하루종일,f_우선순위,f_입력일시,f_삭제여부,f_인명참여여부) " &
