@@ -108,6 +108,16 @@ Public Class MainTests
         대화확인(Of frmmailalarm)(Sub() main.TbtnAlarm.PerformClick())
     End Sub
 
+    <Fact>
+    Public Sub Start_FirstMonthScreenShowsTheCurrentMonthOnceItsLoadHasRun()
+        설정("strFirstscreen", "month")
+        시작()
+
+        ' The month view's Activated work runs after its Load: the grid is shown on this month.
+        Assert.True(폼.FrmMonthly.Controls.Find("TlpCalen", True)(0).Visible)
+        Assert.Contains(Format(Now, "yyyy년MM월"), 폼.FrmMonthly.lblMonthMe.Text)
+    End Sub
+
     ' A task of today in a data file.
     Private Sub 일정추가(파일 As String, 내용 As String, 삭제여부 As String)
         실행(파일, "insert into T_Task (f_년월일,f_시분초,f_일정내용,f_카테고리,f_연결문자,f_완료,f_이전예고일,f_이후예고일,f_글자굵게,f_글자색,f_글자색여부," &
