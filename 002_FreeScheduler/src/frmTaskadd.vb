@@ -73,6 +73,23 @@ Public Class frmTaskadd
         Return Format(Now, "yyyyMMddHHmmss") & Format(Now.Millisecond, "000") & Format(Environment.TickCount And 511, "000") & Format(dt마지막, "yyyyMMdd")
     End Function
 
+    ' 일정 카테고리 코드의 이름을 cmb카테고리에서 고른다. 없으면 0번("없음").
+    Private Sub 카테고리선택(ByVal strCategori As String)
+        Dim rdr As OleDbDataReader
+        Dim i, iCategoriCount As Short
+        rdr = SqlCommand("Select f_이름 from T_Categori where f_소속 = '일정' and f_코드 = ?", strCategori).ExecuteReader()
+        If rdr.Read Then
+            For iCategoriCount = 1 To cmb카테고리.Items.Count - 1
+                If Trim(cmb카테고리.Items(iCategoriCount)) = rdr("f_이름") Then
+                    i = iCategoriCount
+                    Exit For
+                End If
+            Next
+        End If
+        rdr.Close()
+        If cmb카테고리.Items.Count > 0 Then cmb카테고리.SelectedIndex = i
+    End Sub
+
     Private Function SqlCommand(ByVal strSql As String, ByVal ParamArray values() As Object) As OleDbCommand
         Dim cmd As New OleDbCommand(strSql, db.Conn)
         Dim i As Integer
@@ -109,7 +126,6 @@ Public Class frmTaskadd
         Dim strValue As String = ""
         Dim Str링크명 As String = ""
         Dim sConf() As String
-        Dim iCategoriCount As Short
         Dim dt시작 As Date
 
         Try
@@ -217,18 +233,7 @@ Public Class frmTaskadd
                 rdr.Close()
 
                 ' The category code is turned into its name; index 0 is "없음".
-                rdr = SqlCommand("Select f_이름 from T_Categori where f_소속 = '일정' and f_코드 = ?", strCategori).ExecuteReader()
-                i = 0
-                If rdr.Read Then
-                    For iCategoriCount = 1 To cmb카테고리.Items.Count - 1
-                        If Trim(cmb카테고리.Items(iCategoriCount)) = rdr("f_이름") Then
-                            i = iCategoriCount
-                            Exit For
-                        End If
-                    Next
-                End If
-                rdr.Close()
-                If cmb카테고리.Items.Count > 0 Then cmb카테고리.SelectedIndex = i
+                Call 카테고리선택(strCategori)
 
                 ' The alarm row of the task; "000n" rows are not alarms.
                 rdr = SqlCommand("Select f_알람몇분전, f_알람소리 from T_Halalarm where f_일정코드 = ? and f_알람몇분전 <> '000n'", CInt(Val(SujungiD))).ExecuteReader()
@@ -308,18 +313,7 @@ Public Class frmTaskadd
                 End If
                 rdr.Close()
 
-                i = 0
-                rdr = SqlCommand("Select f_이름 from T_Categori where f_소속 = '일정' and f_코드 = ?", strCategori).ExecuteReader()
-                If rdr.Read Then
-                    For iCategoriCount = 1 To cmb카테고리.Items.Count - 1
-                        If Trim(cmb카테고리.Items(iCategoriCount)) = rdr("f_이름") Then
-                            i = iCategoriCount
-                            Exit For
-                        End If
-                    Next
-                End If
-                rdr.Close()
-                If cmb카테고리.Items.Count > 0 Then cmb카테고리.SelectedIndex = i
+                Call 카테고리선택(strCategori)
             End If
 
             txt일정내용.SelectionStart = 0
