@@ -32,7 +32,7 @@ Public Class frmMemoFind
                 Else
                     MatchType = CompareMethod.Text
                 End If
-                StartPos = FindWord(1, MatchType)
+                StartPos = InStr(1, SelRTextBox.Text, txtFindorReplace.Text, MatchType)
                 If StartPos = 0 Then
                     MessageBox.Show("찾을 문장 : " & txtFindorReplace.Text.ToString & " 이 발견되지" & _
                     " 않았습니다.", "찾기", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -51,7 +51,7 @@ Public Class frmMemoFind
                 Else
                     MatchType = CompareMethod.Text
                 End If
-                StartPos = FindWord(StartPos, MatchType)
+                StartPos = InStr(StartPos, SelRTextBox.Text, txtFindorReplace.Text, MatchType)
                 If StartPos = 0 Then
                     MessageBox.Show("찾을 문장 : " & txtFindorReplace.Text.ToString & " 더 이상 발견되지" & _
                     " 않았습니다.", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -66,27 +66,6 @@ Public Class frmMemoFind
             MsgBox(ex.Message, vbExclamation, Me.Text)
         End Try
     End Sub
-
-    ''' <summary>
-    ''' InStr from StartPos; with Match Whole Word, a hit inside a longer word is skipped.
-    ''' </summary>
-    Private Function FindWord(ByVal StartPos As Integer, ByVal MatchType As CompareMethod) As Integer
-        Dim strText As String = SelRTextBox.Text
-        Dim strFind As String = txtFindorReplace.Text
-        Dim iPos As Integer = InStr(StartPos, strText, strFind, MatchType)
-        Do While chkMatchWord.Checked And iPos > 0
-            If Not (iPos > 1 AndAlso IsWordChar(strText(iPos - 2))) And
-               Not (iPos - 1 + strFind.Length < strText.Length AndAlso IsWordChar(strText(iPos - 1 + strFind.Length))) Then
-                Exit Do
-            End If
-            iPos = InStr(iPos + 1, strText, strFind, MatchType)
-        Loop
-        Return iPos
-    End Function
-
-    Private Function IsWordChar(ByVal c As Char) As Boolean
-        Return Char.IsLetterOrDigit(c) Or c = "_"c
-    End Function
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()

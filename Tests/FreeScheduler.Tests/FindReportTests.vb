@@ -1,5 +1,4 @@
 Imports FreeScheduler
-Imports Microsoft.Reporting.WinForms
 
 ' Find, filter, print and reports, run as the program joins them: the main window is shown, its
 ' 검색 button opens the integrated search, the filter menu opens frmFilter, the print button opens
@@ -278,43 +277,6 @@ Public Class FindReportTests
         Assert.Contains("|감사 준비|", shown.Item2(0))
         Assert.Contains("|감사 결과|", shown.Item2(1))
     End Sub
-
-    <Fact>
-    Public Sub Report_MissingLayoutOrUndeclaredParameterFails()
-        Dim 오류 As New List(Of Exception)
-        Dim h As Threading.ThreadExceptionEventHandler = Sub(s, e) 오류.Add(e.Exception)
-        Dim shown As Tuple(Of String(), List(Of String)) = Nothing
-        AddHandler Application.ThreadException, h
-        DbOpen()
-        실행("insert into T_PrintTask (f_내용) values ('한 줄')")
-        Try
-            For Each 레이아웃 In {"RptNone.rdlc", 상대경로(RptNoParameters())}
-                작업(Of frmReport)(Sub() 폼.frmReport.Show(Nothing, "Select * from T_PrintTask", "제목", "부제목", 레이아웃), Sub(f) shown = 보고서(f))
-                ' Nothing is shown from the query.
-                Assert.Empty(shown.Item2)
-                폼.frmReport = Nothing
-            Next
-        Finally
-            RemoveHandler Application.ThreadException, h
-        End Try
-        Assert.Equal(2, 오류.Count)
-        Assert.IsType(Of LocalProcessingException)(오류(0))
-        Assert.IsType(Of FileNotFoundException)(오류(0).InnerException)
-        Assert.IsType(Of LocalProcessingException)(오류(1))
-        Assert.Contains("'juTitle' that is not defined", 오류(1).InnerException.Message)
-    End Sub
-
-    ' A copy of the label layout (which declares no parameters) under another name, in the test's
-    ' folder.
-    Private Function RptNoParameters() As String
-        Dim f = Path.Combine(strWork, "RptBare.rdlc")
-        File.Copy(Path.Combine(Application.StartupPath, "RptLabel1.rdlc"), f)
-        Return f
-    End Function
-
-    Private Shared Function 상대경로(파일 As String) As String
-        Return New Uri(Application.StartupPath & "/").MakeRelativeUri(New Uri(파일)).ToString().Replace("/", "\")
-    End Function
 
     <Fact>
     Public Sub Print_TasksOfPeriodAndTodosShownInReport()

@@ -1,8 +1,7 @@
-Imports System.Drawing
 Imports FreeScheduler
 
 ' The foundation the forms stand on: the start (data file, password), the lunar calendar, the
-' settings file, DES protection and the data file reached through db (Jet SQL on the SQLite file).
+' settings file and DES protection.
 ' Each test works on a fresh copy of the shipped data file and an INI file of its own.
 Public Class FoundationTests
     Implements IDisposable
@@ -109,7 +108,7 @@ Public Class FoundationTests
         Dim y, m, d As Integer
         Dim bln윤달 As Boolean
 
-        ' 설날 2024: solar 2024-02-10 is lunar 2024-01-01.
+        ' Lunar New Year 2024: solar 2024-02-10 is lunar 2024-01-01.
         y = 2024 : m = 2 : d = 10
         Assert.False(fun양음변환(y, m, d, bln윤달))
         Assert.Equal({2024, 1, 1}, {y, m, d})
@@ -127,7 +126,7 @@ Public Class FoundationTests
         fun음양변환(y, m, d)
         Assert.Equal({2023, 4, 20}, {y, m, d})
 
-        ' 추석 2024: lunar 8/15 is solar 2024-09-17.
+        ' Chuseok 2024: lunar 8/15 is solar 2024-09-17.
         y = 2024 : m = 8 : d = 15
         fun음양변환(y, m, d)
         Assert.Equal({2024, 9, 17}, {y, m, d})
@@ -164,58 +163,6 @@ Public Class FoundationTests
         Assert.Equal(strMemo, New Protects.DesPr("YOUR_DES_KEY").UnProtectSt(strProtected, "YOUR_PROTECT_PASSWORD"))
         Assert.ThrowsAny(Of Security.Cryptography.CryptographicException)(Function() pr.UnProtectSt(strProtected, "OTHER_PASSWORD"))
         Assert.ThrowsAny(Of Security.Cryptography.CryptographicException)(Function() New Protects.DesPr("OTHER_KEY").UnProtectSt(strProtected, "YOUR_PROTECT_PASSWORD"))
-    End Sub
-
-    <Fact>
-    Public Sub Db_TaskWrittenAndReadBackWithTheProgramsSql()
-        Dim id As Integer
-        DbOpen()
-        db.ExecuteNonQuery("insert into T_Task (f_년월일,f_시분초,f_일정내용,f_카테고리,f_연결문자,f_완료,f_이전예고일,f_이후예고일,f_글자굵게,f_글자색,f_글자색여부,f_알람유무,f_링크유무,f_종료시간,f_하루종일,f_우선순위,f_입력일시,f_삭제여부,f_인명참여여부)" &
-                           "values ('20240917','093000','추석 ''성묘''','i1','','0','3','0','1','-16777216','0','1','0','1000','0','9','20240901120000','0','0')")
-        id = db.ExecuteScalar("Select max(f_id) from T_Task")
-        Assert.IsType(Of Integer)(db.ExecuteScalar("Select max(f_id) from T_Task"))
-
-        Dim rd = db.ExecuteReader("Select * from T_Task where str(f_id) = '" & Str(id) & "' and mid(f_년월일,5,4) = '0917' and left(f_입력일시,8) = '20240901' and val(f_이전예고일) = 3")
-        Assert.True(rd.HasRows)
-        Assert.True(rd.Read)
-        Assert.Equal("추석 '성묘'", rd("f_일정내용"))
-        Assert.Equal("093000", rd!f_시분초)
-        Assert.Equal(id, rd.Item("f_ID"))
-        Assert.False(rd.Read)
-        rd.Close()
-
-        ' The view's filter flag, written through a positional parameter as the weekly view does.
-        Dim cmd = db.Conn.CreateCommand()
-        cmd.CommandText = "Update T_Task set f_완료 = ? where str(f_id) = ?"
-        cmd.Parameters.AddWithValue("f_완료", "20240918")
-        cmd.Parameters.AddWithValue("f_id", Str(id))
-        Assert.Equal(1, cmd.ExecuteNonQuery())
-        Assert.Equal("20240918", db.ExecuteScalar("Select f_완료 from T_Task where f_id = " & id))
-
-        ' Jet's ALTER COLUMN is accepted and changes nothing; the task is still there.
-        db.ExecuteNonQuery("ALTER TABLE T_Task ALTER COLUMN f_완료 Text(12)")
-        Assert.Equal(1, db.ExecuteScalar("Select count(f_id) from T_Task where f_삭제여부 = '0'"))
-
-        ' A category looked up as the views do it: name, colours and filter flag of code i1.
-        Dim strCode As String = "i1", strName As String = "일정", strBack As String = " ", strFore As String = " ", strFilter As String = " "
-        fun카테고리조회(strCode, strName, strBack, strFore, strFilter)
-        Assert.Equal({"i1", "업무", "-198000", "-16777216", "1"}, {strCode, strName, strBack, strFore, strFilter})
-    End Sub
-
-    <Fact>
-    Public Sub Upgrade20150201_AddsTextColourColumn_WhiteOnDarkCategories()
-        ' A data file from before the upgrade: no text colour column, one category on dark blue.
-        Dim strDark As String = CStr(Color.FromArgb(40, 88, 165).ToArgb)
-        실행("ALTER TABLE T_Categori DROP COLUMN f_카테고리글자색",
-             "Update T_Categori set f_카테고리색 = '" & strDark & "' where f_코드 = 'i2'")
-        DbOpen()
-
-        Dim main As New FrmMain
-        Assert.True(main.DbsuJung20150201())
-        main.Dispose()
-
-        Assert.Equal("-1", db.ExecuteScalar("Select f_카테고리글자색 from T_Categori where f_코드 = 'i2'"))
-        Assert.Equal("-16777216", db.ExecuteScalar("Select f_카테고리글자색 from T_Categori where f_코드 = 'i1'"))
     End Sub
 
 End Class

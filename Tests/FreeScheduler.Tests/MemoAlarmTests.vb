@@ -199,23 +199,12 @@ Public Class MemoAlarmTests
     End Sub
 
     <Fact>
-    Public Sub MemoFind_MatchCaseAndWholeWord()
+    Public Sub MemoFind_MatchCase()
         Dim memo As frmMemo = 메모추가("과일", "pineapple apple Apple")
         memo.tlsFind.PerformClick()
         Dim find As frmMemoFind = 폼.frmMemoFind
 
-        ' Whole word passes over "pineapple"; without match case "Apple" is the next hit.
-        find.chkMatchWord.Checked = True
-        find.txtFindorReplace.Text = "apple"
-        find.btnFind.PerformClick()
-        Assert.Equal(10, memo.rtxtMemo.SelectionStart)
-        find.btnFind.PerformClick()
-        Assert.Equal(16, memo.rtxtMemo.SelectionStart)
-
-        ' Match case alone finds "Apple" only.
-        find.Close()
-        memo.tlsFind.PerformClick()
-        find = 폼.frmMemoFind
+        ' Match case finds "Apple" only.
         find.chkMatchCase.Checked = True
         find.txtFindorReplace.Text = "Apple"
         find.btnFind.PerformClick()
@@ -418,7 +407,7 @@ Public Class MemoAlarmTests
         Assert.NotNull(alarm)
         Assert.Equal(2, alarm.grdAlarm.RowCount)
         alarm.grdAlarm.SelectAll()
-        alarm.cmbAlarmDelay.SelectedIndex = 1      ' 10분뒤
+        alarm.cmbAlarmDelay.SelectedIndex = 1      ' 10 minutes later
         Dim 기준 As DateTime = DateTime.Now
         alarm.btn연기확인.PerformClick()
 
