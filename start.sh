@@ -1,19 +1,19 @@
 #!/bin/bash
 # Starts FreeScheduler.exe or AutoUpdate.exe from bin/ (build first: ./test.sh) under Mono, in Xvfb
 # where no display is set, with MONO_IOMAP=all and stubs/bin on PATH.
-# AutoUpdate first starts the update server of stubs/ on 127.0.0.1:18930 and points its
-# UpdateServer setting there.   Usage: ./start.sh FreeScheduler|AutoUpdate
+# First it starts the update server of stubs/ on 127.0.0.1:18930 and points the UpdateServer
+# setting of both programs there; the server stops once neither program of bin/ runs (each starts
+# the other).   Usage: ./start.sh FreeScheduler|AutoUpdate
 set -u
 cd "$(dirname "$0")"
 root="$PWD"; prog="${1:-FreeScheduler}"
 # Windows always has the Run key that the options screen reads; Mono's registry starts empty.
 mkdir -p ~/.mono/registry/CurrentUser/software/microsoft/windows/currentversion/run
 export MONO_IOMAP=all PATH="$root/stubs/bin:$PATH"
-if [ "$prog" = AutoUpdate ]; then
-    stubs/update-server/serve.sh "$root/bin" 18930 >/dev/null 2>&1 & server=$!
-    trap 'kill $server' EXIT
-    sed -i 's|key="UpdateServer" value="[^"]*"|key="UpdateServer" value="http://127.0.0.1:18930/"|' bin/AutoUpdate.exe.config
-    sleep 1
-fi
+stubs/update-server/serve.sh "$root/bin" 18930 >/dev/null 2>&1 & server=$!
+trap 'kill $server' EXIT
+sed -i 's|key="UpdateServer" value="[^"]*"|key="UpdateServer" value="http://127.0.0.1:18930/"|' bin/AutoUpdate.exe.config bin/FreeScheduler.exe.config
+sleep 1
 cd bin
 if [ -n "${DISPLAY:-}" ]; then mono "$prog.exe"; else xvfb-run -a -s "-screen 0 1280x1024x24" mono "$prog.exe"; fi
+while pgrep -f "$root/bin/(AutoUpdate|FreeScheduler)\.exe" >/dev/null; do sleep 1; done

@@ -222,7 +222,9 @@ Partial Public Class FrmMain
             If My.Computer.Network.IsAvailable Then
 
                 Dim wc As New System.Net.WebClient
-                Dim version = wc.DownloadString("http://www.scheduler-updates.example/fsver.txt")
+                ' The UpdateServer setting (FreeScheduler.exe.config), when set, names the server asked.
+                Dim strServer = System.Configuration.ConfigurationManager.AppSettings("UpdateServer")
+                Dim version = wc.DownloadString(If(String.IsNullOrEmpty(strServer), "http://www.scheduler-updates.example/", strServer) & "fsver.txt")
 
                 ' A reply longer than 20 characters is treated as not being a version string and
                 ' reported as a connection problem.
