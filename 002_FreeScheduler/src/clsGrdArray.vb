@@ -5,10 +5,8 @@
 Public Class clsGrdArray
     Inherits System.Collections.CollectionBase
 
-    Private ReadOnly HostForm As System.Windows.Forms.Form
-
+    ' The callers pass their form; the array keeps nothing of it.
     Public Sub New(ByVal host As System.Windows.Forms.Form)
-        HostForm = host
     End Sub
 
     Public Function AddNewGrd() As DataGridView

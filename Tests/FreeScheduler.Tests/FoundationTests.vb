@@ -185,7 +185,7 @@ Public Class FoundationTests
         rd.Close()
 
         ' The view's filter flag, written through a positional parameter as the weekly view does.
-        Dim cmd = db.Conn.CreateCommand()
+        Dim cmd As Object = db.Conn.CreateCommand()
         cmd.CommandText = "Update T_Task set f_완료 = ? where str(f_id) = ?"
         cmd.Parameters.AddWithValue("f_완료", "20240918")
         cmd.Parameters.AddWithValue("f_id", Str(id))

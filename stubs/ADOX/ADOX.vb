@@ -1,7 +1,7 @@
 ' Stand-in for ADOX (Microsoft ADO Ext. for DDL and Security): the catalog of a Jet data file,
 ' here a SQLite file (see stubs/OleDb). Appending a column adds it to the table (a new table is
 ' created with its first column), renaming a column renames it, deleting drops it, a primary key
-' or index becomes a unique index. Each change runs at once on the file named by ActiveConnection.
+' becomes a unique index. Each change runs at once on the file named by ActiveConnection.
 Option Strict On
 
 Imports System.Collections.Generic
@@ -11,39 +11,12 @@ Imports System.Data.OleDb
 Namespace Global.ADOX
 
     Public Enum DataTypeEnum
-        adEmpty = 0
-        adSmallInt = 2
         adInteger = 3
-        adSingle = 4
-        adDouble = 5
-        adCurrency = 6
-        adDate = 7
-        adBSTR = 8
-        adBoolean = 11
-        adVariant = 12
-        adDecimal = 14
-        adTinyInt = 16
-        adUnsignedTinyInt = 17
-        adBigInt = 20
-        adGUID = 72
-        adBinary = 128
-        adChar = 129
-        adWChar = 130
-        adNumeric = 131
-        adDBDate = 133
-        adDBTimeStamp = 135
-        adVarChar = 200
-        adLongVarChar = 201
         adVarWChar = 202
-        adLongVarWChar = 203
-        adVarBinary = 204
-        adLongVarBinary = 205
     End Enum
 
     Public Enum KeyTypeEnum
         adKeyPrimary = 1
-        adKeyForeign = 2
-        adKeyUnique = 3
     End Enum
 
     Public Class Catalog
@@ -104,18 +77,7 @@ Namespace Global.ADOX
         End Function
 
         Friend Shared Function SqlType(ByVal col As Column) As String
-            Select Case col.Type
-                Case DataTypeEnum.adInteger, DataTypeEnum.adSmallInt, DataTypeEnum.adTinyInt, DataTypeEnum.adUnsignedTinyInt, DataTypeEnum.adBigInt, DataTypeEnum.adBoolean
-                    Return "INTEGER"
-                Case DataTypeEnum.adSingle, DataTypeEnum.adDouble, DataTypeEnum.adCurrency, DataTypeEnum.adDecimal, DataTypeEnum.adNumeric
-                    Return "REAL"
-                Case DataTypeEnum.adDate, DataTypeEnum.adDBDate, DataTypeEnum.adDBTimeStamp
-                    Return "DATETIME"
-                Case DataTypeEnum.adBinary, DataTypeEnum.adVarBinary, DataTypeEnum.adLongVarBinary
-                    Return "BLOB"
-                Case Else
-                    Return "TEXT"
-            End Select
+            Return If(col.Type = DataTypeEnum.adInteger, "INTEGER", "TEXT")
         End Function
     End Class
 
@@ -124,7 +86,6 @@ Namespace Global.ADOX
     End Class
 
     Public Class Tables
-        Implements IEnumerable
 
         Private ReadOnly m_Cat As Catalog
 
@@ -156,24 +117,6 @@ Namespace Global.ADOX
             t.Attach(m_Cat, False)
             If Not t.Exists Then m_Cat.PendingTables(t.Name) = t
         End Sub
-
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Dim list As New List(Of Table)
-            Using conn As New OleDbConnection(CStr(m_Cat.ActiveConnection))
-                conn.Open()
-                Using cmd As New OleDbCommand("SELECT name FROM sqlite_master WHERE type = 'table' AND name NOT LIKE 'sqlite%' ORDER BY name", conn)
-                    Using rd As OleDbDataReader = cmd.ExecuteReader()
-                        While rd.Read()
-                            Dim t As New Table
-                            t.Name = CStr(rd(0))
-                            t.Attach(m_Cat, True)
-                            list.Add(t)
-                        End While
-                    End Using
-                End Using
-            End Using
-            Return list.GetEnumerator()
-        End Function
     End Class
 
     Public Class Table
@@ -182,12 +125,10 @@ Namespace Global.ADOX
         Private m_blnExists As Boolean
         Private ReadOnly m_Columns As Columns
         Private ReadOnly m_Keys As Keys
-        Private ReadOnly m_Indexes As Indexes
 
         Public Sub New()
             m_Columns = New Columns(Me)
             m_Keys = New Keys(Me)
-            m_Indexes = New Indexes(Me)
         End Sub
 
         Public Property Name As String = ""
@@ -201,12 +142,6 @@ Namespace Global.ADOX
         Public ReadOnly Property Keys As Keys
             Get
                 Return m_Keys
-            End Get
-        End Property
-
-        Public ReadOnly Property Indexes As Indexes
-            Get
-                Return m_Indexes
             End Get
         End Property
 
@@ -271,7 +206,6 @@ Namespace Global.ADOX
 
         Public Property Type As DataTypeEnum = DataTypeEnum.adVarWChar
         Public Property DefinedSize As Integer
-        Public Property Attributes As Integer
         Public Property ParentCatalog As Catalog
 
         ''' <summary>Provider properties such as "Autoincrement" or "Jet OLEDB:Allow Zero Length".</summary>
@@ -303,7 +237,6 @@ Namespace Global.ADOX
     End Class
 
     Public Class Columns
-        Implements IEnumerable
 
         Private ReadOnly m_Table As Table
         Friend ReadOnly Pending As New List(Of Column)
@@ -346,27 +279,16 @@ Namespace Global.ADOX
 
         Default Public ReadOnly Property Item(ByVal name As Object) As Column
             Get
-                Dim names As List(Of String) = Names_()
                 Dim strName As String = Nothing
-                If TypeOf name Is Integer Then
-                    strName = names(CInt(name))
-                Else
-                    For Each s As String In names
-                        If String.Equals(s, CStr(name), StringComparison.OrdinalIgnoreCase) Then strName = s
-                    Next
-                End If
+                For Each s As String In Names_()
+                    If String.Equals(s, CStr(name), StringComparison.OrdinalIgnoreCase) Then strName = s
+                Next
                 If strName Is Nothing Then Throw New ArgumentException("Item cannot be found in the collection corresponding to the requested name or ordinal.")
                 Dim c As New Column
                 c.Name = strName
                 c.ParentCatalog = m_Table.ParentCatalog
                 c.Attach(m_Table)
                 Return c
-            End Get
-        End Property
-
-        Public ReadOnly Property Count As Integer
-            Get
-                Return Names_().Count
             End Get
         End Property
 
@@ -379,14 +301,6 @@ Namespace Global.ADOX
                 Return l
             End If
             Return If(m_Table.ParentCatalog.ColumnNames(m_Table.Name), New List(Of String))
-        End Function
-
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Dim list As New List(Of Column)
-            For i As Integer = 0 To Count - 1
-                list.Add(Item(i))
-            Next
-            Return list.GetEnumerator()
         End Function
     End Class
 
@@ -425,20 +339,11 @@ Namespace Global.ADOX
         End Sub
 
         ''' <summary>
-        ''' Adds a key. A primary key on the table's autoincrement column is that column already;
-        ''' any other primary or unique key becomes a unique index.
+        ''' Adds a primary key. On the table's autoincrement column it is that column already; any
+        ''' other becomes a unique index.
         ''' </summary>
-        Public Sub Append(ByVal item As Object, Optional ByVal Type As KeyTypeEnum = KeyTypeEnum.adKeyPrimary, Optional ByVal Column As Object = Nothing, Optional ByVal RelatedTable As String = "", Optional ByVal RelatedColumn As String = "")
-            Dim k As Key
-            If TypeOf item Is Key Then
-                k = DirectCast(item, Key)
-            Else
-                k = New Key
-                k.Name = CStr(item)
-                k.Type = Type
-                If Column IsNot Nothing Then k.Columns.Append(Column)
-            End If
-            If k.Type = KeyTypeEnum.adKeyForeign Then Exit Sub
+        Public Sub Append(ByVal item As Object, ByVal Type As KeyTypeEnum)
+            Dim k As Key = DirectCast(item, Key)
             Dim cols As List(Of String) = k.ColumnNames()
             If cols.Count = 0 Then Exit Sub
             Dim cat As Catalog = m_Table.ParentCatalog
@@ -463,51 +368,10 @@ Namespace Global.ADOX
     End Class
 
     Public Class Index
-        Private ReadOnly m_Columns As New Columns(New Table)
-
-        Public Property Name As String = ""
-        Public Property Unique As Boolean
-        Public Property PrimaryKey As Boolean
-        Public Property IgnoreNulls As Object
-
-        Public ReadOnly Property Columns As Columns
-            Get
-                Return m_Columns
-            End Get
-        End Property
-
-        Friend Function ColumnNames() As List(Of String)
-            Dim l As New List(Of String)
-            For Each c As Column In m_Columns.Pending
-                l.Add(Catalog.Quote(c.Name))
-            Next
-            Return l
-        End Function
     End Class
 
     Public Class IndexClass
         Inherits Index
-    End Class
-
-    Public Class Indexes
-        Private ReadOnly m_Table As Table
-
-        Friend Sub New(t As Table)
-            m_Table = t
-        End Sub
-
-        ''' <summary>Adds an index on the table.</summary>
-        Public Sub Append(ByVal item As Object, Optional ByVal Columns As Object = Nothing)
-            Dim ind As Index
-            If TypeOf item Is Index Then
-                ind = DirectCast(item, Index)
-            Else
-                ind = New Index
-                ind.Name = CStr(item)
-                If Columns IsNot Nothing Then ind.Columns.Append(Columns)
-            End If
-            m_Table.ParentCatalog.Execute("CREATE " & If(ind.Unique OrElse ind.PrimaryKey, "UNIQUE ", "") & "INDEX " & Catalog.Quote(m_Table.Name & "_" & ind.Name) & " ON " & Catalog.Quote(m_Table.Name) & " (" & String.Join(", ", ind.ColumnNames()) & ")")
-        End Sub
     End Class
 
 End Namespace

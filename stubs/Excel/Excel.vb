@@ -1,7 +1,7 @@
 ' Stand-in for Microsoft Excel's COM automation (Microsoft.Office.Interop.Excel): the members the
 ' address book, weekly and monthly exports call, early bound (New ApplicationClass) or late bound
 ' (CreateObject("excel.application")). Excel does not exist here. A workbook is cells in memory;
-' Open and SaveAs read and write it as a plain text file (one line a row, cells split by tabs, a
+' Open reads it and Save writes it as a plain text file (one line a row, cells split by tabs, a
 ' line "\S<name>" starting each sheet, \\ \t \n \r escaped), so an export can be imported again.
 ' Excel shown to the user (Visible = True) has no window here: each open workbook that came from
 ' a file is written back to that file, where the user (or an import) finds what was filled in.
@@ -57,20 +57,8 @@ Namespace Global.Microsoft.Office.Interop.Excel
             m_App = app
         End Sub
 
-        Public ReadOnly Property Count As Integer
-            Get
-                Return List.Count
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(Index As Object) As Workbook
-            Get
-                Return List(CInt(Index) - 1)
-            End Get
-        End Property
-
         ' A new workbook has three empty sheets, as Excel's default.
-        Public Function Add(Optional Template As Object = Nothing) As Workbook
+        Public Function Add() As Workbook
             Dim wb As New Workbook(m_App, "")
             wb.Worksheets.Add("Sheet1")
             wb.Worksheets.Add("Sheet2")
@@ -124,12 +112,6 @@ Namespace Global.Microsoft.Office.Interop.Excel
             End Get
         End Property
 
-        Public ReadOnly Property Sheets As Sheets
-            Get
-                Return m_Sheets
-            End Get
-        End Property
-
         Public Sub Save()
             If m_Path = "" Then Throw New InvalidOperationException("저장할 파일 이름이 없습니다.")
             Dim sb As New StringBuilder
@@ -144,11 +126,6 @@ Namespace Global.Microsoft.Office.Interop.Excel
                 Next
             Next
             System.IO.File.WriteAllText(m_Path, sb.ToString(), New UTF8Encoding(False))
-        End Sub
-
-        Public Sub SaveAs(Filename As Object)
-            m_Path = CStr(Filename).Replace("\"c, "/"c)
-            Save()
         End Sub
 
         Public Sub Close(Optional SaveChanges As Object = Nothing)
@@ -177,7 +154,7 @@ Namespace Global.Microsoft.Office.Interop.Excel
                     If parts(c) <> "" Then ws.SetValue(r, c + 1, Unescape(parts(c)))
                 Next
             Next
-            If m_Sheets.Count = 0 Then m_Sheets.Add("Sheet1")
+            If m_Sheets.List.Count = 0 Then m_Sheets.Add("Sheet1")
         End Sub
 
         Private Shared Function Escape(value As Object) As String
@@ -214,21 +191,9 @@ Namespace Global.Microsoft.Office.Interop.Excel
             m_Book = book
         End Sub
 
-        Public ReadOnly Property Count As Integer
-            Get
-                Return List.Count
-            End Get
-        End Property
-
-        ' A sheet is found by its number (from 1) or by its name.
+        ' A sheet is found by its number (from 1).
         Default Public ReadOnly Property Item(Index As Object) As Object
             Get
-                If TypeOf Index Is String Then
-                    For Each ws As Worksheet In List
-                        If String.Equals(ws.Name, CStr(Index), StringComparison.OrdinalIgnoreCase) Then Return ws
-                    Next
-                    Throw New ArgumentException("시트가 없습니다: " & CStr(Index))
-                End If
                 Return List(CInt(Index) - 1)
             End Get
         End Property
@@ -381,12 +346,6 @@ Namespace Global.Microsoft.Office.Interop.Excel
             End Get
         End Property
 
-        Public ReadOnly Property Worksheet As Worksheet
-            Get
-                Return m_Sheet
-            End Get
-        End Property
-
         ' Item(row, column) is the one cell at that place, counted from this range's first cell;
         ' setting it sets that cell's value.
         Default Public Property Item(RowIndex As Object, Optional ColumnIndex As Object = Nothing) As Object
@@ -419,22 +378,6 @@ Namespace Global.Microsoft.Office.Interop.Excel
                     Next
                 Next
             End Set
-        End Property
-
-        Public Property Value2 As Object
-            Get
-                Return Value
-            End Get
-            Set(value As Object)
-                Me.Value = value
-            End Set
-        End Property
-
-        Public ReadOnly Property Text As Object
-            Get
-                Dim v As Object = Value
-                Return If(v Is Nothing, "", CStr(v))
-            End Get
         End Property
 
         Public Property RowHeight As Object

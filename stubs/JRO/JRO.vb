@@ -20,14 +20,6 @@ Namespace Global.JRO
                 End Using
             End Using
         End Sub
-
-        ''' <summary>Jet's write cache: SQLite writes at once, so there is nothing to flush.</summary>
-        Public Sub RefreshCache(ByVal Connection As Object)
-        End Sub
-    End Class
-
-    Public Class JetEngineClass
-        Inherits JetEngine
     End Class
 
 End Namespace

@@ -27,14 +27,10 @@ Namespace Global.System.Data.OleDb
 
     Public NotInheritable Class OleDbConnection
         Inherits DbConnection
-        Implements ICloneable
 
         Private m_strConnectionString As String = ""
         Private m_strFile As String = ""
         Private m_Inner As Sqlite.SqliteConnection
-
-        Public Sub New()
-        End Sub
 
         Public Sub New(ByVal connectionString As String)
             Me.ConnectionString = connectionString
@@ -66,12 +62,6 @@ Namespace Global.System.Data.OleDb
         Public Overrides ReadOnly Property DataSource As String
             Get
                 Return m_strFile
-            End Get
-        End Property
-
-        Public ReadOnly Property Provider As String
-            Get
-                Return "Microsoft.Jet.OLEDB.4.0"
             End Get
         End Property
 
@@ -130,20 +120,8 @@ Namespace Global.System.Data.OleDb
             Return New OleDbTransaction(Me, m_Inner.BeginTransaction())
         End Function
 
-        Public Shadows Function BeginTransaction() As OleDbTransaction
-            Return DirectCast(BeginDbTransaction(IsolationLevel.ReadCommitted), OleDbTransaction)
-        End Function
-
-        Public Shadows Function CreateCommand() As OleDbCommand
-            Return New OleDbCommand("", Me)
-        End Function
-
         Protected Overrides Function CreateDbCommand() As DbCommand
-            Return CreateCommand()
-        End Function
-
-        Public Function Clone() As Object Implements ICloneable.Clone
-            Return New OleDbConnection(m_strConnectionString)
+            Return New OleDbCommand("", Me)
         End Function
 
         Protected Overrides Sub Dispose(disposing As Boolean)
@@ -184,44 +162,12 @@ Namespace Global.System.Data.OleDb
         End Sub
     End Class
 
-    Public Enum OleDbType
-        Empty = 0
-        SmallInt = 2
-        [Integer] = 3
-        [Single] = 4
-        [Double] = 5
-        Currency = 6
-        [Date] = 7
-        BSTR = 8
-        [Boolean] = 11
-        [Variant] = 12
-        [Decimal] = 14
-        TinyInt = 16
-        UnsignedTinyInt = 17
-        BigInt = 20
-        Guid = 72
-        Binary = 128
-        [Char] = 129
-        WChar = 130
-        Numeric = 131
-        DBDate = 133
-        DBTime = 134
-        DBTimeStamp = 135
-        VarChar = 200
-        LongVarChar = 201
-        VarWChar = 202
-        LongVarWChar = 203
-        VarBinary = 204
-        LongVarBinary = 205
-    End Enum
-
     Public NotInheritable Class OleDbParameter
         Inherits DbParameter
 
         Private m_strName As String = ""
         Private m_Value As Object
         Private m_DbType As DbType = DbType.String
-        Private m_OleDbType As OleDbType = OleDbType.VarWChar
 
         Public Sub New()
         End Sub
@@ -231,31 +177,12 @@ Namespace Global.System.Data.OleDb
             m_Value = value
         End Sub
 
-        Public Sub New(ByVal name As String, ByVal dataType As OleDbType)
-            m_strName = If(name, "")
-            m_OleDbType = dataType
-        End Sub
-
-        Public Sub New(ByVal name As String, ByVal dataType As OleDbType, ByVal size As Integer)
-            Me.New(name, dataType)
-            Me.Size = size
-        End Sub
-
         Public Overrides Property DbType As DbType
             Get
                 Return m_DbType
             End Get
             Set(value As DbType)
                 m_DbType = value
-            End Set
-        End Property
-
-        Public Property OleDbType As OleDbType
-            Get
-                Return m_OleDbType
-            End Get
-            Set(value As OleDbType)
-                m_OleDbType = value
             End Set
         End Property
 
@@ -298,19 +225,6 @@ Namespace Global.System.Data.OleDb
             Dim p As New OleDbParameter(parameterName, value)
             m_List.Add(p)
             Return p
-        End Function
-
-        Public Overloads Function Add(ByVal parameter As OleDbParameter) As OleDbParameter
-            m_List.Add(parameter)
-            Return parameter
-        End Function
-
-        Public Overloads Function Add(ByVal parameterName As String, ByVal dataType As OleDbType) As OleDbParameter
-            Return Add(New OleDbParameter(parameterName, dataType))
-        End Function
-
-        Public Overloads Function Add(ByVal parameterName As String, ByVal dataType As OleDbType, ByVal size As Integer) As OleDbParameter
-            Return Add(New OleDbParameter(parameterName, dataType, size))
         End Function
 
         Public Overloads Overrides Function Add(value As Object) As Integer
@@ -438,7 +352,6 @@ Namespace Global.System.Data.OleDb
 
     Public NotInheritable Class OleDbCommand
         Inherits DbCommand
-        Implements ICloneable
 
         Private m_Conn As OleDbConnection
         Private m_Trans As OleDbTransaction
@@ -447,18 +360,9 @@ Namespace Global.System.Data.OleDb
         Public Sub New()
         End Sub
 
-        Public Sub New(ByVal cmdText As String)
-            CommandText = cmdText
-        End Sub
-
         Public Sub New(ByVal cmdText As String, ByVal connection As OleDbConnection)
             CommandText = cmdText
             m_Conn = connection
-        End Sub
-
-        Public Sub New(ByVal cmdText As String, ByVal connection As OleDbConnection, ByVal transaction As OleDbTransaction)
-            Me.New(cmdText, connection)
-            m_Trans = transaction
         End Sub
 
         Public Overrides Property CommandText As String = ""
@@ -497,15 +401,6 @@ Namespace Global.System.Data.OleDb
             End Get
         End Property
 
-        Public Shadows Property Transaction As OleDbTransaction
-            Get
-                Return m_Trans
-            End Get
-            Set(value As OleDbTransaction)
-                m_Trans = value
-            End Set
-        End Property
-
         Protected Overrides Property DbTransaction As DbTransaction
             Get
                 Return m_Trans
@@ -522,10 +417,6 @@ Namespace Global.System.Data.OleDb
         End Sub
 
         Protected Overrides Function CreateDbParameter() As DbParameter
-            Return New OleDbParameter()
-        End Function
-
-        Public Shadows Function CreateParameter() As OleDbParameter
             Return New OleDbParameter()
         End Function
 
@@ -584,13 +475,6 @@ Namespace Global.System.Data.OleDb
             Return ExecuteReader(behavior)
         End Function
 
-        Public Function Clone() As Object Implements ICloneable.Clone
-            Dim c As New OleDbCommand(CommandText, m_Conn, m_Trans)
-            For Each p As OleDbParameter In m_Params
-                c.Parameters.AddWithValue(p.ParameterName, p.Value)
-            Next
-            Return c
-        End Function
     End Class
 
     Public NotInheritable Class OleDbDataReader
@@ -769,54 +653,12 @@ Namespace Global.System.Data.OleDb
     Public NotInheritable Class OleDbDataAdapter
         Inherits DbDataAdapter
 
-        Public Sub New()
-        End Sub
-
-        Public Sub New(ByVal selectCommand As OleDbCommand)
-            Me.SelectCommand = selectCommand
-        End Sub
-
-        Public Sub New(ByVal selectCommandText As String, ByVal selectConnection As OleDbConnection)
-            Me.SelectCommand = New OleDbCommand(selectCommandText, selectConnection)
-        End Sub
-
-        Public Sub New(ByVal selectCommandText As String, ByVal selectConnectionString As String)
-            Me.SelectCommand = New OleDbCommand(selectCommandText, New OleDbConnection(selectConnectionString))
-        End Sub
-
         Public Shadows Property SelectCommand As OleDbCommand
             Get
                 Return DirectCast(MyBase.SelectCommand, OleDbCommand)
             End Get
             Set(value As OleDbCommand)
                 MyBase.SelectCommand = value
-            End Set
-        End Property
-
-        Public Shadows Property InsertCommand As OleDbCommand
-            Get
-                Return DirectCast(MyBase.InsertCommand, OleDbCommand)
-            End Get
-            Set(value As OleDbCommand)
-                MyBase.InsertCommand = value
-            End Set
-        End Property
-
-        Public Shadows Property UpdateCommand As OleDbCommand
-            Get
-                Return DirectCast(MyBase.UpdateCommand, OleDbCommand)
-            End Get
-            Set(value As OleDbCommand)
-                MyBase.UpdateCommand = value
-            End Set
-        End Property
-
-        Public Shadows Property DeleteCommand As OleDbCommand
-            Get
-                Return DirectCast(MyBase.DeleteCommand, OleDbCommand)
-            End Get
-            Set(value As OleDbCommand)
-                MyBase.DeleteCommand = value
             End Set
         End Property
     End Class

@@ -17,17 +17,13 @@ Friend Module Winmm
         Public FileName As String
         Public Length As Long
         Public Mode As String = "stopped"
-        Public Repeat As Boolean
         Private StartPos As Long
         Private ReadOnly Clock As New Stopwatch
 
-        ' Position in milliseconds; a playing device stops at its end unless told to repeat.
+        ' Position in milliseconds; a playing device stops at its end.
         Public Function Position() As Long
             Dim p As Long = StartPos + Clock.ElapsedMilliseconds
             If Mode = "playing" AndAlso p >= Length Then
-                If Repeat AndAlso Length > 0 Then
-                    Return p Mod Length
-                End If
                 Clock.Reset()
                 StartPos = Length
                 Mode = "stopped"
@@ -50,7 +46,7 @@ Friend Module Winmm
 
         Public Sub Seek(ByVal pos As Long)
             Clock.Reset()
-            StartPos = Math.Max(0, Math.Min(pos, Length))
+            StartPos = pos
             Mode = "stopped"
         End Sub
     End Class
@@ -65,10 +61,6 @@ Friend Module Winmm
         SyncLock Devices
             Dim verb As String = words(0).ToLowerInvariant()
             If verb = "open" Then Return OpenDevice(words)
-            If verb = "close" AndAlso words(1).ToLowerInvariant() = "all" Then
-                Devices.Clear()
-                Return 0
-            End If
             If Not Devices.TryGetValue(words(1), dev) Then Return MCIERR_INVALID_DEVICE_NAME
 
             Select Case verb
@@ -76,7 +68,6 @@ Friend Module Winmm
                     Dim fromPos As Long = dev.Position()
                     Dim i As Integer = words.FindIndex(Function(w) w.ToLowerInvariant() = "from")
                     If i > 0 AndAlso i + 1 < words.Count Then fromPos = CLng(Val(words(i + 1)))
-                    dev.Repeat = words.Exists(Function(w) w.ToLowerInvariant() = "repeat")
                     dev.Play(fromPos)
                 Case "resume"
                     If dev.Mode = "paused" Then dev.Play(dev.Position())
@@ -85,12 +76,8 @@ Friend Module Winmm
                 Case "stop"
                     dev.Halt("stopped")
                 Case "seek"
-                    If words.Count < 4 Then Return MCIERR_MISSING_PARAMETER
-                    Select Case words(3).ToLowerInvariant()
-                        Case "start" : dev.Seek(0)
-                        Case "end" : dev.Seek(dev.Length)
-                        Case Else : dev.Seek(CLng(Val(words(3))))
-                    End Select
+                    ' clsMp3 seeks "to start" only.
+                    dev.Seek(0)
                 Case "close"
                     Devices.Remove(words(1))
                 Case "set"
@@ -99,7 +86,6 @@ Friend Module Winmm
                     If words.Count < 3 Then Return MCIERR_MISSING_PARAMETER
                     Dim answer As String
                     Select Case words(2).ToLowerInvariant()
-                        Case "mode" : dev.Position() : answer = dev.Mode
                         Case "length" : answer = dev.Length.ToString()
                         Case "position" : answer = dev.Position().ToString()
                         Case Else : Return MCIERR_UNRECOGNIZED_COMMAND
