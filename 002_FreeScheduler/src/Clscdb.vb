@@ -1,9 +1,8 @@
 Imports System.Data.OleDb
 
 ''' <summary>
-''' 자료파일 하나의 연결. 만들 때 연결하고 Close까지 열어 둔다. 읽기는 OleDbDataReader로,
-''' 쓰기는 바뀐 줄 수로 돌려준다. ExecuteReader2, ExecuteReader3은 다른 읽기가 열려 있는
-''' 동안 함께 쓰는 읽기다.
+''' One connection to a data file, open from New until Close. Reads return an OleDbDataReader,
+''' writes the rows changed. ExecuteReader2 and ExecuteReader3 read while another reader is open.
 ''' </summary>
 Public Class Clscdb
 
@@ -14,7 +13,7 @@ Public Class Clscdb
         m_Conn.Open()
     End Sub
 
-    ''' <summary>열려 있는 연결(매개변수가 있는 명령에 쓴다).</summary>
+    ''' <summary>The open connection (for commands with parameters).</summary>
     Public ReadOnly Property Conn() As OleDbConnection
         Get
             Return m_Conn

@@ -1,4 +1,4 @@
-''' <summary>달력 그리기에 쓰는 도움 함수.</summary>
+''' <summary>Helpers for drawing the calendar.</summary>
 Public Module Mdl_Drawcalendar
 
 End Module

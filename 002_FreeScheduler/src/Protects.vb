@@ -5,8 +5,8 @@ Imports System.Text
 Namespace Protects
 
     ''' <summary>
-    ''' DES 보호: 메모 본문과 비밀번호를 암호문(Base64)으로 바꾸고 되돌린다. DES 키와 IV는 만들 때
-    ''' 받은 키와 ProtectSt/UnProtectSt에 주는 암호로 정해지므로, 둘 중 하나라도 다르면 되돌리지 못한다.
+    ''' DES protection of memo bodies and passwords (Base64). Key and IV come from the key given to New
+    ''' and the password given to ProtectSt/UnProtectSt; if either differs, nothing comes back.
     ''' </summary>
     Public Class DesPr
 
@@ -16,7 +16,7 @@ Namespace Protects
             m_strKey = strKey
         End Sub
 
-        ''' <summary>strText를 DES로 암호화한 Base64 문자열.</summary>
+        ''' <summary>strText encrypted with DES, as Base64.</summary>
         Public Function ProtectSt(ByVal strText As String, ByVal strPassword As String) As String
             Dim bytText() As Byte = Encoding.UTF8.GetBytes(strText)
             Using des As DES = MakeDes(strPassword), ms As New MemoryStream
@@ -28,7 +28,7 @@ Namespace Protects
             End Using
         End Function
 
-        ''' <summary>ProtectSt로 만든 문자열을 되돌린다. 키나 암호가 다르면 CryptographicException.</summary>
+        ''' <summary>Decrypts a ProtectSt string; CryptographicException on a wrong key or password.</summary>
         Public Function UnProtectSt(ByVal strProtected As String, ByVal strPassword As String) As String
             Dim bytData() As Byte = Convert.FromBase64String(strProtected)
             Using des As DES = MakeDes(strPassword), ms As New MemoryStream

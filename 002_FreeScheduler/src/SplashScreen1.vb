@@ -1,4 +1,4 @@
-''' <summary>프로그램을 여는 동안 보이는 창.</summary>
+''' <summary>The window shown while the program starts.</summary>
 Public NotInheritable Class SplashScreen1
 
     Private Sub SplashScreen1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load

@@ -36,13 +36,9 @@ Public Class clsColorCombo
 
         e.DrawBackground()
         If e.Index < 0 Then Exit Sub
-        Try
-            If ColorList IsNot Nothing AndAlso e.Index <= UBound(ColorList) AndAlso Val(ColorList(e.Index) & "") <> -1 Then
-                barColor = Color.FromArgb(CInt(Val(ColorList(e.Index))))
-            End If
-        Catch ex As Exception
-            barColor = Color.White
-        End Try
+        If ColorList IsNot Nothing AndAlso e.Index <= UBound(ColorList) AndAlso Val(ColorList(e.Index) & "") <> -1 Then
+            barColor = Color.FromArgb(CInt(Val(ColorList(e.Index))))
+        End If
         Dim rcBar As New Rectangle(e.Bounds.Left + 2, e.Bounds.Top + 2, 20, e.Bounds.Height - 4)
         Using br As New SolidBrush(barColor)
             e.Graphics.FillRectangle(br, rcBar)

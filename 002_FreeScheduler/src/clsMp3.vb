@@ -1,11 +1,11 @@
 Imports System.Text
 
 ''' <summary>
-''' 음악파일(mp3, wav) 재생 : winmm 의 MCI 명령문(mciSendString)으로 열고, 재생, 일시정지, 정지, 닫기.
-''' playerStatus 는 마지막 명령의 상태로, 곡이 끝나도 Running 으로 남아 폼의 반복재생 검사가 끝을 알아본다.
+''' Plays sound files (mp3, wav) through winmm's MCI command strings (mciSendString). playerStatus
+''' is the state of the last command: it stays Running at the end, where the form checks for repeat.
 ''' </summary>
 Public Class clsMp3
-    Public bRepeat As Boolean = False       '반복재생 (폼이 곡의 끝에서 다시 재생)
+    Public bRepeat As Boolean = False       ' Repeat (the form replays at the end)
 
     Private m_Status As Player_Status = Player_Status.Stopped
     Private m_FileName As String = ""
@@ -17,7 +17,7 @@ Public Class clsMp3
         End Get
     End Property
 
-    '재생 : 일시정지된 같은 파일은 이어서, 그 밖에는 처음부터
+    ' Plays: a paused same file resumes, anything else starts from the beginning.
     Public Sub Play_MP3(ByVal strFileName As String)
         If m_Status = Player_Status.Paused AndAlso strFileName = m_FileName Then
             If mciSendString("resume " & m_Alias, Nothing, 0, IntPtr.Zero) = 0 Then
@@ -55,17 +55,17 @@ Public Class clsMp3
         m_Status = Player_Status.Stopped
     End Sub
 
-    '전체 길이 (밀리초)
+    ' Total length (ms)
     Public Function Get_TotalDuration() As Long
         Return MciStatus("length")
     End Function
 
-    '현재 위치 (밀리초)
+    ' Current position (ms)
     Public Function Get_CurPosition() As Long
         Return MciStatus("position")
     End Function
 
-    '밀리초를 "분:초" 로 : 65000 → "01:05"
+    ' Milliseconds as "mm:ss": 65000 -> "01:05"
     Public Function Convert_Position_To_Time(ByVal iPosition As Integer) As String
         Dim iSec As Integer = iPosition \ 1000
         Return Format(iSec \ 60, "00") & ":" & Format(iSec Mod 60, "00")

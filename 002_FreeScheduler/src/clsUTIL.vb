@@ -1,4 +1,4 @@
-''' <summary>여러 화면이 쓰는 도움 함수.</summary>
+''' <summary>Helpers for several screens.</summary>
 Public Module clsUTIL
 
 End Module

@@ -1,7 +1,7 @@
 ''' <summary>
-''' 비밀번호 확인. ShowDialog(owner, 저장된 비밀번호, 방식)로 열고, 넣은 비밀번호가 맞으면
-''' mdl1.blnPass_Plag를 True로 하고 닫는다. 저장된 비밀번호는 T_Option.f_비번처럼 DesPr로
-''' 보호된 문자열이다. 방식 ""는 프로그램 시작, "tray"는 실행 중의 확인이다.
+''' Password check, opened by ShowDialog(owner, stored password, mode). The right password sets
+''' mdl1.blnPass_Plag and closes. The stored password is DesPr-protected, as T_Option.f_비번.
+''' Mode "" is the program start, "tray" a check while running.
 ''' </summary>
 Public Class frmLogin
 
