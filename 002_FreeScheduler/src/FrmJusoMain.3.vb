@@ -368,7 +368,7 @@ Partial Public Class frmJusoMain
         End If
         ' The recycle-bin list is refreshed when that screen is the active child, because records
         ' may have changed here.
-        If FrmMain.ActiveMdiChild.Name = "FrmRecycle" Then
+        If FrmMain.ActiveMdiChild?.Name = "FrmRecycle" Then
             FrmRecycle.GrdRecycle조회()
         End If
         MyBase.Dispose()

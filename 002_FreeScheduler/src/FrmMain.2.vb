@@ -178,6 +178,8 @@ Partial Public Class FrmMain
             '0.옛 키 이름의 설정파일(fsched_old.ini)만 있으면 새 설정파일로 옮긴다
             IniFileName_old = System.IO.Path.Combine(System.IO.Path.GetDirectoryName(IniFileName), "fsched_old.ini")
             If Not My.Computer.FileSystem.FileExists(IniFileName) AndAlso My.Computer.FileSystem.FileExists(IniFileName_old) Then IniFileDataChange()
+            ' With neither, the new settings file starts from the shipped defaults.
+            If Not My.Computer.FileSystem.FileExists(IniFileName) Then My.Computer.FileSystem.CopyFile(My.Application.Info.DirectoryPath & "\fsched_default.ini", IniFileName)
 
             Mnu자료파일활성화()
 

@@ -246,6 +246,11 @@ Partial Public Class FrmMain
             Else
                 frmMonthly.Show()
             End If
+            ' Mono raises the first view's Activated before its own Load has run (Windows after), so
+            ' the view's Activated work is raised again here, once its Load is done.
+            If Not Me.ActiveMdiChild Is Nothing Then
+                GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Me.ActiveMdiChild, {EventArgs.Empty})
+            End If
 
             TmrWinFocus.Start()
             Sub_Phrase()

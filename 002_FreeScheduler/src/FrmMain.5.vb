@@ -275,9 +275,7 @@ TickEnd:
             bln화면전환실행중 = True
 
             Dim i As Int16
-            ' Five slots, indices 0 to 4. A sixth open form raises an exception that the Catch
-            ' reports. Slots left Nothing match no Case.
-            Dim str폼이름() As String = New String(4) {}   '선언문에서는 0부터 시작함 
+            Dim str폼이름() As String = New String(My.Application.OpenForms.Count - 1) {}   '선언문에서는 0부터 시작함 
             Dim f As Form
             i = 0
             For Each f In My.Application.OpenForms
@@ -292,7 +290,7 @@ TickEnd:
                         FrmWeekly.Visible = False
                     Case Is = "FrmMonthly"
                         FrmMonthly.Visible = False
-                    Case Is = "FrmFind"
+                    Case Is = "frmFind"
                         frmFind.Visible = False
                 End Select
             Next
@@ -323,7 +321,7 @@ TickEnd:
             bln화면전환실행중 = True
 
             Dim i As Int16
-            Dim str폼이름() As String = New String(4) {}   '선언문에서는 0부터 시작함 
+            Dim str폼이름() As String = New String(My.Application.OpenForms.Count - 1) {}   '선언문에서는 0부터 시작함 
             Dim f As Form
             i = 0
             For Each f In My.Application.OpenForms
@@ -338,7 +336,7 @@ TickEnd:
                         FrmDaily.Visible = False
                     Case Is = "FrmMonthly"
                         FrmMonthly.Visible = False
-                    Case Is = "FrmFind"
+                    Case Is = "frmFind"
                         frmFind.Visible = False
                 End Select
             Next
@@ -365,7 +363,7 @@ TickEnd:
             bln화면전환실행중 = True
 
             Dim i As Int16
-            Dim str폼이름() As String = New String(4) {}   '선언문에서는 0부터 시작함 
+            Dim str폼이름() As String = New String(My.Application.OpenForms.Count - 1) {}   '선언문에서는 0부터 시작함 
             Dim f As Form
             i = 0
             For Each f In My.Application.OpenForms
@@ -380,7 +378,7 @@ TickEnd:
                         FrmDaily.Visible = False
                     Case Is = "FrmWeekly"
                         FrmWeekly.Visible = False
-                    Case Is = "FrmFind"
+                    Case Is = "frmFind"
                         frmFind.Visible = False
                 End Select
             Next
@@ -411,7 +409,7 @@ TickEnd:
             ' is.
             TsTxtFilter.Text = ""
             Dim i As Int16
-            Dim str폼이름() As String = New String(4) {}   '선언문에서는 0부터 시작함 
+            Dim str폼이름() As String = New String(My.Application.OpenForms.Count - 1) {}   '선언문에서는 0부터 시작함 
             Dim f As Form
             i = 0
             For Each f In My.Application.OpenForms

@@ -329,13 +329,7 @@ Partial Public Class FrmMain
 
     Private Sub Sub경구내용처음부터()
         Try
-            If Db_Open_Plag = False Then DbOpen()
-            ' There is no WHERE clause, so every T_Option2 row is set. Failures are ignored
-            ' silently.
-            Dim strsql As String = "Update T_Option2 set f_경구순서 = '1'"
-
-            db.ExecuteNonQuery(strsql)
-
+            WriteIni(IniFileName, "fsched", "MaximOrder", "1")
         Catch ex As Exception
         End Try
     End Sub

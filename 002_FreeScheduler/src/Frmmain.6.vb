@@ -146,11 +146,6 @@ Partial Public Class FrmMain
             Visible = True
             TsTxtFilter.Visible = True
             TslabelFilter.Visible = True
-            ' Mono raises the first view's Activated before its own Load has run (Windows after), so
-            ' the view's Activated work is raised again here, once its Load is done.
-            If Not Me.ActiveMdiChild Is Nothing Then
-                GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Me.ActiveMdiChild, {EventArgs.Empty})
-            End If
             Try
                 Dim Dr As OleDbDataReader
                 If Trim(msg특기사항알림) <> "" And bln특기사항알림 = False Then

@@ -118,6 +118,38 @@ Public Class MainTests
         Assert.Contains(Format(Now, "yyyy년MM월"), 폼.FrmMonthly.lblMonthMe.Text)
     End Sub
 
+    <Fact>
+    Public Sub ViewButtons_SwitchWithTheAddressBookAndMemoManagerOpen()
+        Dim main = 시작()
+        작업(Sub() main.Mnu주소록.PerformClick())
+        작업(Sub() main.Mnu메모관리.PerformClick())
+        작업(Sub() main.TbtnDaily.PerformClick())
+        작업(Sub() main.TbtnFind.PerformClick())
+
+        작업(Sub() main.TbtnWeekly.PerformClick())
+        Assert.True(폼.FrmWeekly.Visible, String.Join(" | ", 메시지))
+        작업(Sub() main.TbtnMonthly.PerformClick())
+        Assert.True(폼.FrmMonthly.Visible)
+        Assert.False(폼.FrmWeekly.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub NewSettingsFile_ShowsTheFirstShippedPhrase_AndTheOptionsTakeATitle()
+        ' A new user's start: no settings file, so the shipped data file beside the exe is opened.
+        File.Delete(IniFileName)
+        Dim main = 시작()
+        작업(Sub() main.MnuPhraseView.PerformClick())
+        Assert.Equal(File.ReadAllLines(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "phrase.txt"))(1), main.Lbl경구.Text)
+
+        Dim 이름 As String = ""
+        작업(Of frmOption)(Sub() main.OptionsToolStripMenuItem.PerformClick(),
+                           Sub(f)
+                               f.txtPgmName.Text = "둘"
+                               이름 = f.lblPgmName.Text
+                           End Sub)
+        Assert.Equal("둘프리스케줄러", 이름)
+    End Sub
+
     ' A task of today in a data file.
     Private Sub 일정추가(파일 As String, 내용 As String, 삭제여부 As String)
         실행(파일, "insert into T_Task (f_년월일,f_시분초,f_일정내용,f_카테고리,f_연결문자,f_완료,f_이전예고일,f_이후예고일,f_글자굵게,f_글자색,f_글자색여부," &
