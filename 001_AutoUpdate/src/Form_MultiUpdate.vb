@@ -29,6 +29,7 @@ Public Class Form_MultiUpdate
         Me.Size = New Size(400, 400)
         proSingle.Maximum = 100
         proSingle.Value = 0
+        proTotal.Maximum = 0
         proTotal.Value = 0
         lblFileSize.Text = "0%"
         lblTotalSzie.Text = "0%"

@@ -502,18 +502,18 @@ Partial Friend Class FrmDaily
                 ' solar entries match the selected day, and lunar ones match the lunar key.
                 If StrHolidaySelect = "0" Then
                     If Trim(My.Forms.FrmMain.TsTxtFilter.Text) = "" Then
-                        RdbHoliday = db.ExecuteReader("select * from T_Holiday where (f_년월일 = '" & strDateKey & "' and f_반복 = '0' and f_음력 = '0') or (f_년월일 = '" & strDateKeyYoil_LUN_YOON & "' and f_반복 = '0' and f_음력 = '1') and f_삭제여부 = '0' order by f_년월일")
+                        RdbHoliday = db.ExecuteReader("select * from T_Holiday where ((f_년월일 = '" & strDateKey & "' and f_반복 = '0' and f_음력 = '0') or (f_년월일 = '" & strDateKeyYoil_LUN_YOON & "' and f_반복 = '0' and f_음력 = '1')) and f_삭제여부 = '0' order by f_년월일")
                     Else
                         ' The filter text is trimmed and each single quote is doubled before
                         ' it goes inside the Like literal. An empty filter uses the query
                         ' without the Like.
-                        RdbHoliday = db.ExecuteReader("select * from T_Holiday where (f_년월일 = '" & strDateKey & "' and f_반복 = '0' and f_음력 = '0') or (f_년월일 = '" & strDateKeyYoil_LUN_YOON & "' and f_반복 = '0' and f_음력 = '1') and f_특기내용 Like '%" & Replace(Trim(My.Forms.FrmMain.TsTxtFilter.Text), "'", "''") & "%' and f_삭제여부 = '0' order by f_년월일")
+                        RdbHoliday = db.ExecuteReader("select * from T_Holiday where ((f_년월일 = '" & strDateKey & "' and f_반복 = '0' and f_음력 = '0') or (f_년월일 = '" & strDateKeyYoil_LUN_YOON & "' and f_반복 = '0' and f_음력 = '1')) and f_특기내용 Like '%" & Replace(Trim(My.Forms.FrmMain.TsTxtFilter.Text), "'", "''") & "%' and f_삭제여부 = '0' order by f_년월일")
                     End If
                 Else
                     If Trim(My.Forms.FrmMain.TsTxtFilter.Text) = "" Then
-                        RdbHoliday = db.ExecuteReader("select * from T_Holiday where (f_년월일 = '" & strDateKey & "' and f_반복 = '0' and f_음력 = '0') or (f_년월일 = '" & strDateKeyYoil_LUN_YOON & "' and f_반복 = '0' and f_음력 = '1') and f_카테고리 <> 't1' and f_삭제여부 = '0' order by f_년월일")
+                        RdbHoliday = db.ExecuteReader("select * from T_Holiday where ((f_년월일 = '" & strDateKey & "' and f_반복 = '0' and f_음력 = '0') or (f_년월일 = '" & strDateKeyYoil_LUN_YOON & "' and f_반복 = '0' and f_음력 = '1')) and f_카테고리 <> 't1' and f_삭제여부 = '0' order by f_년월일")
                     Else
-                        RdbHoliday = db.ExecuteReader("select * from T_Holiday where (f_년월일 = '" & strDateKey & "' and f_반복 = '0' and f_음력 = '0') or (f_년월일 = '" & strDateKeyYoil_LUN_YOON & "' and f_반복 = '0' and f_음력 = '1') and f_특기내용 Like '%" & Replace(Trim(My.Forms.FrmMain.TsTxtFilter.Text), "'", "''") & "%' and f_카테고리 <> 't1' and f_삭제여부 = '0' order by f_년월일")
+                        RdbHoliday = db.ExecuteReader("select * from T_Holiday where ((f_년월일 = '" & strDateKey & "' and f_반복 = '0' and f_음력 = '0') or (f_년월일 = '" & strDateKeyYoil_LUN_YOON & "' and f_반복 = '0' and f_음력 = '1')) and f_특기내용 Like '%" & Replace(Trim(My.Forms.FrmMain.TsTxtFilter.Text), "'", "''") & "%' and f_카테고리 <> 't1' and f_삭제여부 = '0' order by f_년월일")
                     End If
                 End If
             Else

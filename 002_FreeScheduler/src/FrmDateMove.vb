@@ -9,6 +9,7 @@ Public Class frmDateMove
         If MType.Name = "FrmDaily" Then   '일일현황이면 일일현황 화면을 찾아서 이동 
             FrmDaily.MCalen.SetDate(DtpDateMove.Value)   '달력 날짜 변경
         ElseIf MType.Name = "FrmMonthly" Then '월간 현황 화면이면
+            FrmMonthly.DayClick_plag = False
             FrmMonthly.DtpMdate.Value = DtpDateMove.Value
         ElseIf MType.Name = "FrmWeekly" Then '주간 현황 화면이면
             FrmWeekly.WeekCalen.SetDate(DtpDateMove.Value)

@@ -207,8 +207,7 @@ Partial Public Class frmFind
                 dtpFindLast.Value.Month & "." &
                 dtpFindLast.Value.Day & ")"              '일정기간
         End If
-        ' A missing setting defaults to "True", which picks the RptFind1 layout.
-        If Trim(ReadIni(IniFileName, "fsched", "blnTotFindTaskShape", "True")) = "True" Then
+        If Trim(ReadIni(IniFileName, "fsched", "blnTotFindTaskShape", "")) = "True" Then
             frmReport.Show(Me, QUERY_STRING, strDate, strTerm, "RptFind1.rdlc")
         Else
             frmReport.Show(Me, QUERY_STRING, strDate, strTerm, "RptFind2.rdlc")

@@ -229,6 +229,7 @@ Public Class frmTxtmemo
         Dim x = (e.MarginBounds.Left / 1.0F)
         Dim y = (e.MarginBounds.Top / 1.0F)
         Dim drawFont As Font = Me.TextBox1.Font
+        e.Graphics.DrawString(Me.TextBox1.Text, drawFont, Brushes.Black, x, y)
     End Sub
 
     Private Sub frmTxtmemo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
