@@ -600,18 +600,14 @@ Partial Public Class FrmWeekly
 
     '달력에 주번호 표시
     Private Sub MnuWeekNum_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuWeekNum.Click
-        Try
-            WeekCalen.ShowWeekNumbers = mnuWeekNum.Checked
+        WeekCalen.ShowWeekNumbers = mnuWeekNum.Checked
 
-            If Db_Open_Plag = False Then DbOpen()
-            Dim cmd As New OleDb.OleDbCommand("Update T_Option set f_주간달력주번표시 = ?", db.Conn)
-            cmd.Parameters.AddWithValue("f_주간달력주번표시", IIf(mnuWeekNum.Checked = True, "1", "0"))
-            cmd.ExecuteNonQuery()
-            '*****읽은 마지막시간 기록
-            Call Save_DateHourUpdate()
-        Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
-        End Try
+        If Db_Open_Plag = False Then DbOpen()
+        Dim cmd As New OleDb.OleDbCommand("Update T_Option set f_주간달력주번표시 = ?", db.Conn)
+        cmd.Parameters.AddWithValue("f_주간달력주번표시", IIf(mnuWeekNum.Checked = True, "1", "0"))
+        cmd.ExecuteNonQuery()
+        '*****읽은 마지막시간 기록
+        Call Save_DateHourUpdate()
     End Sub
 
     '토,일 칸 크기 조절 (시작요일에 따라 토,일 칸의 열이 다르다)

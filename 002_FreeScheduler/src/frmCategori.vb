@@ -127,8 +127,6 @@ Public Class frmCategori
             ' form Name. Other children, including "frmFind", are left unchanged.
             Dim alias_temp As Form
             alias_temp = FrmMain.ActiveMdiChild
-            ' With no view open there is nothing to refresh.
-            If alias_temp IsNot Nothing Then
             Select Case alias_temp.Name
                 Case "FrmDaily"
                     FrmDaily.Grd할일조회()
@@ -151,7 +149,6 @@ Public Class frmCategori
                 Case "frmFind"
 
             End Select
-            End If
         End If
 
         ' The callers are refreshed first, while Categori_plag can still be read. After this the

@@ -106,8 +106,8 @@ Public Class frmDayMemo
             frmFind.Grd통합검색()
 
         End If
-        ' Disposing the grids clears their selection; the stopped flags keep the selection
-        ' handlers from reading a row that is gone.
+        ' Mono's grids clear their selection when disposed, raising SelectionChanged; the
+        ' stopped flags keep the handlers from reading a row that is gone.
         GrdGroup_Stop = True : Grd그룹1조회끝남 = False : Grd그룹2조회끝남 = False
         MyBase.Dispose()
     End Sub

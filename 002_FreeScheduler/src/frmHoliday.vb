@@ -499,8 +499,7 @@ Public Class frmHoliday
         Call FrmMain.Grd오늘알람조회()
         ff = FrmMain.ActiveMdiChild
 
-        If ff Is Nothing Then
-        ElseIf ff.Name = "FrmDaily" Then
+        If ff.Name = "FrmDaily" Then
             Call FrmDaily.Grd특기사항조회()
         ElseIf ff.Name = "FrmMonthly" Then
             Call FrmMonthly.Calender_build(FrmMonthly.DtpMdate.Value.Year, FrmMonthly.DtpMdate.Value.Month, FrmMonthly.DtpMdate.Value.Day)

@@ -102,7 +102,6 @@ Partial Public Class frmJusoExcelim
         Dim cmb As ComboBox = sender
         Dim idx As Short = Val(cmb.Tag)
 
-        If idx >= GrdJuso.Columns.Count Then Exit Sub
         If cmb.SelectedIndex <= 0 Then
             GrdJuso.Columns(idx).Name = "선택안함"
         Else

@@ -295,9 +295,8 @@ Partial Public Class frmOption
             '*************************************************************
             ff = FrmMain.ActiveMdiChild
             ' Only the active MDI child is refreshed now. Its change flag is cleared, and the
-            ' other views keep theirs set. With no view open there is nothing to refresh.
-            If ff Is Nothing Then
-            ElseIf ff.Name = "FrmDaily" Then
+            ' other views keep theirs set.
+            If ff.Name = "FrmDaily" Then
                 Opt수정일별 = False
                 FrmDaily.Grd특기사항.BackgroundColor = lbl배경색일특기.BackColor
 
