@@ -495,6 +495,8 @@ Partial Public Class frmMemo
     Private Sub GrdTitle_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles GrdTitle.SelectionChanged
 
         If iMJuso칼럼순서조정 = True Then Exit Sub
+        ' No row selected: Mono clears the grid's selection when the form closes.
+        If GrdTitle.Rows.GetFirstRow(DataGridViewElementStates.Selected) < 0 Then Exit Sub
 
         If BonmunChange = True And lbl보호중.Visible = False And TreeView1.Visible = False And GrdTitle.RowCount > 0 Then
             If MsgBox("메모 : [" & Trim(Me.GrdTitle.Item(2, Me.GrdTitle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) & "]의 내용이 변경되었습니다." & vbCrLf & vbCrLf & "변경된 내용을 저장하시겠습니까?", vbQuestion + vbYesNo, "저장") = MsgBoxResult.Yes Then
