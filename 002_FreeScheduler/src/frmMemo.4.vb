@@ -495,7 +495,7 @@ Partial Public Class frmMemo
     Private Sub GrdTitle_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles GrdTitle.SelectionChanged
 
         If iMJuso칼럼순서조정 = True Then Exit Sub
-        ' No row selected: Mono clears the selection when the grid is disposed.
+        ' No row selected: Mono clears the grid's selection when the form closes.
         If GrdTitle.Rows.GetFirstRow(DataGridViewElementStates.Selected) < 0 Then Exit Sub
 
         If BonmunChange = True And lbl보호중.Visible = False And TreeView1.Visible = False And GrdTitle.RowCount > 0 Then
