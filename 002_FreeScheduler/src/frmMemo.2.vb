@@ -342,10 +342,6 @@ Partial Public Class frmMemo
                 rtxtMemo.SelectionLength = sl
                 NoChange_Plag = False
             Finally
-                For Each kvp In newFont
-                    kvp.Key.Dispose()
-                    kvp.Value.Dispose()
-                Next
                 NoChange_Plag = False
             End Try
         Catch exN As Exception
@@ -415,10 +411,6 @@ Partial Public Class frmMemo
                 NoChange_Plag = False
 
             Finally
-                For Each kvp In newFont
-                    kvp.Key.Dispose()
-                    kvp.Value.Dispose()
-                Next
                 NoChange_Plag = False
             End Try
         Catch exN As Exception
@@ -488,10 +480,6 @@ Partial Public Class frmMemo
                 NoChange_Plag = False
 
             Finally
-                For Each kvp In newFont
-                    kvp.Key.Dispose()
-                    kvp.Value.Dispose()
-                Next
                 NoChange_Plag = False
             End Try
         Catch exN As Exception

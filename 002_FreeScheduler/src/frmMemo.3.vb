@@ -181,10 +181,6 @@ Partial Public Class frmMemo
                 NoChange_Plag = False
 
             Finally
-                For Each k In dict
-                    k.Key.Dispose()
-                    k.Value.Dispose()
-                Next
                 NoChange_Plag = False
             End Try
 
@@ -262,10 +258,6 @@ Partial Public Class frmMemo
                 NoChange_Plag = False
 
             Finally
-                For Each k In dict
-                    k.Key.Dispose()
-                    k.Value.Dispose()
-                Next
                 NoChange_Plag = False
             End Try
 

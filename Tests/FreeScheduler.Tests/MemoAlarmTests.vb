@@ -437,4 +437,18 @@ Public Class MemoAlarmTests
         Assert.Contains(grd.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(1).Value) = 연기 AndAlso CStr(r.Cells(7).Value) = "9")
         Assert.Contains(grd.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(1).Value) = 연기2 AndAlso CStr(r.Cells(6).Value) = "일정")
     End Sub
+
+    ' Bold gives the selection new fonts; the fonts the text had, and the new ones, stay the text
+    ' box's own and are drawn again.
+    <Fact>
+    Public Sub Memo_BoldTextIsDrawnAgain()
+        Dim memo As frmMemo = 메모추가("굵게", "bold words")
+        memo.rtxtMemo.Select(0, 4)
+        memo.tlsBold.PerformClick()
+        Using bmp As New Drawing.Bitmap(memo.rtxtMemo.Width, memo.rtxtMemo.Height)
+            memo.rtxtMemo.DrawToBitmap(bmp, New Drawing.Rectangle(Drawing.Point.Empty, bmp.Size))
+        End Using
+        memo.rtxtMemo.Select(0, 1)
+        Assert.True(memo.rtxtMemo.SelectionFont.Bold)
+    End Sub
 End Class
