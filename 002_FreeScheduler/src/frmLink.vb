@@ -200,11 +200,7 @@ Public Class frmLink
             End With
             ' 폴더열기 대화창 인스턴스 해제
             If Not TxtCtr.Text = "" Then
-                ' Takes the part after the last backslash, then cuts it and that backslash off the
-                ' end. For example, "C:\Docs\a.txt" gives "a.txt", and 13 - (5 + 1) = 7 characters
-                ' leave "C:\Docs".
-                tmpDir = Split(Trim(TxtCtr.Text), "\")(UBound(Split(Trim(TxtCtr.Text), "\")))
-                tmpDir = Microsoft.VisualBasic.Left(TxtCtr.Text, Len(TxtCtr.Text) - (Len(tmpDir) + 1))
+                tmpDir = IO.Path.GetDirectoryName(TxtCtr.Text)
                 Call WriteIni(IniFileName, "fsched", "LinkLastFolder", tmpDir)
             End If
         Catch ex As Exception
@@ -733,8 +729,7 @@ Public Class frmLink
             End With
             ' 폴더열기 대화창 인스턴스 해제
             If Not txtAlarm.Text = "" Then
-                tmpDir = Split(Trim(txtAlarm.Text), "\")(UBound(Split(Trim(txtAlarm.Text), "\")))
-                tmpDir = Microsoft.VisualBasic.Left(txtAlarm.Text, Len(txtAlarm.Text) - (Len(tmpDir) + 1))
+                tmpDir = IO.Path.GetDirectoryName(txtAlarm.Text)
                 Call WriteIni(IniFileName, "fsched", "AlarmLastFolder", tmpDir)
             End If
         Catch ex As Exception

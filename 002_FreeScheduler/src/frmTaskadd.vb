@@ -781,11 +781,8 @@ Public Class frmTaskadd
             End With
 
             If txt링크1.Text <> "" Then
-                Dim sConf() As String
-                sConf = Split(Trim(txt링크1.Text), "\")
                 ' Stores the parent folder of the chosen file.
-                sLinkLastFolder = sConf(UBound(sConf))
-                sLinkLastFolder = Strings.Left(txt링크1.Text, Len(txt링크1.Text) - (Len(sLinkLastFolder) + 1))
+                sLinkLastFolder = IO.Path.GetDirectoryName(txt링크1.Text)
                 WriteIni(IniFileName, "fsched", "LinkLastFolder", sLinkLastFolder)
             End If
         Catch exx As Exception
