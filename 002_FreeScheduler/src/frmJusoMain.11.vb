@@ -110,10 +110,13 @@ Partial Public Class frmJusoMain
             Exit Sub
         End If
 
+        ' The grid raises this event with no row selected too; there is nothing to load then.
+        If GrdJuso.Rows.GetFirstRow(DataGridViewElementStates.Selected) < 0 Then Exit Sub
+
         BonmunLoad()
 
         ' GetFirstRow is 0-based and returns -1 when nothing is selected. Selected row index 4 of
-        ' 20 shows "5 / 20", and no selection shows "0 / 20".
+        ' 20 shows "5 / 20".
         i = GrdJuso.Rows.GetFirstRow(DataGridViewElementStates.Selected) + 1
         Lbl건수.Text = "현위치/총건수  :  " & i & " / " & GrdJuso.Rows.Count
 
@@ -201,9 +204,8 @@ Partial Public Class frmJusoMain
                 If GrdJuso.Rows(selectedFirstRowNo - 1).Displayed = False Then
                     GrdJuso.FirstDisplayedScrollingRowIndex = selectedFirstRowNo - 1
                 End If
-
-                BonmunLoad()
             End If
+            Grd검색후본문조회()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
         End Try

@@ -357,4 +357,22 @@ Public Class AddressBookTests
         대화(Of frmTaskadd)(Sub() f.Mnu선택일정수정.PerformClick(), Sub(d) 열린내용 = d.txt일정내용.Text)
         Assert.Equal("거래처 미팅", 열린내용)
     End Sub
+
+    ' A click on a row first clears the selection, then selects the row.
+    <Fact>
+    Public Sub Person_ClickedLoadsAloneAndTrashingCountsThePeopleLeft()
+        Dim f As frmJusoMain = 주소록()
+        사람추가(f, "김하나", "친구", "", "", "", False)
+        사람추가(f, "이두울", "친구", "", "", "", False)
+        Dim id As String = 값("select f_id from T_Juso where f_성명 = '김하나'")
+        메시지답(Sub()
+                  f.GrdJuso.ClearSelection()
+                  f.GrdJuso.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = id).Selected = True
+              End Sub)
+        Assert.Empty(메시지)
+        Assert.Equal("김하나", f.txt성명.Text)
+
+        메시지답(Sub() f.btnDelete.PerformClick())
+        Assert.EndsWith("1 / 1", f.Lbl건수.Text)
+    End Sub
 End Class
