@@ -13,8 +13,9 @@ Partial Public Class FrmRecycle
         Try
             iM폼완전실행이후 = False
             GrdRecycle초기화()
-            ' Checking the button loads the grid through its CheckedChanged handler.
-            rbtn전체조회.Checked = True
+            ' Checking the button loads the grid through its CheckedChanged handler; when it is
+            ' already checked (a second opening), the grid is loaded here.
+            If rbtn전체조회.Checked Then GrdRecycle조회() Else rbtn전체조회.Checked = True
             lbl전체건수.Text = "휴지통에 있는 전체항목 수  :  " & TotGunsu조회()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
@@ -60,7 +61,6 @@ Partial Public Class FrmRecycle
     Public Sub GrdRecycle조회()
         Try
             If Db_Open_Plag = False Then DbOpen()
-            If GrdRecycle.Columns.Count = 0 Then GrdRecycle초기화()
             GrdSelectChangeStop = True
             GrdRecycle.Rows.Clear()
             Grid일정조회()

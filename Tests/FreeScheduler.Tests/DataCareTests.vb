@@ -328,6 +328,16 @@ Public Class DataCareTests
         Assert.Equal("0", 값("select count(*) from T_Task where f_삭제여부 <> '0'"))
     End Sub
 
+    ' The main window shows the same bin form each time; a second opening lists the bin again.
+    <Fact>
+    Public Sub RecycleBin_OpenedASecondTimeRestoresTheFirstRow()
+        일정추가("버린일정", "20240110", "20240111093000")
+        TestSupport.대화(Of FrmRecycle)(메시지, 답, Sub() 폼.FrmRecycle.ShowDialog(), Sub(f) f.GrdRecycle.Focus())
+        TestSupport.대화(Of FrmRecycle)(메시지, 답, Sub() 폼.FrmRecycle.ShowDialog(), Sub(f) f.btn복원.PerformClick())
+        폼.FrmRecycle = Nothing
+        Assert.Equal(1, 일정건수("버린일정"))
+    End Sub
+
     <Fact>
     Public Sub DataDelete_BeforeTheDayRemovesOlderTasksWithTheirAlarmsAndKeepsTheDay()
         일정추가("옛날일정", "20230105", "0")
