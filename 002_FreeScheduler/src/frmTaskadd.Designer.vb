@@ -2,7 +2,7 @@
 Partial Class frmTaskadd
     Inherits System.Windows.Forms.Form
 
-    'Form은 Dispose를 재정의하여 구성 요소 목록을 정리합니다.
+    'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         If disposing AndAlso components IsNot Nothing Then
@@ -11,12 +11,12 @@ Partial Class frmTaskadd
         MyBase.Dispose(disposing)
     End Sub
 
-    'Windows Form 디자이너에 필요합니다.
+    'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
-    '참고: 다음 프로시저는 Windows Form 디자이너에 필요합니다.
-    '수정하려면 Windows Form 디자이너를 사용하십시오.  
-    '코드 편집기를 사용하여 수정하지 마십시오.
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()

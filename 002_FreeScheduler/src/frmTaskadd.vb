@@ -10,7 +10,7 @@ Public Class frmTaskadd
     Dim SujungiD As String
     Dim Task날짜 As Date
     Dim Str원래년월일 As String = ""
-    Dim acmb As clsColorCombo '사용자 정의 컬러 콤보
+    Dim acmb As clsColorCombo 'colour combo of the categories
     Dim Taskadd_FormLoad As Boolean = False
 
     ' Values shared by every row one save writes.
@@ -73,7 +73,7 @@ Public Class frmTaskadd
         Return Format(Now, "yyyyMMddHHmmss") & Format(Now.Millisecond, "000") & Format(Environment.TickCount And 511, "000") & Format(dt마지막, "yyyyMMdd")
     End Function
 
-    ' 일정 카테고리 코드의 이름을 cmb카테고리에서 고른다. 없으면 0번("없음").
+    ' Selects the name of a task category code in cmb카테고리; index 0 ("없음") when there is none.
     Private Sub 카테고리선택(ByVal strCategori As String)
         Dim rdr As OleDbDataReader
         Dim i, iCategoriCount As Short
@@ -384,10 +384,10 @@ Public Class frmTaskadd
 
         If Trim(txt링크1.Text) <> "" Then
             If (Strings.Left(UCase(txt링크1.Text), 4) = "HTTP") Or (Strings.Left(UCase(txt링크1.Text), 3) = "WWW") Then
-                '하이퍼 링크는 확인하지 않음
+                'hyperlinks are not checked
             Else
                 txt링크1.Text = Trim(txt링크1.Text)
-                If Strings.Right(txt링크1.Text, 1) = "\" Then txt링크1.Text = Mid(txt링크1.Text, 1, Len(txt링크1.Text) - 1) '맨 뒤에 \붙은 경우 제거
+                If Strings.Right(txt링크1.Text, 1) = "\" Then txt링크1.Text = Mid(txt링크1.Text, 1, Len(txt링크1.Text) - 1) 'drops a trailing \
                 strpath = Dir(txt링크1.Text, vbNormal)
                 If strpath = "" Then strpath = Dir(txt링크1.Text, vbDirectory)
                 If txt링크1.Text = "" Then strpath = ""
