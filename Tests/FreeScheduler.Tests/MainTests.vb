@@ -150,6 +150,16 @@ Public Class MainTests
         Assert.Equal("둘프리스케줄러", 이름)
     End Sub
 
+    <Fact>
+    Public Sub Start_UpgradeOf2015GivesDarkCategoriesWhiteText()
+        ' A data file of 2014: no text colour column, one category on a dark background.
+        실행(자료2, "alter table T_Categori drop column f_카테고리글자색", "update T_Option set f_db수정일 = '20140101'",
+             "update T_Categori set f_카테고리색 = '" & Color배경어두운색(0) & "' where f_코드 = 'i2'")
+        시작()
+        Assert.Equal("-1", 값("select f_카테고리글자색 from T_Categori where f_코드 = 'i2'"))
+        Assert.Equal("-16777216", 값("select f_카테고리글자색 from T_Categori where f_코드 = 'i1'"))
+    End Sub
+
     ' A task of today in a data file.
     Private Sub 일정추가(파일 As String, 내용 As String, 삭제여부 As String)
         실행(파일, "insert into T_Task (f_년월일,f_시분초,f_일정내용,f_카테고리,f_연결문자,f_완료,f_이전예고일,f_이후예고일,f_글자굵게,f_글자색,f_글자색여부," &
