@@ -217,6 +217,10 @@ Partial Public Class FrmMain
     Private Sub ExitToolsStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
         ' Application.Exit raises FormClosing with CloseReason.ApplicationExitCall. The main
         ' form's handler therefore goes to its non-user branch and never hides to the tray.
+        ' Mono's Application.Exit raises it while holding its form list's lock, and the End there
+        ' hangs: shutdown runs every form's finalizer, which waits for that lock. So the handler runs
+        ' first, with the same reason; Application.Exit closes if it returns.
+        FrmMain_FormClosing(Me, New FormClosingEventArgs(CloseReason.ApplicationExitCall, False))
         Application.Exit()
     End Sub
     ' 잘라내기
