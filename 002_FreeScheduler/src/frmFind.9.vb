@@ -484,6 +484,8 @@ Partial Public Class frmFind
             k = GrdFind.Rows.GetFirstRow(DataGridViewElementStates.Selected)
             Dim j As Short = GrdFind.Rows.GetLastRow(DataGridViewElementStates.Selected)
 
+            ' A move leaves this shared array in its own shape; ReDim Preserve only grows the last dimension.
+            Erase strMoveidArr
             loopptr = 0
             gridcount = -1
             For i = k To k + row_count - 1

@@ -246,6 +246,8 @@ Partial Public Class frmJusoMain
             InISelectRow = GrdJuso.Rows.GetFirstRow(DataGridViewElementStates.Selected)
             intLastrow = GrdJuso.Rows.GetLastRow(DataGridViewElementStates.Selected)
             intNextRowID = -1
+            ' A move leaves this shared array in its own shape; ReDim Preserve only grows the last dimension.
+            Erase strMoveidArr
             i = 0
             For idx = InISelectRow To CType(InISelectRow + InIRowCount - 1, Int16)
                 If i = -1 Then Exit For

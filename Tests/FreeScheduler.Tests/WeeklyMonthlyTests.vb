@@ -303,6 +303,19 @@ Public Class WeeklyMonthlyTests
         Assert.Equal("[연기] 보고서 제출", 값("select f_일정내용 from T_Task where f_id = " & newId))
         Assert.Equal("1", 값("select f_완료 from T_Task where f_id = " & newId))
         Assert.Equal("2", 값("select count(*) from T_Task where f_삭제여부 = '0'"))
+
+        ' After a move, the search's category change still collects its chosen row.
+        Dim find As frmFind = 폼.frmFind
+        대화(Of Form)(Sub() 폼.FrmMain.TbtnFind.PerformClick())
+        find.txtFind.Text = "보고서"
+        대화(Of Form)(Sub() find.btnFind.PerformClick())
+        find.GrdFind.Rows(0).Selected = True
+        TestSupport.대화(Of frmCategoriChage)(메시지, 답, Sub() find.Mnu검색카테고리변경.PerformClick(),
+            Sub(d)
+                d.GrdCategori.CurrentCell = d.GrdCategori.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(2).Value) = "업무").Cells(2)
+                d.BeginInvoke(New Action(Sub() d.btnOk.PerformClick()))
+            End Sub, 모달닫기:=False)
+        Assert.Equal("1", 값("select count(*) from T_Task where f_카테고리 = 'i1'"))
     End Sub
 
     <Fact>
