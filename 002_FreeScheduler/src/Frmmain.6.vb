@@ -144,6 +144,9 @@ Partial Public Class FrmMain
             ' changes get saved.
             Main_Load = True
             Visible = True
+            ' Mono's toolbar sizes a hosted TextBox by its text (0 px when empty): keep the designer's 100.
+            TsTxtFilter.TextBox.MinimumSize = New Size(100, 0)
+            TsTxtFilter.TextBox.MaximumSize = New Size(100, 0)
             TsTxtFilter.Visible = True
             TslabelFilter.Visible = True
             Try

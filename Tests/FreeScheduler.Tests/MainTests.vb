@@ -345,6 +345,14 @@ Public Class MainTests
     End Sub
 
     <Fact>
+    Public Sub FilterBox_StandsOnTheToolbarAtItsWidth_WhenTheWindowIsWideEnough()
+        Dim main = 시작()
+        작업(Sub() main.Width = 1270)
+        Assert.Equal(ToolStripItemPlacement.Main, main.TsTxtFilter.Placement)
+        Assert.Equal(100, main.TsTxtFilter.Width)
+    End Sub
+
+    <Fact>
     Public Sub HelpAndHomePageLinks_OpenThroughTheShell()
         Dim 로그 = Path.Combine(strWork, "open.log")
         Dim 이전로그 = Environment.GetEnvironmentVariable("STUB_OPEN_LOG")
