@@ -941,9 +941,9 @@ Partial Friend Class FrmDaily
                     ' 01-01 through the end key. Months are compared as two-digit text.
                     If Mid(strDateKeyYoil_LUN_YOON, 5, 2) > Mid(strLunarDateKeyEnd, 5, 2) Then
                         If Trim(My.Forms.FrmMain.TsTxtFilter.Text) = "" Then
-                            RdbHoliday = db.ExecuteReader("select * from T_Holiday where (mid(f_년월일,5,4) > '" & Mid(strDateKeyYoil_LUN_YOON, 5, 4) & "' and f_반복 = '1' and f_음력 = '1' and f_이전예고일 > '0') or (mid(f_년월일,5,4) <= '" & Mid(strLunarDateKeyEnd, 5, 4) & "' and f_반복 = '1' and f_음력 = '1' and f_이전예고일 > '0') and f_삭제여부 = '0' order by f_년월일 asc")
+                            RdbHoliday = db.ExecuteReader("select * from T_Holiday where ((mid(f_년월일,5,4) > '" & Mid(strDateKeyYoil_LUN_YOON, 5, 4) & "' and f_반복 = '1' and f_음력 = '1' and f_이전예고일 > '0') or (mid(f_년월일,5,4) <= '" & Mid(strLunarDateKeyEnd, 5, 4) & "' and f_반복 = '1' and f_음력 = '1' and f_이전예고일 > '0')) and f_삭제여부 = '0' order by f_년월일 asc")
                         Else
-                            RdbHoliday = db.ExecuteReader("select * from T_Holiday where (mid(f_년월일,5,4) > '" & Mid(strDateKeyYoil_LUN_YOON, 5, 4) & "' and f_반복 = '1' and f_음력 = '1' and f_이전예고일 > '0') or (mid(f_년월일,5,4) <= '" & Mid(strLunarDateKeyEnd, 5, 4) & "' and f_반복 = '1' and f_음력 = '1' and f_이전예고일 > '0') and f_특기내용 Like '%" & Replace(Trim(My.Forms.FrmMain.TsTxtFilter.Text), "'", "''") & "%' and f_삭제여부 = '0' order by f_년월일 asc")
+                            RdbHoliday = db.ExecuteReader("select * from T_Holiday where ((mid(f_년월일,5,4) > '" & Mid(strDateKeyYoil_LUN_YOON, 5, 4) & "' and f_반복 = '1' and f_음력 = '1' and f_이전예고일 > '0') or (mid(f_년월일,5,4) <= '" & Mid(strLunarDateKeyEnd, 5, 4) & "' and f_반복 = '1' and f_음력 = '1' and f_이전예고일 > '0')) and f_특기내용 Like '%" & Replace(Trim(My.Forms.FrmMain.TsTxtFilter.Text), "'", "''") & "%' and f_삭제여부 = '0' order by f_년월일 asc")
                         End If
                     Else
                         If Trim(My.Forms.FrmMain.TsTxtFilter.Text) = "" Then
@@ -955,9 +955,9 @@ Partial Friend Class FrmDaily
                 Else
                     If Mid(strDateKeyYoil_LUN_YOON, 5, 2) > Mid(strLunarDateKeyEnd, 5, 2) Then
                         If Trim(My.Forms.FrmMain.TsTxtFilter.Text) = "" Then
-                            RdbHoliday = db.ExecuteReader("select * from T_Holiday where (mid(f_년월일,5,4) > '" & Mid(strDateKeyYoil_LUN_YOON, 5, 4) & "' and f_반복 = '1' and f_음력 = '1' and f_이전예고일 > '0') or (mid(f_년월일,5,4) <= '" & Mid(strLunarDateKeyEnd, 5, 4) & "' and f_반복 = '1' and f_음력 = '1' and f_이전예고일 > '0') and f_카테고리 <> 't1' and f_삭제여부 = '0' order by f_년월일 asc")
+                            RdbHoliday = db.ExecuteReader("select * from T_Holiday where ((mid(f_년월일,5,4) > '" & Mid(strDateKeyYoil_LUN_YOON, 5, 4) & "' and f_반복 = '1' and f_음력 = '1' and f_이전예고일 > '0') or (mid(f_년월일,5,4) <= '" & Mid(strLunarDateKeyEnd, 5, 4) & "' and f_반복 = '1' and f_음력 = '1' and f_이전예고일 > '0')) and f_카테고리 <> 't1' and f_삭제여부 = '0' order by f_년월일 asc")
                         Else
-                            RdbHoliday = db.ExecuteReader("select * from T_Holiday where (mid(f_년월일,5,4) > '" & Mid(strDateKeyYoil_LUN_YOON, 5, 4) & "' and f_반복 = '1' and f_음력 = '1' and f_이전예고일 > '0') or (mid(f_년월일,5,4) <= '" & Mid(strLunarDateKeyEnd, 5, 4) & "' and f_반복 = '1' and f_음력 = '1' and f_이전예고일 > '0') and f_특기내용 Like '%" & Replace(Trim(My.Forms.FrmMain.TsTxtFilter.Text), "'", "''") & "%' and f_카테고리 <> 't1' and f_삭제여부 = '0' order by f_년월일 asc")
+                            RdbHoliday = db.ExecuteReader("select * from T_Holiday where ((mid(f_년월일,5,4) > '" & Mid(strDateKeyYoil_LUN_YOON, 5, 4) & "' and f_반복 = '1' and f_음력 = '1' and f_이전예고일 > '0') or (mid(f_년월일,5,4) <= '" & Mid(strLunarDateKeyEnd, 5, 4) & "' and f_반복 = '1' and f_음력 = '1' and f_이전예고일 > '0')) and f_특기내용 Like '%" & Replace(Trim(My.Forms.FrmMain.TsTxtFilter.Text), "'", "''") & "%' and f_카테고리 <> 't1' and f_삭제여부 = '0' order by f_년월일 asc")
                         End If
                     Else
                         If Trim(My.Forms.FrmMain.TsTxtFilter.Text) = "" Then
@@ -1203,9 +1203,9 @@ Partial Friend Class FrmDaily
                 ' MMdd is matched as after today's or up to the end key.
                 If Mid(strDateKey, 5, 2) > Mid(strDatekey_Nick_t1, 5, 2) Then
                     If Trim(My.Forms.FrmMain.TsTxtFilter.Text) = "" Then
-                        RdbHoliday = db.ExecuteReader("select * from T_Holiday where (mid(f_년월일,5,4) > '" & Mid(strDateKey, 5, 4) & "' and f_반복 = '1' and f_음력 = '0' and f_이전예고일 > '0') or (mid(f_년월일,5,4) <= '" & Mid(strDatekey_Nick_t1, 5, 4) & "' and f_반복 = '1' and f_음력 = '0' and f_이전예고일 > '0') and f_삭제여부 = '0' order by f_년월일 asc")
+                        RdbHoliday = db.ExecuteReader("select * from T_Holiday where ((mid(f_년월일,5,4) > '" & Mid(strDateKey, 5, 4) & "' and f_반복 = '1' and f_음력 = '0' and f_이전예고일 > '0') or (mid(f_년월일,5,4) <= '" & Mid(strDatekey_Nick_t1, 5, 4) & "' and f_반복 = '1' and f_음력 = '0' and f_이전예고일 > '0')) and f_삭제여부 = '0' order by f_년월일 asc")
                     Else
-                        RdbHoliday = db.ExecuteReader("select * from T_Holiday where (mid(f_년월일,5,4) > '" & Mid(strDateKey, 5, 4) & "' and f_반복 = '1' and f_음력 = '0' and f_이전예고일 > '0') or (mid(f_년월일,5,4) <= '" & Mid(strDatekey_Nick_t1, 5, 4) & "' and f_반복 = '1' and f_음력 = '0' and f_이전예고일 > '0') and f_특기내용 Like '%" & Replace(Trim(My.Forms.FrmMain.TsTxtFilter.Text), "'", "''") & "%' and f_삭제여부 = '0' order by f_년월일 asc")
+                        RdbHoliday = db.ExecuteReader("select * from T_Holiday where ((mid(f_년월일,5,4) > '" & Mid(strDateKey, 5, 4) & "' and f_반복 = '1' and f_음력 = '0' and f_이전예고일 > '0') or (mid(f_년월일,5,4) <= '" & Mid(strDatekey_Nick_t1, 5, 4) & "' and f_반복 = '1' and f_음력 = '0' and f_이전예고일 > '0')) and f_특기내용 Like '%" & Replace(Trim(My.Forms.FrmMain.TsTxtFilter.Text), "'", "''") & "%' and f_삭제여부 = '0' order by f_년월일 asc")
                     End If
                 Else
                     If Trim(My.Forms.FrmMain.TsTxtFilter.Text) = "" Then
@@ -1217,9 +1217,9 @@ Partial Friend Class FrmDaily
             Else
                 If Mid(strDateKey, 5, 2) > Mid(strDatekey_Nick_t1, 5, 2) Then
                     If Trim(My.Forms.FrmMain.TsTxtFilter.Text) = "" Then
-                        RdbHoliday = db.ExecuteReader("select * from T_Holiday where (mid(f_년월일,5,4) > '" & Mid(strDateKey, 5, 4) & "' and f_반복 = '1' and f_음력 = '0' and f_이전예고일 > '0') or (mid(f_년월일,5,4) <= '" & Mid(strDatekey_Nick_t1, 5, 4) & "' and f_반복 = '1' and f_음력 = '0' and f_이전예고일 > '0') and f_카테고리 <> 't1' and f_삭제여부 = '0' order by f_년월일 asc")
+                        RdbHoliday = db.ExecuteReader("select * from T_Holiday where ((mid(f_년월일,5,4) > '" & Mid(strDateKey, 5, 4) & "' and f_반복 = '1' and f_음력 = '0' and f_이전예고일 > '0') or (mid(f_년월일,5,4) <= '" & Mid(strDatekey_Nick_t1, 5, 4) & "' and f_반복 = '1' and f_음력 = '0' and f_이전예고일 > '0')) and f_카테고리 <> 't1' and f_삭제여부 = '0' order by f_년월일 asc")
                     Else
-                        RdbHoliday = db.ExecuteReader("select * from T_Holiday where (mid(f_년월일,5,4) > '" & Mid(strDateKey, 5, 4) & "' and f_반복 = '1' and f_음력 = '0' and f_이전예고일 > '0') or (mid(f_년월일,5,4) <= '" & Mid(strDatekey_Nick_t1, 5, 4) & "' and f_반복 = '1' and f_음력 = '0' and f_이전예고일 > '0') and f_특기내용 Like '%" & Replace(Trim(My.Forms.FrmMain.TsTxtFilter.Text), "'", "''") & "%' and f_카테고리 <> 't1' and f_삭제여부 = '0' order by f_년월일 asc")
+                        RdbHoliday = db.ExecuteReader("select * from T_Holiday where ((mid(f_년월일,5,4) > '" & Mid(strDateKey, 5, 4) & "' and f_반복 = '1' and f_음력 = '0' and f_이전예고일 > '0') or (mid(f_년월일,5,4) <= '" & Mid(strDatekey_Nick_t1, 5, 4) & "' and f_반복 = '1' and f_음력 = '0' and f_이전예고일 > '0')) and f_특기내용 Like '%" & Replace(Trim(My.Forms.FrmMain.TsTxtFilter.Text), "'", "''") & "%' and f_카테고리 <> 't1' and f_삭제여부 = '0' order by f_년월일 asc")
                     End If
                 Else
                     If Trim(My.Forms.FrmMain.TsTxtFilter.Text) = "" Then

@@ -316,6 +316,18 @@ Public Class MainTests
     End Sub
 
     <Fact>
+    Public Sub AddressBookClosed_TheOptionsOpenAndCloseAndTheMainWindowIsEnabledAgain()
+        Dim main = 시작()
+        작업(Sub() main.Mnu주소록.PerformClick())
+        작업(Sub() 폼.frmJusoMain.Close())
+
+        작업(Of frmOption)(Sub() main.OptionsToolStripMenuItem.PerformClick(), Sub(f) f.BtnOk.PerformClick())
+        Assert.True(main.Enabled)
+        Assert.True(main.Visible)
+        Assert.Empty(오류)
+    End Sub
+
+    <Fact>
     Public Sub EmptyRecycleBin_DeletesTheTrashedRowsOnly()
         일정추가(자료2, "버린일정", "1")
         일정추가(자료2, "남은일정", "0")

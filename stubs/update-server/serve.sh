@@ -7,7 +7,7 @@
 set -eu
 bin="$1"; port="$2"; dir="$(mktemp -d)"
 cp "$bin/FreeScheduler.exe" "$dir/FreeScheduler.ex_"
-echo 4.7.7 > "$dir/fsver.txt"
+printf 4.7.7 > "$dir/fsver.txt"
 cat > "$dir/UpdateList.xml" <<XML
 <?xml version="1.0" encoding="utf-8"?>
 <UpdateList>
