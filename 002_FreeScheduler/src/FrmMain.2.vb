@@ -159,11 +159,7 @@ Partial Public Class FrmMain
     Private Sub MDIParent1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ClientControl = Me.Controls.OfType(Of MdiClient)().First()     'IsMdiContainer 가 만든 MDI 영역
         ClientControl.BackColor = Color.White
-        ' Mono needs this: a browser that has not asked for its engine when another one is disposed
-        ' fails on each later enable change of its form, so each one asks now.
-        For Each wb As WebBrowser In pnlWeb.Controls
-            wb.Stop()
-        Next
+        WebBrowser엔진요청(pnlWeb)
         Try
 
             Bln_DB처음연결 = False    '초기화

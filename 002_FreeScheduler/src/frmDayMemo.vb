@@ -226,11 +226,7 @@ Public Class frmDayMemo
                 WriteIni(IniFileName, "fsched", "DayMemoRunYmd", rDay)
             End If
         End If
-        ' Mono needs this: a browser that has not asked for its engine when another one is disposed
-        ' fails on each later enable change of its form, so each one asks now.
-        For Each wb As WebBrowser In pnlWeb.Controls
-            wb.Stop()
-        Next
+        WebBrowser엔진요청(pnlWeb)
 
         ' This is set before the picker assignment below, so layout changes from here on are
         ' saved. That assignment raises ValueChanged, which builds the grids.

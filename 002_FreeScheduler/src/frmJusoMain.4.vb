@@ -100,11 +100,7 @@ Partial Public Class frmJusoMain
                 WriteIni(IniFileName, "fsched", "JusoRunYmd", Fdate)
             End If
         End If
-        ' Mono needs this: a browser that has not asked for its engine when another one is disposed
-        ' fails on each later enable change of its form, so each one asks now.
-        For Each wb As WebBrowser In pnlWeb.Controls
-            wb.Stop()
-        Next
+        WebBrowser엔진요청(pnlWeb)
 
         Call frm이름색깔위치로드()
         Call cmb그룹조회()    ' 보기

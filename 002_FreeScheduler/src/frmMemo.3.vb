@@ -73,11 +73,7 @@ Partial Public Class frmMemo
                 WriteIni(IniFileName, "fsched", "MemoRunYmd", 우선순위)
             End If
         End If
-        ' Mono needs this: a browser that has not asked for its engine when another one is disposed
-        ' fails on each later enable change of its form, so each one asks now.
-        For Each wb As WebBrowser In pnlWeb.Controls
-            wb.Stop()
-        Next
+        WebBrowser엔진요청(pnlWeb)
 
         Dim FontsList As New System.Drawing.Text.InstalledFontCollection()
 
