@@ -187,10 +187,9 @@ Public Class DailyTests
 
         ' Yearly special days of 07-10 with a 3-day notice: a deleted one and one the filter word
         ' doesn't match give no notice.
-        For Each 특기일 In {"기념 행사,0", "폐지된 행사,1", "휴가 계획,0"}
-            db.ExecuteNonQuery("insert into T_Holiday (f_년월일,f_시분초,f_특기내용,f_음력,f_반복,f_주순서,f_요일,f_카테고리,f_이전예고일,f_이후예고일,f_주년표시,f_글자색,f_글자굵게,f_글자색여부,f_알람예고일,f_삭제여부) " &
-                               "values ('20200710','000000','" & 특기일.Split(","c)(0) & "','0','1','0','9','t0','3','0','0','-16777216','0','0','9999','" & 특기일.Split(","c)(1) & "')")
-        Next
+        특기추가("기념 행사", "20200710", "0", "1", "0", 예고일:="3")
+        특기추가("폐지된 행사", "20200710", "0", "1", "0", 예고일:="3", 삭제여부:="1")
+        특기추가("휴가 계획", "20200710", "0", "1", "0", 예고일:="3")
         폼.FrmMain.TsTxtFilter.Text = "행사"
         daily.MCalen.SetDate(New Date(2024, 7, 8))
         Application.DoEvents()

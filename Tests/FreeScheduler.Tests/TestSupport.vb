@@ -61,6 +61,13 @@ Friend Module TestSupport
         Return Convert.ToString(db.ExecuteScalar(sql))
     End Function
 
+    ' A special day in the open data file, with 예고일 days of notice.
+    Friend Sub 특기추가(내용 As String, 년월일 As String, 음력 As String, 반복 As String, 주년 As String,
+                        Optional 예고일 As String = "0", Optional 삭제여부 As String = "0")
+        db.ExecuteNonQuery("insert into T_Holiday (f_년월일,f_시분초,f_특기내용,f_음력,f_반복,f_주순서,f_요일,f_카테고리,f_이전예고일,f_이후예고일,f_주년표시,f_글자색,f_글자굵게,f_글자색여부,f_알람예고일,f_삭제여부) " &
+                           "values ('" & 년월일 & "','000000','" & 내용 & "','" & 음력 & "','" & 반복 & "','0','9','t0','" & 예고일 & "','0','" & 주년 & "','-16777216','0','0','9999','" & 삭제여부 & "')")
+    End Sub
+
     ' A value of the [fsched] section of the settings file.
     Friend Sub 설정(키 As String, 값 As String)
         WriteIni(IniFileName, "fsched", 키, 값)

@@ -44,11 +44,6 @@ Public Class WeeklyMonthlyTests
         Return 값("select max(f_id) from T_Task")
     End Function
 
-    Private Sub 특기추가(내용 As String, 년월일 As String, 음력 As String, 반복 As String, 주년 As String)
-        db.ExecuteNonQuery("insert into T_Holiday (f_년월일,f_시분초,f_특기내용,f_음력,f_반복,f_주순서,f_요일,f_카테고리,f_이전예고일,f_이후예고일,f_주년표시,f_글자색,f_글자굵게,f_글자색여부,f_알람예고일,f_삭제여부) " &
-                           "values ('" & 년월일 & "','000000','" & 내용 & "','" & 음력 & "','" & 반복 & "','0','9','t0','0','0','" & 주년 & "','-16777216','0','0','9999','0')")
-    End Sub
-
     ' The main window as the program starts it, on the date 날짜.
     Private Function 주화면(날짜 As Date) As FrmMain
         Dim main As FrmMain = 폼.FrmMain
