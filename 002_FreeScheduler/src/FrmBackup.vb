@@ -145,11 +145,13 @@ Public Class frmBackup
 
             ' Overwrite is allowed, so a second backup on the same day and under the same name
             ' replaces the first.
-            File.Copy(DbFile_Path, i백업경로 & i백업파일, True)
-
-            If Db_Open_Plag = False Then                    '백업후 디비 오픈하고
-                DbOpen()
-            End If
+            Try
+                File.Copy(DbFile_Path, i백업경로 & i백업파일, True)
+            Finally
+                If Db_Open_Plag = False Then                    '백업후 디비 오픈하고
+                    DbOpen()
+                End If
+            End Try
 
             '테이블(T_Option)에 백업일자를 업데이트하기 위해서
 
@@ -202,17 +204,22 @@ Public Class frmBackup
                             "|DataDirectory|\fs909090.mdb;Jet OLEDB:Database Password=<DB_PASSWORD>; " &
                             "Mode=Share Deny None"
                 strfiletime = New Clscdb(bckfilePath)
-
-                Dim dr As OleDb.OleDbDataReader
-                dr = strfiletime.ExecuteReader("Select f_백업일자,f_비번,f_스케줄러이름 from T_Option")
-                If dr.Read = True Then
-                    str백업일 = Mid(dr("f_백업일자"), 1, 4) & "년 " & Mid(dr("f_백업일자"), 5, 2) & "월 " &
-                                       Mid(dr("f_백업일자"), 7, 2) & "일"
-                    str스케줄러 = dr("f_스케줄러이름") & "프리스케줄러          "
-                    str비번 = dr("f_비번")
-                End If
-                dr.Close()
-                strfiletime.Close()
+                Try
+                    Dim dr As OleDb.OleDbDataReader
+                    dr = strfiletime.ExecuteReader("Select f_백업일자,f_비번,f_스케줄러이름 from T_Option")
+                    Try
+                        If dr.Read = True Then
+                            str백업일 = Mid(dr("f_백업일자"), 1, 4) & "년 " & Mid(dr("f_백업일자"), 5, 2) & "월 " &
+                                               Mid(dr("f_백업일자"), 7, 2) & "일"
+                            str스케줄러 = dr("f_스케줄러이름") & "프리스케줄러          "
+                            str비번 = dr("f_비번")
+                        End If
+                    Finally
+                        dr.Close()
+                    End Try
+                Finally
+                    strfiletime.Close()
+                End Try
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
                 Exit Sub
@@ -243,12 +250,15 @@ Public Class frmBackup
             End If
 
             str원본파일 = My.Application.Info.DirectoryPath & "\fs909090.mdb"
-            File.Copy(str원본파일, DbFile_Path, True)
-            File.Delete(str원본파일)
+            Try
+                File.Copy(str원본파일, DbFile_Path, True)
+            Finally
+                File.Delete(str원본파일)
 
-            If Db_Open_Plag = False Then
-                DbOpen()
-            End If
+                If Db_Open_Plag = False Then
+                    DbOpen()
+                End If
+            End Try
 
             Try
                 'MDI Child 닫기
