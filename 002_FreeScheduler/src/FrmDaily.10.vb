@@ -60,8 +60,11 @@ Partial Class FrmDaily
                               "위의 마지막 일정을 완료표시 및 해제 하시겠습니까?", vbYesNo + vbQuestion, "완료표시") = vbYes Then
 
                         rs = db.ExecuteReader("Select f_id, f_완료 from T_Task where str(f_id) = '" & Str(str할일id) & "'")
-                        If rs.Read() Then my상태 = Trim(rs("f_완료"))
-                        rs.Close()
+                        Try
+                            If rs.Read() Then my상태 = Trim(rs("f_완료"))
+                        Finally
+                            rs.Close()
+                        End Try
 
                         ' f_완료 "0" means not done. Any other value counts as done, so the toggle
                         ' writes today's date as eight digits (yyyyMMdd) or resets the field to
@@ -76,8 +79,11 @@ Partial Class FrmDaily
                     End If
                 Else
                     rs = db.ExecuteReader("Select f_id, f_완료 from T_Task where str(f_id) = '" & Str(str할일id) & "'")
-                    If rs.Read() Then my상태 = Trim(rs("f_완료"))
-                    rs.Close()
+                    Try
+                        If rs.Read() Then my상태 = Trim(rs("f_완료"))
+                    Finally
+                        rs.Close()
+                    End Try
 
                     If my상태 = "0" Then
                         strSql = "Update T_Task set f_완료 = '" & Format(Now.Date, "yyyyMMdd") & "'" & " where str(f_id) = '" & Str(str할일id) & "'"
@@ -321,8 +327,11 @@ Partial Class FrmDaily
             For I = 0 To SelRowCount - 1
                 str할일id = Trim(Grd추진사항.Item(0, row(I)).Value)
                 rs = db.ExecuteReader("Select f_id, f_상태 from T_TodoTask where str(f_id) = '" & Str(str할일id) & "'")
-                If rs.Read() Then my상태 = Trim(rs("f_상태"))
-                rs.Close()
+                Try
+                    If rs.Read() Then my상태 = Trim(rs("f_상태"))
+                Finally
+                    rs.Close()
+                End Try
 
                 ' In T_TodoTask, f_상태 "100" means done. Any other value counts as not done and
                 ' becomes done, with f_완료 '1' and a completion time. Undoing resets all three
