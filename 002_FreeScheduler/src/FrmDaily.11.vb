@@ -245,10 +245,10 @@ Partial Friend Class FrmDaily
             iCount2 = Grd특기사항.Rows.GetRowCount(DataGridViewElementStates.Selected)
             Dim iStart = Grd특기사항.Rows.GetFirstRow(DataGridViewElementStates.Selected)
             Dim iEnd As Integer = Grd특기사항.Rows.GetLastRow(DataGridViewElementStates.Selected)
-            ' Every row index from the first selected row to the last is visited, and only rows
-            ' marked "Y" in cell 6 are changed.
+            ' Every row index from the first selected row to the last is visited, and only selected
+            ' rows marked "Y" in cell 6 are changed.
             For i = iStart To iEnd '선택 행 시작행부터 끝행까지 변경
-                If Trim(Grd특기사항(6, i).Value) = "Y" Then '일정일경우만
+                If Grd특기사항.Rows(i).Selected AndAlso Trim(Grd특기사항(6, i).Value) = "Y" Then '일정일경우만
                     s계획코드 = Trim(Grd특기사항(0, i).Value)
                     dec반복최종여부 = Trim(Grd특기사항(5, i).Value) '반복최종여부 체크(Y-최종, N-중간)
                     ' The last instance of a repeating schedule is never marked here. The message
@@ -458,7 +458,7 @@ Partial Friend Class FrmDaily
     Private Sub MCalen_MouseUp(ByVal sender As Object, ByVal e As MouseEventArgs) Handles MCalen.MouseUp
         If e.Button = Windows.Forms.MouseButtons.Left Then '왼쪽마우스
             Exit Sub
-        ElseIf e.Button = Windows.Forms.MouseButtons.Left Then
+        ElseIf e.Button = Windows.Forms.MouseButtons.Right Then
             If Db_Open_Plag = False Then DbOpen()
             Dim zRs = db.ExecuteReader("Select f_일간달력주번표시 from T_Option")
             If zRs.Read Then
@@ -470,6 +470,7 @@ Partial Friend Class FrmDaily
                     MCalen.ShowWeekNumbers = False
                 End If
             End If
+            zRs.Close()
         End If
     End Sub
 
