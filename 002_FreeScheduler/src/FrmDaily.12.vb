@@ -260,6 +260,7 @@ Partial Class FrmDaily
         Catch ex As Exception
             ' The wait cursor must be reset here too, or it stays after the message box.
             Me.Cursor = Cursors.Default
+            If DR IsNot Nothing AndAlso Not DR.IsClosed Then DR.Close()
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
             Exit Sub
         End Try
@@ -388,6 +389,7 @@ Partial Class FrmDaily
             Exit Sub
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            If DR IsNot Nothing AndAlso Not DR.IsClosed Then DR.Close()
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
             Exit Sub
         End Try
