@@ -124,7 +124,7 @@ Partial Class FrmDaily
                     Dim TotalWidth, RightDisplayIndex, I As Integer
                     Dim RightColumn As DataGridViewColumn = Nothing
                     I = 0
-                    RightDisplayIndex = 0
+                    RightDisplayIndex = -1
                     TotalWidth = 0
                     For I = 0 To Grd추진사항.ColumnCount - 1
                         If Grd추진사항.Columns(I).Visible = True Then
