@@ -12,6 +12,7 @@ Partial Friend Class FrmDaily
     ''' <param name="selectGrd"></param>
     ''' <remarks></remarks>
     Public Sub SUB일정복사(strid As String, selectGrd As DataGridView)
+        Dim dr As OleDbDataReader = Nothing
         Try
             Dim strInsert As String, strSelect As String = ""
             Dim strContent As String = "", strNalja As String = "", strSinalja As String
@@ -30,7 +31,6 @@ Partial Friend Class FrmDaily
 
             Me.Cursor = Cursors.WaitCursor
 
-            Dim dr As OleDbDataReader
 
             'T_Task에서 자료 조회
             dr = db.ExecuteReader("Select * from T_Task where str(f_id) = '" & Str(strid) & "'")
@@ -156,7 +156,7 @@ Partial Friend Class FrmDaily
             ' written as '0'. Only content, category and f_연결문자 have their quotes doubled.
             db.ExecuteNonQuery(strInsert)
 
-            If strLink = "1" Then
+            If Trim(strLink) = "1" Then
                 ' This assumes the row just inserted has the highest f_id. Any other insert into
                 ' T_Task before this point would attach the links to the wrong entry. The same
                 ' holds for the alarm and contact copies below.
@@ -234,6 +234,7 @@ Partial Friend Class FrmDaily
             ' The cursor is reset on failure as well, so an error never leaves the wait cursor
             ' showing.
             Me.Cursor = Cursors.Default
+            If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
             MsgBox(ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, Me.Text)
         End Try
 
