@@ -6,8 +6,8 @@ Partial Friend Class FrmDaily
     Inherits System.Windows.Forms.Form
 
     Public Sub Grd할일조회()
-        Dim dr As OleDb.OleDbDataReader
-        Dim DrrOpt As OleDb.OleDbDataReader
+        Dim dr As OleDb.OleDbDataReader = Nothing
+        Dim DrrOpt As OleDb.OleDbDataReader = Nothing
         Dim str하루시간 As String = ""
         Dim str하루종료시간 As String = ""
         Dim str알람설정 As String
@@ -340,6 +340,8 @@ Partial Friend Class FrmDaily
             ' Any error is shown in a message box. Rows added before the error stay in the grid.
             MsgBox(EX.Message, vbExclamation, Me.Text)
         Finally
+            If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
+            If DrrOpt IsNot Nothing AndAlso Not DrrOpt.IsClosed Then DrrOpt.Close()
             Grd할일.ResumeLayout()
         End Try
     End Sub
