@@ -19,9 +19,9 @@ Partial Class FrmDaily
             Grd특기사항.Rows.Clear()
             Grd특기사항.ColumnCount = 6
             Dim col링크컬럼 = New DataGridViewLinkColumn()
-            ' ColumnCount 6 makes indexes 0-5. Inserting at 5 pushes the last text column to 6, so
-            ' the grid has 7 columns with the link column at index 5.
-            Grd특기사항.Columns.Insert(5, col링크컬럼)
+            ' ColumnCount 6 makes indexes 0-5. Inserting at 2 pushes the text columns from 2 onward
+            ' up by one, so the grid has 7 columns with the link column at index 2.
+            Grd특기사항.Columns.Insert(2, col링크컬럼)
             With Me.Grd특기사항
                 .EditMode = DataGridViewEditMode.EditOnEnter
                 .Name = "Grd특기사항"
@@ -70,7 +70,7 @@ Partial Class FrmDaily
     End Sub
 
     Public Sub Grd특기칼럼넓이와보이기()
-        Dim DB_read As OleDbDataReader
+        Dim DB_read As OleDbDataReader = Nothing
         ' Nothing happens until the form has fully loaded. Only the first T_Columnwv row for 특기 is
         ' used; with none, widths and visibility stay unchanged.
         If iM폼완전실행이후 = True Then
@@ -95,6 +95,8 @@ Partial Class FrmDaily
                 If Err.Number <> 5 Then 'Err.Number 5 = 프로시저 호출 또는 인수가 잘못되었습니다
                     MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
                 End If
+            Finally
+                If DB_read IsNot Nothing AndAlso Not DB_read.IsClosed Then DB_read.Close()
             End Try
         End If
     End Sub
@@ -106,7 +108,7 @@ Partial Class FrmDaily
         Dim strID, strContent, strDueDate, strRepeatDDay, strComplete, strFullDate As String
         Dim strCatName, strFgCode, strBgCode, str글자굵게, str필터, str한줄, str정렬, str완료추진숨김, strJudgeDay As String
         Dim strPri, strStartDateTime, strDueDateTime, strState, strStatePer, strStateName As String '관과
-        Dim DB_read, DB_link As OleDbDataReader
+        Dim DB_read As OleDbDataReader = Nothing, DB_link As OleDbDataReader = Nothing
         Dim strFCode As String = ""
         Dim i As Short
         Dim strLinks, str추진내용, strLink코드, str완료색상, str추진정렬 As String
@@ -364,6 +366,9 @@ Partial Class FrmDaily
             Grd추진사항.ClearSelection() '이게 있어야 폼이 로드될때 첫번째 열이 선택되지 않는다.
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
+        Finally
+            If DB_read IsNot Nothing AndAlso Not DB_read.IsClosed Then DB_read.Close()
+            If DB_link IsNot Nothing AndAlso Not DB_link.IsClosed Then DB_link.Close()
         End Try
 
     End Sub
