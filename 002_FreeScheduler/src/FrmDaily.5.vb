@@ -203,8 +203,8 @@ Partial Class FrmDaily
     ''' </summary>
     Public Sub CalenSize()
         Dim Col As Short = 1, Row As Short = 1
-        Col = Math.Floor(PnlCalen.Width / MCalen_W)
-        Row = Math.Floor(PnlCalen.Height / MCalen_H)
+        Col = Math.Max(1, Math.Floor(PnlCalen.Width / MCalen_W))
+        Row = Math.Max(1, Math.Floor(PnlCalen.Height / MCalen_H))
         MCalen.CalendarDimensions = New Size(Col, Row)
         MCalen.Left = (PnlCalen.Width - MCalen.Width) / 2
     End Sub
