@@ -378,6 +378,7 @@ Partial Friend Class FrmDaily
                 ' Whatever width the target still holds after the loop is handed to column 5
                 ' before the final correction to 100.
                 Column(col2Index, 1) = Trim(Str(CSng(Column(col2Index, 1)) + CSng(Column(TargetIndex, 1))))
+                Column(TargetIndex, 1) = "0"
                 Value1 = 0
                 Column1 = 0
                 Do
@@ -387,7 +388,7 @@ Partial Friend Class FrmDaily
                     Value1 = Value1 + CSng(Column(Column1, 1))
                     Column1 = Column1 + 1
                 Loop Until Column1 > 15
-                ' The sum includes the target's residual as well, so this remainder brings the
+                ' The target's residual now sits only in column 5, so this remainder brings the
                 ' total back to exactly 100.
                 Value1 = 100 - Value1
                 Column(col2Index, 1) = Trim(Str(Math.Round(CSng(Column(col2Index, 1)) + Value1, 2)))
