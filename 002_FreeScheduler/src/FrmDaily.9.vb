@@ -224,6 +224,7 @@ Partial Friend Class FrmDaily
             ' The residue under 0.1 left on the hidden column is handed to column 3 before the
             ' total is checked.
             a_Col(int새로운칼럼의위치, 1) = Trim(Str(CSng(a_Col(int새로운칼럼의위치, 1)) + CSng(a_Col(in기준칼럼의위치, 1))))
+            a_Col(in기준칼럼의위치, 1) = "0"
             sgl합 = 0
             For Row = 0 To 10
                 If a_Col(Row, 0) = "" Then Exit For
