@@ -6,7 +6,8 @@ Public Class frmDateMove
         'MDI 화면 형태에 따라 해당 화면에서 이동
         MType = FrmMain.ActiveMdiChild
         ' Matches on the Name string; a renamed view form falls through and nothing moves.
-        If MType.Name = "FrmDaily" Then   '일일현황이면 일일현황 화면을 찾아서 이동 
+        If MType Is Nothing Then
+        ElseIf MType.Name = "FrmDaily" Then   '일일현황이면 일일현황 화면을 찾아서 이동 
             FrmDaily.MCalen.SetDate(DtpDateMove.Value)   '달력 날짜 변경
         ElseIf MType.Name = "FrmMonthly" Then '월간 현황 화면이면
             FrmMonthly.DayClick_plag = False
