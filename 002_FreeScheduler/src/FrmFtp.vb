@@ -95,8 +95,9 @@ Public Class frmFtp
 
         pgbCurrentFile.Maximum = 100
         pgbCurrentFile.Value = 0
+        Dim clsStream As Stream = Nothing
         Try
-            Dim clsStream As Stream = f_FtpWebRequest.GetRequestStream()
+            clsStream = f_FtpWebRequest.GetRequestStream()
             Dim clsIOSize As Integer = clsFileStream.Read(buffer, 0, buffLength)
 
             Do While (clsIOSize <> 0)
@@ -117,6 +118,13 @@ Public Class frmFtp
 
 
         Catch ex As Exception
+            clsFileStream.Close()
+            If clsStream IsNot Nothing Then
+                Try
+                    clsStream.Close()
+                Catch
+                End Try
+            End If
             btnSave.Enabled = True : btnOk.Enabled = True : btnCancel.Enabled = True
             Me.Cursor = Cursors.Default
             lbl상태.Text = "자료파일 업로드 실패!"
@@ -129,12 +137,15 @@ Public Class frmFtp
         Try
             Dim ftpRequest As FtpWebRequest
             ftpRequest = FtpWebRequest.Create(New Uri(Remotefilepath))
+            Dim fStreamDownLoad As FileStream = Nothing
+            Dim ftpWebResponse As FtpWebResponse = Nothing
+            Dim clsDb As Clscdb = Nothing
+            Dim Rdr As OleDb.OleDbDataReader = Nothing
             Try
-                Dim fStreamDownLoad As New FileStream(filepath, FileMode.Create)
+                fStreamDownLoad = New FileStream(filepath, FileMode.Create)
                 ftpRequest.Method = WebRequestMethods.Ftp.DownloadFile
                 ftpRequest.UseBinary = True
                 ftpRequest.Credentials = New NetworkCredential(UserID, UserPWD)
-                Dim ftpWebResponse As FtpWebResponse
                 ftpWebResponse = ftpRequest.GetResponse
                 Dim ftpStream As Stream = ftpWebResponse.GetResponseStream
                 Dim StrmTotalBufferSize As Long = ftpWebResponse.ContentLength
@@ -173,8 +184,7 @@ Public Class frmFtp
 
                 If My.Computer.FileSystem.FileExists(Trim(Application.StartupPath & "\" & filename)) = True Then
                     Dim ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source=|DataDirectory|\ftp_fsched.bck;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
-                    Dim clsDb As New Clscdb(ConnectionString)
-                    Dim Rdr As OleDb.OleDbDataReader
+                    clsDb = New Clscdb(ConnectionString)
                     Dim S_Fpgm종료일자 As String = ""
                     Dim s_dbpass As String = ""
                     Rdr = clsDb.ExecuteReader("Select f_비번,f_프로그램종료일자 from T_Option")
@@ -234,6 +244,7 @@ Public Class frmFtp
                     End If
 
                     clsDb.Close()
+                    clsDb = Nothing
 
                     If Db_Open_Plag = True Then DbClose()
                     File.Copy(My.Application.Info.DirectoryPath & "\" & filename, DbFile_Path, True)
@@ -241,7 +252,7 @@ Public Class frmFtp
                     bln특기사항알림 = False
 
                     Try
-                        Dim varArr(4) As String
+                        Dim varArr(My.Application.OpenForms.Count - 1) As String
                         Dim i As Short = 0
 
                         For Each FORM As Form In My.Application.OpenForms
@@ -285,6 +296,10 @@ Public Class frmFtp
                 End If
 
             Catch ex As Exception
+                If fStreamDownLoad IsNot Nothing Then fStreamDownLoad.Close()
+                If ftpWebResponse IsNot Nothing Then ftpWebResponse.Close()
+                If Rdr IsNot Nothing Then Rdr.Close()
+                If clsDb IsNot Nothing Then clsDb.Close()
                 btnSave.Enabled = True : btnOk.Enabled = True : btnCancel.Enabled = True
                 Me.Cursor = Cursors.Default
                 lbl상태.Text = "자료파일 다운로드 실패!"
