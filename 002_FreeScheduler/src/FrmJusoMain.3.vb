@@ -122,6 +122,7 @@ Partial Public Class frmJusoMain
                 RdS = db.ExecuteReader(strSqlSelect)
                 If RdS.Read Then
                     If MsgBox(txt성명.Text + " 이라는 " + Lbl성명.Text + "이 이미 존재합니다." + vbNewLine + vbNewLine + "계속하시겠습니까?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "중복확인") = MsgBoxResult.No Then
+                        RdS.Close()
                         txt성명.Focus()
                         Exit Sub
                     End If
@@ -132,6 +133,7 @@ Partial Public Class frmJusoMain
                 RdS = db.ExecuteReader(strSqlSelect)
                 If RdS.Read Then
                     If MsgBox(txt성명.Text + " 이라는 " + Lbl성명.Text + "이 이미 존재합니다." + vbNewLine + vbNewLine + "계속하시겠습니까?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "중복확인") = MsgBoxResult.No Then
+                        RdS.Close()
                         txt성명.Focus()
                         Exit Sub
                     End If
