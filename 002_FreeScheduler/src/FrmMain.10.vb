@@ -296,7 +296,7 @@ Partial Public Class FrmMain
 
             ADOXCat.ActiveConnection = strTemp
             ' Renaming straight to a name that is still in use would collide, so both columns
-            ' first move to temporary names. An error is ignored, and a failure partway leaves the
+            ' first move to temporary names. An error is reported, and a failure partway leaves the
             ' temporary names in place.
             ADOXCat.Tables("T_TaskJuso").Columns("f_이름").Name = "f_예전이름"
             ADOXCat.Tables("T_TaskJuso").Columns("f_그룹").Name = "f_예전그룹"
@@ -304,6 +304,7 @@ Partial Public Class FrmMain
             ADOXCat.Tables("T_TaskJuso").Columns("f_예전그룹").Name = "f_이름"
             ADOXCat = Nothing
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, Text)
         End Try
     End Sub
 
