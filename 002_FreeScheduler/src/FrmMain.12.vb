@@ -213,8 +213,7 @@ Partial Public Class FrmMain
 
     Private Sub MnuUpdate_Click(sender As Object, e As EventArgs) Handles MnuUpdate.Click
 
-        ' A failure outside the inner Try, such as a download error, ends the click without a
-        ' message.
+        ' A failure outside the inner Try, such as a download error, is reported in a message.
         Try
 
             ' This checks only that some network connection exists, not that the update server can
@@ -238,9 +237,9 @@ Partial Public Class FrmMain
                     version = Mid(version, 2, Len(version) - 1).Trim
                 End If
 
-                ' The version is compared as text, character by character, so "4.8.0" ranks above
-                ' "4.7.6" because '8' beats '7' at the third character.
-                If version > "4.7.6" Then
+                ' The version is compared component by component as numbers, so "4.10.0" ranks
+                ' above "4.7.6".
+                If New Version(version.Trim) > New Version("4.7.6") Then
 
                     Try
 
@@ -275,6 +274,8 @@ Partial Public Class FrmMain
             End If
 
         Catch ex As Exception
+
+            MsgBox(ex.Message, vbExclamation, Me.Text)
 
         End Try
 
@@ -418,6 +419,7 @@ Partial Public Class FrmMain
         Try
 
             Dim chF = ActiveMdiChild
+            If chF Is Nothing Then Return
 
             ' Only the daily, weekly and monthly views are refreshed; any other active child is
             ' left as it is.
