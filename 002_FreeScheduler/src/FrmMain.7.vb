@@ -7,7 +7,7 @@ Partial Public Class FrmMain
         frm = Me.ActiveMdiChild
         ' When frmFind is the active child, nothing moves. Children are matched by Name and then
         ' changed through their default instances.
-        If ActiveMdiChild.Name = "frmFind" Then Exit Sub
+        If frm Is Nothing OrElse frm.Name = "frmFind" Then Exit Sub
         If ActiveMdiChild.Name = "FrmDaily" Then
             ' DateAdd clamps to month end, so 2024-02-29 moved back a year becomes 2023-02-28.
             FrmDaily.MCalen.SetDate(DateAdd(DateInterval.Year, -1, FrmDaily.MCalen.SelectionStart))
@@ -22,7 +22,7 @@ Partial Public Class FrmMain
         Dim frm As Form
 
         frm = Me.ActiveMdiChild
-        If ActiveMdiChild.Name = "frmFind" Then Exit Sub
+        If frm Is Nothing OrElse frm.Name = "frmFind" Then Exit Sub
         If ActiveMdiChild.Name = "FrmDaily" Then
             ' Moving forward a year also clamps at month end. FrmMonthly does its own move through
             ' Move다음해.
