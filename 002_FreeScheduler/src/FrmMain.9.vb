@@ -32,6 +32,7 @@ Partial Public Class FrmMain
         '현재 화면 정보를 받는다.
         Dim myGraphics As Graphics = Me.CreateGraphics()
         Dim s As Size = Me.Size
+        If memoryImage IsNot Nothing Then memoryImage.Dispose()
         memoryImage = New Bitmap(s.Width, s.Height, myGraphics)
 
         Dim memoryGraphics As Graphics = Graphics.FromImage(memoryImage)
@@ -47,9 +48,11 @@ Partial Public Class FrmMain
         ' a Graphics while its HDC is held out.
         myGraphics.ReleaseHdc(dc1)
         memoryGraphics.ReleaseHdc(dc2)
+        memoryGraphics.Dispose()
+        myGraphics.Dispose()
 
         '출력 용지에 화면을 꽉 채운다.
-        srcRect = New Rectangle(0, 0, s.Width, s.Height)
+        srcRect = New Rectangle(0, 0, ClientRectangle.Width, ClientRectangle.Height)
         ' This uses the same width-versus-height test as the Tick handler, so the rectangle always
         ' matches the page orientation. A 1200×800 form gets destRect 30,30,1084×763, and a
         ' 600×900 form gets 20,20,763×1084. The image is stretched to those sizes whatever the
@@ -329,6 +332,8 @@ Partial Public Class FrmMain
             Rs.Close()
         Catch ex As Exception
             MsgBox(ex.Message, vbExclamation, Me.Text)
+        Finally
+            If Rs IsNot Nothing AndAlso Not Rs.IsClosed Then Rs.Close()
         End Try
 
     End Sub
