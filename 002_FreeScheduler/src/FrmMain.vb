@@ -283,9 +283,8 @@ Partial Public Class FrmMain
                     ' With no row in T_Option the tray option counts as off and the program exits.
                     If dr_temp.Read() = True Then
                         ' Only the exact text "1", after trimming, hides to the tray. A null
-                        ' column makes the string conversion throw, and the Catch then shows the
-                        ' message while the close goes ahead without the shutdown steps.
-                        If Trim(dr_temp.Item("f_트레이종료")) = "1" Then
+                        ' column reads as empty text, so the program exits.
+                        If Trim(dr_temp.Item("f_트레이종료").ToString()) = "1" Then
                             ' The reader is closed on both paths before the method returns or runs
                             ' more queries on db.
                             dr_temp.Close()
@@ -355,13 +354,12 @@ Partial Public Class FrmMain
         ' uploaded.
         Dim dr As OleDbDataReader = db.ExecuteReader("Select * from T_Option2")
         If dr.Read = True Then
-            ' A null value in any of these columns makes Trim's conversion throw. That exception
-            ' is not caught here and goes to the caller.
-            strTaskHost = Trim(dr.Item("f_ftp주소"))
-            strTaskRoot = Trim(dr.Item("f_ftp저장폴더"))
-            strTaskID = Trim(dr.Item("f_ftp사용자id"))
-            strTaskPwd = Trim(dr.Item("f_ftp비번"))
-            strTaskMode = Trim(dr.Item("f_ftp연결모드"))
+            ' A null value in any of these columns reads as empty text.
+            strTaskHost = Trim(dr.Item("f_ftp주소").ToString())
+            strTaskRoot = Trim(dr.Item("f_ftp저장폴더").ToString())
+            strTaskID = Trim(dr.Item("f_ftp사용자id").ToString())
+            strTaskPwd = Trim(dr.Item("f_ftp비번").ToString())
+            strTaskMode = Trim(dr.Item("f_ftp연결모드").ToString())
         End If
         dr.Close()
         ' This is a fixed literal, not taken from the clock, so every exit passes the same value.
