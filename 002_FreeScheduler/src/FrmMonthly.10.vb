@@ -92,8 +92,8 @@ Partial Public Class FrmMonthly
                 ' what moves it to the trash.
                 str현재 = Format(Now.Date, "yyyyMMdd") + Format(Now.Hour, "00") + Format(Now.Minute, "00") + Format(Now.Second, "00")
 
-                ' Every row with this yyyyMM key is stamped, not only one.
-                strSql = "Update T_Monthmemo set f_삭제여부 = '" + str현재 + "'" + "where f_년월 = '" + str날짜 + "'"
+                ' Every live row with this yyyyMM key is stamped, not only one.
+                strSql = "Update T_Monthmemo set f_삭제여부 = '" + str현재 + "'" + "where f_년월 = '" + str날짜 + "'" + " and f_삭제여부 = '0'"
                 db.ExecuteNonQuery(strSql)
                 Save_DateHourUpdate()
 
@@ -149,8 +149,8 @@ Partial Public Class FrmMonthly
 
     Public Sub GrdTodoQuery()
 
-        Dim r1 As OleDb.OleDbDataReader
-        Dim r1_1 As OleDb.OleDbDataReader
+        Dim r1 As OleDb.OleDbDataReader = Nothing
+        Dim r1_1 As OleDb.OleDbDataReader = Nothing
 
         Dim strYn As String
         Dim strX, strY, strZ As String
@@ -414,6 +414,8 @@ Partial Public Class FrmMonthly
             GrdTodo.ClearSelection()
 
         Catch ex As Exception
+            If r1_1 IsNot Nothing AndAlso Not r1_1.IsClosed Then r1_1.Close()
+            If r1 IsNot Nothing AndAlso Not r1.IsClosed Then r1.Close()
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Text)
         End Try
     End Sub
