@@ -142,10 +142,11 @@ Partial Public Class FrmMonthly
     End Sub
 
     Public Sub MonthMemo조회()
+        Dim rdr As OleDb.OleDbDataReader = Nothing
         Try
             ' The year and month come from DtpMdate, not from Calender_build's arguments.
             Dim ym As String = Format(DtpMdate.Value.Year, "0000") & Format(DtpMdate.Value.Month, "00")
-            Dim rdr As OleDb.OleDbDataReader = db.ExecuteReader("Select f_월메모이름 from T_Option2")
+            rdr = db.ExecuteReader("Select f_월메모이름 from T_Option2")
             If rdr.Read() Then
                 lblMonthMe.Text = Trim(rdr("f_월메모이름")) & " (" & Mid(ym, 1, 4) & "년" & Mid(ym, 5, 2) & "월)"
             Else
@@ -168,6 +169,7 @@ Partial Public Class FrmMonthly
             txtMonthMemo.SelectionLength = 0
 
         Catch ex As Exception
+            If rdr IsNot Nothing AndAlso Not rdr.IsClosed Then rdr.Close()
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
         End Try
     End Sub
