@@ -9,8 +9,8 @@ Partial Public Class FrmMonthly
     ''' visible cells, with strsqlYmd1 being the first cell.
     ''' </summary>
     Private Sub View_일정(ls_Year As String, ls_mon As String, last_day As Integer, MyWeekDay As Integer, strsqlYmd1 As String, strsqlYmd2 As String)
-        Dim Rs As OleDbDataReader
-        Dim Rs_Sub As OleDbDataReader
+        Dim Rs As OleDbDataReader = Nothing
+        Dim Rs_Sub As OleDbDataReader = Nothing
         Dim LsOptionFilter As String = ""
         Dim LsOptionFilter_Title As String = ""
         Dim LsOptionFilter_Complete As String = ""
@@ -426,6 +426,8 @@ Partial Public Class FrmMonthly
 
             Rs.Close()
         Catch exc As Exception
+            If Rs_Sub IsNot Nothing AndAlso Not Rs_Sub.IsClosed Then Rs_Sub.Close()
+            If Rs IsNot Nothing AndAlso Not Rs.IsClosed Then Rs.Close()
             MsgBox(exc.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, Me.Text)
         End Try
     End Sub
