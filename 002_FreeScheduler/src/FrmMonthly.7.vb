@@ -337,6 +337,7 @@ Partial Public Class FrmMonthly
                                 vbCrLf + vbCrLf + "선택한 위의 일정은 반복일정 중 마지막 일정입니다. ." + vbCrLf +
                                  vbCrLf + "마지막 일정은 개별적으로 휴지통에 버리십시오. 삭제가 종료됩니다.")
 
+                            If i > 0 Then Save_DateHourUpdate()
                             Calender_build(DtpMdate.Value.Year, DtpMdate.Value.Month, DtpMdate.Value.Day)
                             FrmMain.Grd오늘알람조회()
                             Exit Sub
