@@ -88,9 +88,10 @@ Partial Public Class FrmMonthly
                 ' Overwrites the previous export so each run starts from the template.
                 File.Copy(FileXls, saveXls, True)
             Catch ex As Exception
-                ' A failed copy is only reported; the open below then uses whatever file already
-                ' sits at saveXls.
+                ' A failed copy is reported and the export stops, so an older file at saveXls is
+                ' never reused.
                 MsgBox(ex.ToString)
+                Exit Sub
             End Try
 
 
@@ -153,6 +154,15 @@ Partial Public Class FrmMonthly
                 oXls.Visible = True
             Catch ex As Exception
                 MsgBox(ex.ToString)
+                If oXls IsNot Nothing Then
+                    Try
+                        If owb IsNot Nothing Then owb.Close(False)
+                        oXls.Quit()
+                        System.Runtime.InteropServices.Marshal.ReleaseComObject(oXls)
+                    Catch
+                    End Try
+                    oXls = Nothing
+                End If
             End Try
 
         Catch ex As Exception
