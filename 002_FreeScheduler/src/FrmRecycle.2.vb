@@ -104,8 +104,8 @@ Partial Public Class FrmRecycle
                 ' Single quotes are doubled so that a code containing an apostrophe cannot end the
                 ' SQL literal early.
                 Dbcmd추가 = db.ExecuteReader2("Select f_이름,f_필터 from T_Categori where f_소속 = '일정' and f_코드 = '" & Replace(DbCmd.Item("f_카테고리").ToString(), "'", "''") & "'")
-                ' When no category matches, str카테고리 keeps the name from the previous record. It is
-                ' empty only before the first match.
+                ' When no category matches, str카테고리 stays empty for this record.
+                str카테고리 = ""
                 If Dbcmd추가.Read = True Then
                     str카테고리 = Dbcmd추가.Item("f_이름")
                     str상태 = Trim(Dbcmd추가.Item("f_필터"))
@@ -318,11 +318,11 @@ Partial Public Class FrmRecycle
                 ' Only "1" marks a lunar date and adds "(음)". Any other value leaves the suffix
                 ' blank.
                 If Trim(DbCmd.Item("f_음력")) = "0" Then
-                    str기간 = ""
+                    str기간 = str기간 & ""
                 ElseIf Trim(DbCmd.Item("f_음력")) = "1" Then
-                    str기간 = "(음)"
+                    str기간 = str기간 & "(음)"
                 Else
-                    str기간 = ""
+                    str기간 = str기간 & ""
                 End If
 
                 ' "9" in f_요일 marks a fixed calendar date. Any other value describes an nth
