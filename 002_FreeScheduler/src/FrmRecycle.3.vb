@@ -192,6 +192,7 @@ Partial Public Class FrmRecycle
         End If
         Do Until rs1.Read <> True
             ' A second reader is used because rs1 is still open.
+            소속 = ""
             rs2 = db.ExecuteReader2("Select f_이름 from T_Categori where f_소속 = '주소록' and f_코드 = '" + rs1("f_그룹") + "'")
             If rs2.Read = True Then
                 소속 = rs2("f_이름")
