@@ -92,6 +92,7 @@ Partial Public Class FrmRecycle
                         If Trim(r임시("f_연결문자")) <> "" Then
                             Str연결문자 = Trim(r임시("f_연결문자"))
                             Str년월일 = Trim(r임시("f_년월일"))
+                            r임시.Close()
 
                             ' Checks whether any row of the same linked group is still live.
                             r임시 = db.ExecuteReader("Select f_년월일 from T_Task where f_연결문자 = '" & Sql문자(Str연결문자) & "' and f_삭제여부 = '0'")
@@ -139,6 +140,7 @@ Partial Public Class FrmRecycle
                         End If
 
                     End If
+                    r임시.Close()
 
                 ElseIf Trim(GrdRecycle.Item(2, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "추진" Then
 
@@ -316,6 +318,7 @@ Partial Public Class FrmRecycle
                                     If Trim(r임시("f_연결문자")) <> "" Then
                                         Str연결문자 = Trim(r임시("f_연결문자"))
                                         Str년월일 = Trim(r임시("f_년월일"))
+                                        r임시.Close()
 
                                         r임시 = db.ExecuteReader("Select f_년월일 from T_Task where f_연결문자 = '" & Sql문자(Str연결문자) & "' and f_삭제여부 = '0'")
 
@@ -352,6 +355,7 @@ Partial Public Class FrmRecycle
                                     End If
 
                                 End If
+                                r임시.Close()
 
                             ElseIf Trim(GrdRecycle.Item(2, b임시선택(Sel_cnt)).Value) = "추진" Then
 
