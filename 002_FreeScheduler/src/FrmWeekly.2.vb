@@ -208,11 +208,11 @@ Partial Public Class FrmWeekly
     Sub MonthMemo조회()
         Dim strYYYYMM As String
         Dim iTemp As Object
+        Dim rs As OleDbDataReader = Nothing
         Try
             ' The first six characters of WeekCalen.Tag are taken as year then month, which are
             ' split 4+2 for the label.
             strYYYYMM = Mid(Trim(WeekCalen.Tag), 1, 6)
-            Dim rs As OleDbDataReader
             rs = db.ExecuteReader("Select f_월메모이름 from T_Option2")
             ' Falls back to the fixed name "월메모" when the option table has no row.
             If rs.Read Then
@@ -238,6 +238,7 @@ Partial Public Class FrmWeekly
             Me.txtMonthMemo.SelectionStart = 0
             Me.txtMonthMemo.SelectionLength = 0
         Catch ex As Exception
+            If rs IsNot Nothing AndAlso Not rs.IsClosed Then rs.Close()
             MsgBox(ex.Message, vbExclamation + vbOKOnly, Me.Text)
         End Try
     End Sub
