@@ -951,6 +951,7 @@ Partial Public Class FrmWeekly
             Next i
         Catch ex As Exception
             ' Any failure stops the fill here, and the remaining days are not filled by this call.
+            If rs IsNot Nothing AndAlso Not rs.IsClosed Then rs.Close()
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
         End Try
     End Sub
