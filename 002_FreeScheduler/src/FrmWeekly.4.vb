@@ -10,7 +10,7 @@ Partial Public Class FrmWeekly
     ''' strsqlYmd2. Rows are appended to the day grids and never removed here.
     ''' </summary>
     Private Sub View_일정(ByVal strsqlYmd1 As String, ByVal strsqlYmd2 As String)
-        Dim rs, rs2 As OleDbDataReader
+        Dim rs As OleDbDataReader = Nothing, rs2 As OleDbDataReader = Nothing
         Dim str필터유무 As String = ""
         Dim str필터유유F As String = ""
         Dim str필터유유N As String = ""
@@ -399,6 +399,8 @@ Partial Public Class FrmWeekly
             Next
             rs.Close()
         Catch ex As Exception
+            If rs IsNot Nothing AndAlso Not rs.IsClosed Then rs.Close()
+            If rs2 IsNot Nothing AndAlso Not rs2.IsClosed Then rs2.Close()
             MsgBox(ex.Message, vbExclamation, Me.Text)
         End Try
     End Sub
@@ -408,8 +410,8 @@ Partial Public Class FrmWeekly
         Try
             ' SelectedGrid records the day grid that was pressed last.
             SelectedGrid = sender
-            WeekCalen.Tag = SelectedGrid.Rows(0).Cells(5).Value
             If SelectedGrid.Rows.Count.ToString = 0 Then Exit Sub
+            WeekCalen.Tag = SelectedGrid.Rows(0).Cells(5).Value
             ' While several rows are selected, the press leaves that selection in place.
             If SelectedGrid.Rows.GetRowCount(DataGridViewElementStates.Selected) > 1 Then Return
 
