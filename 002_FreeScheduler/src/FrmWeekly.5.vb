@@ -255,7 +255,7 @@ Partial Public Class FrmWeekly
                 SQL_QUERY = "select max(f_id) from T_Task"
                 Dim Key_ID As Integer = CInt(DB.ExecuteScalar(SQL_QUERY))
 
-                strQuery = String.Format("insert into T_HalAlarm (f_일정코드,f_알람시간,f_알람몇분전,f_알람소리)values ('{0}','{1}','{2}','{3}')", Key_ID, T_알람시각, T_알람몇분전, T_알람소리)
+                strQuery = String.Format("insert into T_HalAlarm (f_일정코드,f_알람시간,f_알람몇분전,f_알람소리)values ('{0}','{1}','{2}','{3}')", Key_ID, T_알람시각, T_알람몇분전, T_알람소리.Replace("'", "''"))
                 DB.ExecuteNonQuery(strQuery)
             End If
 
