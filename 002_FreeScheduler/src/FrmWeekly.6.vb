@@ -277,8 +277,8 @@ Partial Public Class FrmWeekly
                         If Db_Open_Plag = False Then DbOpen()
 
                         ' A "Y" row stops the whole batch, but rows before it in the loop are
-                        ' already trashed. This path rebuilds the view but skips
-                        ' Save_DateHourUpdate.
+                        ' already trashed. This path saves the change time when earlier rows
+                        ' were processed, then rebuilds the view.
                         For i As Integer = 0 To (selectcnt - 1)
                             iMid2 = Trim((SelectedGrid.Item(0, int_row(i)).Value))
 
@@ -286,6 +286,7 @@ Partial Public Class FrmWeekly
                                 MsgBox(Strings.Left(SelectedGrid.Item(1, int_row(i)).Value, 20) _
                                  & "" & vbCrLf & vbCrLf & "선택한 위의 일정은 반복일정 중 마지막 일정입니다. ." & vbCrLf & vbCrLf _
                                        & "마지막 일정은 개별적으로 휴지통에 버리십시오. 삭제가 종료됩니다.")
+                                If i > 0 Then Save_DateHourUpdate()
                                 Calender_build()
                                 FrmMain.Grd오늘알람조회()
                                 Exit Sub
