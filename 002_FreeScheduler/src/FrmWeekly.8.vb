@@ -26,8 +26,8 @@ Partial Public Class FrmWeekly
 
 
             ' 엑셀 열기
+            Dim xlapp As Object = Nothing
             Try
-                Dim xlapp As Object
                 Dim xlbk As Object
                 Dim xlsheet As Object
 
@@ -82,6 +82,7 @@ Partial Public Class FrmWeekly
                 xlapp.Visible = True
 
             Catch ex As Exception
+                If xlapp IsNot Nothing Then xlapp.Visible = True
                 MsgBox(ex.ToString)
             End Try
         Catch ex As Exception
