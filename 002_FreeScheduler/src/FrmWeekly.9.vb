@@ -272,6 +272,9 @@ Partial Public Class FrmWeekly
             rs.Close()
             GrdTodo.ClearSelection()
         Catch ex As Exception
+            If rs IsNot Nothing AndAlso Not rs.IsClosed Then
+                rs.Close()
+            End If
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
         End Try
     End Sub
