@@ -242,7 +242,9 @@ Partial Public Class FrmMain
 
         aform = Me.ActiveMdiChild
 
-        If aform.Name = "FrmDaily" Then
+        If aform Is Nothing Then
+            SelectedDate = Now.Date
+        ElseIf aform.Name = "FrmDaily" Then
             SelectedDate = FrmDaily.MCalen.SelectionStart.Date
         ElseIf aform.Name = "FrmMonthly" Then
             SelectedDate = FrmMonthly.DtpMdate.Value
@@ -281,7 +283,9 @@ Partial Public Class FrmMain
 
         aform = Me.ActiveMdiChild
 
-        If aform.Name = "FrmDaily" Then
+        If aform Is Nothing Then
+            SelectedDate = Now.Date
+        ElseIf aform.Name = "FrmDaily" Then
             SelectedDate = FrmDaily.MCalen.SelectionStart.Date
         ElseIf aform.Name = "FrmMonthly" Then
             SelectedDate = FrmMonthly.DtpMdate.Value
@@ -488,7 +492,7 @@ Partial Public Class FrmMain
         aform = Me.ActiveMdiChild
 
         ' The search view has no date to move, so these commands do nothing there.
-        If ActiveMdiChild.Name = "frmFind" Then Exit Sub
+        If aform Is Nothing OrElse aform.Name = "frmFind" Then Exit Sub
 
         If ActiveMdiChild.Name = "FrmDaily" Then
             FrmDaily.MCalen.SetDate(Now.Date)
@@ -504,7 +508,7 @@ Partial Public Class FrmMain
         Dim aform As Form
         aform = Me.ActiveMdiChild
 
-        If ActiveMdiChild.Name = "frmFind" Then Exit Sub
+        If aform Is Nothing OrElse aform.Name = "frmFind" Then Exit Sub
 
         If ActiveMdiChild.Name = "FrmDaily" Then
             ' DateAdd by month keeps the day where it can and clamps it otherwise, so day 31 moved
@@ -521,7 +525,7 @@ Partial Public Class FrmMain
         Dim aform As Form
         aform = Me.ActiveMdiChild
 
-        If ActiveMdiChild.Name = "frmFind" Then Exit Sub
+        If aform Is Nothing OrElse aform.Name = "frmFind" Then Exit Sub
 
         If ActiveMdiChild.Name = "FrmDaily" Then
             FrmDaily.MCalen.SetDate(DateAdd(DateInterval.Month, +1, FrmDaily.MCalen.SelectionStart))
