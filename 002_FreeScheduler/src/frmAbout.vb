@@ -88,6 +88,7 @@ Public Class frmAbout
             txt후원.SelectionStart = 0
         End If
 
+        aWeb.Dispose()
         btn확인.Focus()
     End Sub
 
