@@ -412,8 +412,8 @@ Public Class frmAlarm
                 iRow = grdAlarm.Rows.GetFirstRow(DataGridViewElementStates.Selected)
 
                 ' The upper bound is read once at loop entry. Each removal shifts the next row up
-                ' into iRow, so iRow advances only when a row is kept because its kind is neither
-                ' "일정" nor "매일의알람".
+                ' into iRow, so iRow advances only when a row is kept because it is not selected
+                ' or its kind is neither "일정" nor "매일의알람".
                 For k = iRow To grdAlarm.Rows.GetLastRow(DataGridViewElementStates.Selected)
 
                     Select Case cmbAlarmDelay.SelectedIndex
@@ -441,7 +441,9 @@ Public Class frmAlarm
                     ' processed.
                     str연기 = grdAlarm(0, iRow).Value
 
-                    If grdAlarm(5, iRow).Value = "일정" Then
+                    If Not grdAlarm.Rows(iRow).Selected Then
+                        iRow += 1
+                    ElseIf grdAlarm(5, iRow).Value = "일정" Then
                         ju = "Update T_HalAlarm set f_알람시간 = '" & str알람시간 & "'" & "where str(f_id) = '" & Str(str연기) & "'"
                         db.ExecuteNonQuery(ju)
                         grdAlarm.Rows.RemoveAt(iRow)
@@ -516,10 +518,15 @@ Public Class frmAlarm
 
             ElseIf i > 1 Then
                 j = grdAlarm.Rows.GetFirstRow(DataGridViewElementStates.Selected)
-                ' Removing at j each pass works because the following rows shift up into j. The
+                ' Removing a selected row at j works because the following rows shift up into j;
+                ' an unselected row is kept and j moves past it. The
                 ' pass count is fixed as last minus first plus one.
                 For k = j To grdAlarm.Rows.GetLastRow(DataGridViewElementStates.Selected)
-                    grdAlarm.Rows.RemoveAt(j)
+                    If grdAlarm.Rows(j).Selected Then
+                        grdAlarm.Rows.RemoveAt(j)
+                    Else
+                        j += 1
+                    End If
                 Next
             End If
 
