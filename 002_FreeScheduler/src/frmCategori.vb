@@ -104,6 +104,7 @@ Public Class frmCategori
                 ' instead.
                 strJosoNm = "그룹전체 조회"
             End If
+            rs.close()
             rs = db.executereader("Select f_이름 from T_Categori where f_소속 = '주소록' and f_코드 = '" & Trim(frmJusoMain.cmb그룹.Tag) & "'")
             Dim strCmbNm As String
             If rs.read Then
@@ -338,6 +339,7 @@ Public Class frmCategori
             rs = db.executereader("Select * from T_Categori where f_소속 = '일정' and f_이름 = '" & Replace(CategoryName, "'", "''") & "'")
             If rs.read Then
                 MsgBox("기존에 있는 이름을 사용할 수 없습니다." & vbCrLf & vbCrLf & "다른 이름을 사용하세요.")
+                rs.close()
                 Exit Sub
             End If
             rs.close()
@@ -389,6 +391,7 @@ Public Class frmCategori
             rs = db.executereader("Select * from T_Categori where f_소속 = '특기' and f_이름 = '" & Replace(CategoryName, "'", "''") & "'")
             If rs.read Then
                 MsgBox("기존에 있는 이름을 사용할 수 없습니다." & vbCrLf & vbCrLf & "다른 이름을 사용하세요.")
+                rs.close()
                 Exit Sub
             End If
             rs.close()
@@ -425,6 +428,7 @@ Public Class frmCategori
             rs = db.executereader("Select * from T_Categori where f_소속 = '주소록' and f_이름 = '" & Replace(CategoryName, "'", "''") & "'")
             If rs.read Then
                 MsgBox("기존에 있는 이름을 사용할 수 없습니다." & vbCrLf & vbCrLf & "다른 이름을 사용하세요.")
+                rs.close()
                 Exit Sub
             End If
             rs.close()
@@ -622,6 +626,7 @@ Public Class frmCategori
             rdr = db.executereader("Select * from T_Categori where f_소속 = '일정' and f_이름 = '" & Replace(changeName, "'", "''") & "'")
             If rdr.read Then
                 MsgBox("기존에 있는 이름을 사용할 수 없습니다." & vbCrLf & vbCrLf & "다른 이름을 사용하세요.")
+                rdr.close()
                 Exit Sub
             End If
             rdr.close()
@@ -649,6 +654,7 @@ Public Class frmCategori
             rdr = db.executereader("Select * from T_Categori where f_소속 = '특기' and f_이름 = '" & Replace(changeName, "'", "''") & "'")
             If rdr.read Then
                 MsgBox("기존에 있는 이름을 사용할 수 없습니다." & vbCrLf & vbCrLf & "다른 이름을 사용하세요.")
+                rdr.close()
                 Exit Sub
             End If
             rdr.close()
@@ -668,6 +674,7 @@ Public Class frmCategori
             rdr = db.executereader("Select * from T_Categori where f_소속 = '주소록' and f_이름 = '" & Replace(changeName, "'", "''") & "'")
             If rdr.read Then
                 MsgBox("기존에 있는 이름을 사용할 수 없습니다." & vbCrLf & vbCrLf & "다른 이름을 사용하세요.")
+                rdr.close()
                 Exit Sub
             End If
             rdr.close()
