@@ -196,7 +196,7 @@ Public Class frmCategoriChage
                                     "where str(f_id) = '" & Str(imid) & "'"
                     db.ExecuteNonQuery(strSql)
                 Else
-                    If Trim(strKtgr_old) <> Trim(GrdCategori.Item(0, GrdCategori.CurrentRow.Index).Value) Then         ' 기존 항목들 제외
+                    If Trim(strKtgr_old) <> Trim(GrdCategori.Item(1, GrdCategori.CurrentRow.Index).Value) Then         ' 기존 항목들 제외
                         strSql = "Update T_Task set f_카테고리 = " & _
                                         "'" & Replace(Trim(GrdCategori.Item(1, GrdCategori.CurrentRow.Index).Value), "'", "''") & "'" & _
                                         "where f_연결문자 = '" & Replace(strCon, "'", "''") & "'"
