@@ -563,7 +563,7 @@ Public Class frmDayMemo
             ' inserted. Single quotes in the text are doubled for the SQL literal.
             If oleReader.Read Then
                 oleReader.Close()
-                strSQL = "Update T_Daymemo set f_일메모 = '" + Replace(txtMemo.Text, "'", "''") + "'where f_년월일 = '" + imdate + "'"
+                strSQL = "Update T_Daymemo set f_일메모 = '" + Replace(txtMemo.Text, "'", "''") + "'where f_년월일 = '" + imdate + "' and f_삭제여부 = '0'"
                 db.ExecuteNonQuery(strSQL)
 
             Else
@@ -658,7 +658,7 @@ Public Class frmDayMemo
             oleReader = db.ExecuteReader("Select f_id from T_Monthmemo where f_년월 = '" + imdate + "' and f_삭제여부 = '0'")
             If oleReader.Read Then
                 oleReader.Close()
-                strSQL = "Update T_Monthmemo set f_월메모 = '" + Replace(txtMemo.Text, "'", "''") + "'where f_년월 = '" + imdate + "'"
+                strSQL = "Update T_Monthmemo set f_월메모 = '" + Replace(txtMemo.Text, "'", "''") + "'where f_년월 = '" + imdate + "' and f_삭제여부 = '0'"
                 db.ExecuteNonQuery(strSQL)
 
             Else
@@ -710,6 +710,7 @@ Public Class frmDayMemo
         End If
     End Sub
     Private Sub DtpDayMemo_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DtpDayMemo.ValueChanged
+        txt그룹1위치.Text = Format(Me.DtpDayMemo.Value.Year, "0000") + Format(Me.DtpDayMemo.Value.Month, "00")
         If MemoChange_Plag Then
             Dim imsg As String = ""
             imsg = MsgBox(Mid(Lbl이전일.Text, 1, 4) + "년 " + Mid(Lbl이전일.Text, 5, 2) + "월 " + Mid(Lbl이전일.Text, 7, 2) + "일 메모 내용이 변경되었습니다." + vbCrLf + "변경된 내용을 저장하시겠습니까?.", MsgBoxStyle.YesNo)
@@ -717,7 +718,6 @@ Public Class frmDayMemo
                 Btn저장()
             End If
         End If
-        txt그룹1위치.Text = Format(Me.DtpDayMemo.Value.Year, "0000") + Format(Me.DtpDayMemo.Value.Month, "00")
         lbl선택일.Text = Me.DtpDayMemo.Value.Year & "년 " & Me.DtpDayMemo.Value.Month & "월" & " " & Me.DtpDayMemo.Value.Day & "일 " & " 일메모"
         Lbl이전일.Text = Format(Me.DtpDayMemo.Value.Year, "0000") + Format(Me.DtpDayMemo.Value.Month, "00") + Format(Me.DtpDayMemo.Value.Day, "00")
         If bln그룹변경중 = False Then
@@ -739,7 +739,7 @@ Public Class frmDayMemo
                 ' shorter month.
                 Me.DtpDayMemo.Value = New DateTime(Val(Mid(GrdGroup1(0, GrdGroup1.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value, 1, 4)), Val(Mid(GrdGroup1(0, GrdGroup1.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value, 5, 2)), 1)
             Else
-                Me.dtpMonthMemo.Value = New DateTime(Val(Mid(GrdGroup1(0, GrdGroup1.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value, 1, 4)), Me.dtpMonthMemo.Value.Month, Me.dtpMonthMemo.Value.Day)
+                Me.dtpMonthMemo.Value = New DateTime(Val(Mid(GrdGroup1(0, GrdGroup1.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value, 1, 4)), Me.dtpMonthMemo.Value.Month, Math.Min(Me.dtpMonthMemo.Value.Day, DateTime.DaysInMonth(Val(Mid(GrdGroup1(0, GrdGroup1.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value, 1, 4)), Me.dtpMonthMemo.Value.Month)))
             End If
             bln그룹변경중 = False
         End If
