@@ -180,7 +180,7 @@ Public Class frmFileSel
             ' cleared first.
             .Reset()
 
-            .InitialDirectory = txtUser2.Text
+            .InitialDirectory = If(My.Computer.FileSystem.FileExists(txtUser2.Text), System.IO.Path.GetDirectoryName(txtUser2.Text), txtUser2.Text)
             .AddExtension = False
             .CheckFileExists = True
             .CheckPathExists = True
