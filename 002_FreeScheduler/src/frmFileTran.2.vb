@@ -133,17 +133,20 @@ Partial Public Class frmFileTran
 
             System.IO.File.Copy(strSchedpass, strDesPath, True)
 
+            Dim scndb As Clscdb = Nothing
+            Dim strContinue As Boolean = False
+            Dim rsoption As OleDbDataReader = Nothing
+
             Try
 
                 Dim strConstr As String = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source=|DataDirectory|\zfs90909.mdb;Jet OLEDB:Database Password=LEGACY_DB_PASSWORD_PLACEHOLDER; Mode=Share Deny None"
 
-                Dim scndb As New Clscdb(strConstr)
-                Dim strContinue As Boolean = True
+                scndb = New Clscdb(strConstr)
+                strContinue = True
 
                 Dim strTran비밀번호 As String
                 Dim desPsw As New Protects.DesPr("DES_KEY_PLACEHOLDER")
 
-                Dim rsoption As OleDbDataReader
                 rsoption = scndb.ExecuteReader("Select * from T_Option")
                 While rsoption.Read
 
@@ -166,6 +169,9 @@ Partial Public Class frmFileTran
                             scndb.Close()
                             strContinue = False
                             Me.Cursor = Cursors.Default
+                            If Db_Open_Plag = False Then
+                                DbOpen()
+                            End If
 
                             Exit Sub
 
@@ -178,6 +184,9 @@ Partial Public Class frmFileTran
                             scndb.Close()
                             strContinue = False
                             Me.Cursor = Cursors.Default
+                            If Db_Open_Plag = False Then
+                                DbOpen()
+                            End If
 
                             Exit Sub
 
@@ -191,6 +200,9 @@ Partial Public Class frmFileTran
                             scndb.Close()
                             strContinue = False
                             Me.Cursor = Cursors.Default
+                            If Db_Open_Plag = False Then
+                                DbOpen()
+                            End If
                             Exit Sub
 
                         End If
@@ -223,6 +235,9 @@ Partial Public Class frmFileTran
                             scndb.Close()
                             strContinue = False
                             Me.Cursor = Cursors.Default
+                            If Db_Open_Plag = False Then
+                                DbOpen()
+                            End If
                             Exit Sub
                         End If
 
@@ -315,11 +330,11 @@ Partial Public Class frmFileTran
                     ' name.
                     txt문자10 = "기본소리"
                     ' A missing time becomes "00000n".
-                    txt문자11 = IIf(IsDBNull(rsoption.Item("db시분초")), "00000n", Trim(rsoption.Item("db시분초")))
-                    txt문자12 = IIf(IsDBNull(rsoption.Item("db시분초2")), "00000n", Trim(rsoption.Item("db시분초2")))
-                    txt문자13 = IIf(IsDBNull(rsoption.Item("db시분초3")), "00000n", Trim(rsoption.Item("db시분초3")))
-                    txt문자14 = IIf(IsDBNull(rsoption.Item("db시분초4")), "00000n", Trim(rsoption.Item("db시분초4")))
-                    txt문자15 = IIf(IsDBNull(rsoption.Item("db시분초5")), "00000n", Trim(rsoption.Item("db시분초5")))
+                    txt문자11 = If(IsDBNull(rsoption.Item("db시분초")), "00000n", Trim(rsoption.Item("db시분초")))
+                    txt문자12 = If(IsDBNull(rsoption.Item("db시분초2")), "00000n", Trim(rsoption.Item("db시분초2")))
+                    txt문자13 = If(IsDBNull(rsoption.Item("db시분초3")), "00000n", Trim(rsoption.Item("db시분초3")))
+                    txt문자14 = If(IsDBNull(rsoption.Item("db시분초4")), "00000n", Trim(rsoption.Item("db시분초4")))
+                    txt문자15 = If(IsDBNull(rsoption.Item("db시분초5")), "00000n", Trim(rsoption.Item("db시분초5")))
 
                     ' This only updates existing slots. If the new database has no row with that
                     ' f_순서, the alarm is dropped without an error.
@@ -978,9 +993,9 @@ Partial Public Class frmFileTran
                 While rsoption.Read
 
                     ' A null group falls back to "j1", and a null entry date to "20080101".
-                    txt번호 = IIf(IsDBNull(rsoption.Item("db그룹코드")), "j1", Trim(rsoption.Item("db그룹코드")))
-                    txt문자 = IIf(IsDBNull(rsoption.Item("db입력일자")), "20080101", Trim(rsoption.Item("db입력일자")))
-                    txt문자2 = IIf(IsDBNull(rsoption.Item("db성명")), "", Trim(rsoption.Item("db성명")))
+                    txt번호 = If(IsDBNull(rsoption.Item("db그룹코드")), "j1", Trim(rsoption.Item("db그룹코드")))
+                    txt문자 = If(IsDBNull(rsoption.Item("db입력일자")), "20080101", Trim(rsoption.Item("db입력일자")))
+                    txt문자2 = If(IsDBNull(rsoption.Item("db성명")), "", Trim(rsoption.Item("db성명")))
 
                     ' Each of these lookups serves only as a test. When one throws for a value,
                     ' that value loses its last character before the insert.
@@ -1344,7 +1359,7 @@ Partial Public Class frmFileTran
                             rtxtMemo.Text = IIf(IsDBNull(rsoption.Item("dbbonmun")), "", Trim(rsoption.Item("dbbonmun")))
                         End If
                     Catch ex As Exception
-                        rtxtMemo.Text = IIf(IsDBNull(rsoption.Item("dbbonmun")), "", Trim(rsoption.Item("dbbonmun")))
+                        rtxtMemo.Text = If(IsDBNull(rsoption.Item("dbbonmun")), "", Trim(rsoption.Item("dbbonmun")))
                     End Try
 
 
@@ -1414,6 +1429,14 @@ Partial Public Class frmFileTran
                 ' the database is reopened as it was.
                 Me.Cursor = Cursors.Default
 
+                If rsoption IsNot Nothing AndAlso Not rsoption.IsClosed Then
+                    rsoption.Close()
+                End If
+                If strContinue Then
+                    scndb.Close()
+                End If
+                scndb3090.Close()
+
                 If Db_Open_Plag = False Then
                     DbOpen()
                 End If
@@ -1426,7 +1449,11 @@ Partial Public Class frmFileTran
 
         Catch ex As Exception
             ' This handler catches failures outside the inner Try, such as the first file copies,
-            ' and only shows the message.
+            ' reopens the live database and restores the cursor before showing the message.
+            Me.Cursor = Cursors.Default
+            If Db_Open_Plag = False Then
+                DbOpen()
+            End If
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
             Exit Sub
 
