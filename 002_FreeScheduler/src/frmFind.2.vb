@@ -26,7 +26,7 @@ Partial Public Class frmFind
     Private Sub FrmFind_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         ' The panel follows the form's size; a 1000 x 700 form gives a 988 x 580 panel.
         PnlFind.Top = 97
-        PnlFind.Left = Me.Left + 7
+        PnlFind.Left = 7
         PnlFind.Width = Me.Width - 12
         PnlFind.Height = Me.Height - 120
         LblFindSu.Left = Me.Width - LblFindSu.Width - 20
