@@ -10,9 +10,9 @@ Partial Public Class frmFind
     ''' </summary>
     Private Sub Grid일정조회()
 
+        Dim ff, ff2, juso As OleDbDataReader
         Try
             Dim strFirst, strLast As String
-            Dim ff, ff2, juso As OleDbDataReader
             Dim 하루종일여부 = ""
             Dim 알람 = ""
             Dim 사전예보 = ""
@@ -225,6 +225,8 @@ Partial Public Class frmFind
                     If juso.Read Then
                         cate = juso.Item("f_이름")
                         fil = Trim(juso.Item("f_필터"))
+                    Else
+                        cate = ""
                     End If
                     juso.Close()
                     추가연결 = ""
@@ -277,7 +279,7 @@ Partial Public Class frmFind
                     ' "1_" plus yyyymmdd plus f_시분초, e.g. "1_202403051430", which orders as text
                     ' by date and time.
                     GrdFind.Rows.Add({ff.Item("f_id"), "일정", 완료일정, 하루종일여부, cate, 보조주제, 알람, 사전예보, 완료, 추가연결, 인명1, "1_" & ff.Item("f_년월일") & ff.Item("f_시분초"), fil2})
-                    If 완료 = "Yes" Then
+                    If 완료 <> "" Then
                         GrdFind.Rows.Item(GrdFind.Rows.Count - 1).DefaultCellStyle.BackColor = System.Drawing.Color.FromArgb(CInt("-2039584"))
                     End If
                 Loop
@@ -438,6 +440,8 @@ Partial Public Class frmFind
                         If juso.Read Then
                             cate = juso.Item("f_이름")
                             fil = Trim(juso.Item("f_필터"))
+                        Else
+                            cate = ""
                         End If
                         juso.Close()
                         추가연결 = ""
@@ -472,7 +476,7 @@ Partial Public Class frmFind
                             End If
                         End If
                         GrdFind.Rows.Add({ff.Item("f_id"), "일정", 완료일정, 하루종일여부, cate, 보조주제, 알람, 사전예보, 완료, 추가연결, 인명1, "1_" & ff.Item("f_년월일") & ff.Item("f_시분초"), fil2})
-                        If 완료 = "Yes" Then
+                        If 완료 <> "" Then
                             GrdFind.Rows.Item(GrdFind.Rows.Count - 1).DefaultCellStyle.BackColor = System.Drawing.Color.FromArgb(CInt("-2039584"))
                         End If
                     Else
@@ -540,6 +544,8 @@ Partial Public Class frmFind
                             If juso.Read Then
                                 cate = juso.Item("f_이름")
                                 fil = Trim(juso.Item("f_필터"))
+                            Else
+                                cate = ""
                             End If
                             juso.Close()
                             추가연결 = ""
@@ -577,7 +583,7 @@ Partial Public Class frmFind
                                 End If
                             End If
                             GrdFind.Rows.Add({ff.Item("f_id"), "일정", 완료일정, 하루종일여부, cate, 보조주제, 알람, 사전예보, 완료, 추가연결, 인명1, "1_" & ff.Item("f_년월일") & ff.Item("f_시분초"), fil2})
-                            If 완료 = "Yes" Then
+                            If 완료 <> "" Then
                                 GrdFind.Rows.Item(GrdFind.Rows.Count - 1).DefaultCellStyle.BackColor = System.Drawing.Color.FromArgb(CInt("-2039584"))
                             End If
                         End If
@@ -589,6 +595,9 @@ Partial Public Class frmFind
         Catch cn As Exception
             ' Any failure, from the database or from reading a row, ends the search with a message
             ' box titled with the form caption. Rows added before the failure stay in the grid.
+            If ff2 IsNot Nothing AndAlso Not ff2.IsClosed Then ff2.Close()
+            If juso IsNot Nothing AndAlso Not juso.IsClosed Then juso.Close()
+            If ff IsNot Nothing AndAlso Not ff.IsClosed Then ff.Close()
             MsgBox(cn.Message, MsgBoxStyle.Exclamation, Me.Text)
         End Try
 
