@@ -25,11 +25,13 @@ Partial Public Class frmFind
                     .Columns(2).Width = CInt(.Width * 0.1)
                     .Columns(5).Width = CInt(.Width * 0.8)
                 End With
+                iM검색칼럼순서조정 = False
                 Exit Sub
             Else
                 If Db_Open_Plag = False Then DbOpen()
                 Dim RdInfo As OleDb.OleDbDataReader
                 RdInfo = db.ExecuteReader2("Select * from T_Columnwv where f_name = '통합검색'")
+                Try
                 ' If the row is missing, the grid keeps its current layout.
                 If RdInfo.Read = True Then
                     With GrdFind
@@ -60,7 +62,9 @@ Partial Public Class frmFind
                         .Columns(10).Width = CInt(.Width * (Val(RdInfo!f_col10w) / 100))
                     End With
                 End If
+                Finally
                 RdInfo.Close()
+                End Try
             End If
             iM검색칼럼순서조정 = False
         Catch ex As Exception
@@ -134,6 +138,7 @@ Partial Public Class frmFind
                 If Db_Open_Plag = False Then DbOpen()
                 Dim RdInfo As OleDb.OleDbDataReader
                 RdInfo = db.ExecuteReader("Select * from T_Columnwv where f_name = '통합검색'")
+                Try
                 ' The column check items mirror the stored visibility flags in column order: 1 종류,
                 ' 2 일자, 3 시간, 4 카테고리, 5 내용, 6 알람, 7 예고, 8 완료, 9 반복기간, 10 참여자.
                 If RdInfo.Read = True Then
@@ -148,7 +153,9 @@ Partial Public Class frmFind
                     Mnu반복기간.Checked = IIf(Trim(RdInfo!f_col9v) = "1", True, False)
                     Mnu참여자.Checked = IIf(Trim(RdInfo!f_col10v) = "1", True, False)
                 End If
+                Finally
                 RdInfo.Close()
+                End Try
                 ' The link menu is enabled again only when at least one link row is read.
                 Mnu검색링크.Enabled = False '링크우선 일단 메뉴사용False해놓고
                 ' With no selection every action is disabled, and the link menu also stays
@@ -202,6 +209,7 @@ Partial Public Class frmFind
                     RdInfo = db.ExecuteReader("Select * from T_Link where str(f_코드) = '" & Str(iM코드) & "' and  f_구분 = '추진' order by f_순서")
                 End If
                 ' Only the first five links get menu items. Any further rows are read and ignored.
+                Try
                 Do While RdInfo.Read
                     iMCount += 1
                     If iMCount = 1 Then
@@ -244,7 +252,9 @@ Partial Public Class frmFind
                         Mnu검색링크5.Visible = True
                     End If
                 Loop
+                Finally
                 RdInfo.Close()
+                End Try
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
