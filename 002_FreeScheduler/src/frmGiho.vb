@@ -194,12 +194,14 @@ Public Class frmGiho
                 Dim tmpCol As Integer = Val(Mid(ReadIni(IniFileName, "fsched", "GihoGrd1Last", "0000"), 3, 2))
                 GrdGiho1.ClearSelection()
                 ' A saved position outside the grid throws here and is handled by the Catch below.
+                GrdGiho1.CurrentCell = GrdGiho1.Rows(tmpRow).Cells(tmpCol)
                 GrdGiho1.Rows(tmpRow).Cells(tmpCol).Selected = True
                 lbl미리.Text = Trim(GrdGiho1(GrdGiho1.CurrentCell.ColumnIndex, GrdGiho1.CurrentCell.RowIndex).Value)
             Else
                 Dim tmpRow As Integer = Val(Mid(ReadIni(IniFileName, "fsched", "GihoGrd2Last", "0000"), 1, 2))
                 Dim tmpCol As Integer = Val(Mid(ReadIni(IniFileName, "fsched", "GihoGrd2Last", "0000"), 3, 2))
                 GrdGiho2.ClearSelection()
+                GrdGiho2.CurrentCell = GrdGiho2.Rows(tmpRow).Cells(tmpCol)
                 GrdGiho2.Rows(tmpRow).Cells(tmpCol).Selected = True
                 lbl미리.Text = Trim(GrdGiho2(GrdGiho2.CurrentCell.ColumnIndex, GrdGiho2.CurrentCell.RowIndex).Value)
             End If
