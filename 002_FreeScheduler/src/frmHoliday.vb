@@ -98,7 +98,7 @@ Public Class frmHoliday
 
         Dim scategori As String = ""
 
-        Dim R특기사항 As OleDb.OleDbDataReader
+        Dim R특기사항 As OleDb.OleDbDataReader = Nothing
 
         Dim Forder(1, 0) As String
         Dim str반복, str음력, strWhere, strSQL As String
@@ -303,6 +303,9 @@ Public Class frmHoliday
             Lbl건수.Text = "현위치/총건수  :  " & iRowIndex & " / " & Grd특기사항.Rows.Count
 
         Catch ex As Exception
+            If R특기사항 IsNot Nothing AndAlso Not R특기사항.IsClosed Then
+                R특기사항.Close()
+            End If
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
         End Try
 
@@ -461,6 +464,12 @@ Public Class frmHoliday
         End If
 
         e.DrawFocusRectangle()
+        bus.Dispose()
+        txt.Dispose()
+        selbus.Dispose()
+        bbus.Dispose()
+        gold.Dispose()
+        sf.Dispose()
     End Sub
 
     ''' <summary>
