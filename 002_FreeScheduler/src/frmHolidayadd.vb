@@ -283,6 +283,7 @@ Public Class frmHolidayadd
                         MsgBox("매년반복되면서 변동되는 특기사항은 설정할 수 없습니다. 2010.01.01")
                     End If
                 End If
+                DR.Close()
                 '절대적으로 카테고리코드가 하나밖에 없기때문에.조금전에 넘어온 카테고리코드를 사용한다.
                 DR = db.ExecuteReader("Select f_이름 from T_Categori where f_소속 = '특기' and f_코드 = '" & 카테고리코드 & "'")
                 If DR.Read Then
@@ -609,8 +610,7 @@ Public Class frmHolidayadd
             If DR.Read Then
                 DR.Close()
                 ' Answering No leaves both tables unchanged.
-                MSG = MsgBox("이미 등록된 " & frmJusoMain.Lbl생일.Text & "입니다." & vbCrLf & vbCrLf & "덮어쓰시겠습니까?", MsgBoxStyle.YesNo)
-                If MSG = 7 Then Exit Sub    '아니요. 덮어쓰지말라는 것.
+                If MsgBox("이미 등록된 " & frmJusoMain.Lbl생일.Text & "입니다." & vbCrLf & vbCrLf & "덮어쓰시겠습니까?", MsgBoxStyle.YesNo) = 7 Then Exit Sub    '아니요. 덮어쓰지말라는 것.
                 시분초 = Format(Dtp알람시분초.Value.Hour, "00") & Format(Dtp알람시분초.Value.Minute, "00") & Format(Dtp알람시분초.Value.Second, "00")
                 음력 = IIf(frmJusoMain.chk생일음력.Checked = True, "1", "0")
                 주년표시 = IIf(chk주년표시.Checked = True, "1", "0")
@@ -678,8 +678,7 @@ Public Class frmHolidayadd
             DR = db.ExecuteReader("Select f_id from T_Juso where f_특기연결2 = '" & MSG & "'")
             If DR.Read Then
                 DR.Close()
-                MSG = MsgBox("이미 등록된 " & frmJusoMain.Lbl기념일.Text & "입니다." & vbCrLf & vbCrLf & "덮어쓰시겠습니까?", MsgBoxStyle.YesNo)
-                If MSG = 7 Then Exit Sub    '아니요. 덮어쓰지말라는 것.
+                If MsgBox("이미 등록된 " & frmJusoMain.Lbl기념일.Text & "입니다." & vbCrLf & vbCrLf & "덮어쓰시겠습니까?", MsgBoxStyle.YesNo) = 7 Then Exit Sub    '아니요. 덮어쓰지말라는 것.
                 시분초 = Format(Dtp알람시분초.Value.Hour, "00") & Format(Dtp알람시분초.Value.Minute, "00") & Format(Dtp알람시분초.Value.Second, "00")
                 음력 = IIf(frmJusoMain.chk기념일음력.Checked = True, "1", "0")
                 주년표시 = IIf(chk주년표시.Checked = True, "1", "0")
