@@ -112,7 +112,7 @@ Partial Public Class frmJusoExcelim
                             ' 9-10 and compared as numbers, and separators are not checked. For
                             ' example, "1985-03-07" is stored as "19850307", and "85-3-7" becomes
                             ' "". Any day from 1 to 31 passes for every month.
-                            If Len(Trim(GrdJuso.Item(j, i).Value)) = 10 Then
+                            If Len(Trim(GrdJuso.Item(j, i).Value)) = 10 AndAlso IsNumeric(Mid(Trim(GrdJuso.Item(j, i).Value), 1, 4)) AndAlso IsNumeric(Mid(Trim(GrdJuso.Item(j, i).Value), 6, 2)) AndAlso IsNumeric(Mid(Trim(GrdJuso.Item(j, i).Value), 9, 2)) Then
                                 If (Mid(Trim(GrdJuso.Item(j, i).Value), 1, 4) > 9999 Or Mid(Trim(GrdJuso.Item(j, i).Value), 1, 4) < 1000) Then
                                     생일 = ""
                                 ElseIf (Mid(Trim(GrdJuso.Item(j, i).Value), 6, 2) > 12 Or Mid(Trim(GrdJuso.Item(j, i).Value), 6, 2) < 1) Then
@@ -128,7 +128,7 @@ Partial Public Class frmJusoExcelim
                         Case 13
                             ' Anniversary uses the same 10-character yyyy?mm?dd rule as the
                             ' birthday.
-                            If Len(Trim(GrdJuso.Item(j, i).Value)) = 10 Then
+                            If Len(Trim(GrdJuso.Item(j, i).Value)) = 10 AndAlso IsNumeric(Mid(Trim(GrdJuso.Item(j, i).Value), 1, 4)) AndAlso IsNumeric(Mid(Trim(GrdJuso.Item(j, i).Value), 6, 2)) AndAlso IsNumeric(Mid(Trim(GrdJuso.Item(j, i).Value), 9, 2)) Then
                                 If (Mid(Trim(GrdJuso.Item(j, i).Value), 1, 4) > 9999 Or Mid(Trim(GrdJuso.Item(j, i).Value), 1, 4) < 1000) Then
                                     기념일 = ""
                                 ElseIf (Mid(Trim(GrdJuso.Item(j, i).Value), 6, 2) > 12 Or Mid(Trim(GrdJuso.Item(j, i).Value), 6, 2) < 1) Then
@@ -170,7 +170,7 @@ Partial Public Class frmJusoExcelim
                         Case 27
                             ' Entry date uses the same rule. An empty result here is filled from
                             ' the default date picker further down.
-                            If Len(Trim(GrdJuso.Item(j, i).Value)) = 10 Then
+                            If Len(Trim(GrdJuso.Item(j, i).Value)) = 10 AndAlso IsNumeric(Mid(Trim(GrdJuso.Item(j, i).Value), 1, 4)) AndAlso IsNumeric(Mid(Trim(GrdJuso.Item(j, i).Value), 6, 2)) AndAlso IsNumeric(Mid(Trim(GrdJuso.Item(j, i).Value), 9, 2)) Then
                                 If (Mid(Trim(GrdJuso.Item(j, i).Value), 1, 4) > 9999 Or Mid(Trim(GrdJuso.Item(j, i).Value), 1, 4) < 1000) Then
                                     입력일 = ""
                                 ElseIf (Mid(Trim(GrdJuso.Item(j, i).Value), 6, 2) > 12 Or Mid(Trim(GrdJuso.Item(j, i).Value), 6, 2) < 1) Then
