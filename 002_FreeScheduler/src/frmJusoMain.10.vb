@@ -305,7 +305,7 @@ Partial Public Class frmJusoMain
 
     ''' <summary>
     ''' KeyPress fires before the typed character is inserted. When the text already has 4 or 7
-    ''' characters, a dot is added first and the key lands after it. For example, typing 12345678
+    ''' characters and the key is not Backspace, a dot is added first and the key lands after it. For example, typing 12345678
     ''' gives "1234.56.78". Length is counted on the trimmed text and every character counts, not
     ''' only digits.
     ''' </summary>
@@ -318,7 +318,7 @@ Partial Public Class frmJusoMain
         ' to 4 or 7.
         txtbox.Text = Trim(txtbox.Text)
 
-        If Len(txtbox.Text) = 4 Or Len(txtbox.Text) = 7 Then
+        If (Len(txtbox.Text) = 4 Or Len(txtbox.Text) = 7) And e.KeyChar <> ControlChars.Back Then
             txtbox.Text += "."
             ' The caret moves to the end so the pending character follows the dot instead of going
             ' where the caret was.
