@@ -355,7 +355,9 @@ Partial Public Class frmJusoMain
                 "[매뉴]-[주소록 옵션]에서 설정한 드라이브와 동일한 위치에 있는 사진을 선택해 주십시오.")
                 Exit Sub
             End If
+            Dim img이전 As System.Drawing.Image = PBSajin.Image
             PBSajin.Image = System.Drawing.Image.FromFile(OFDial.FileName)
+            If img이전 IsNot Nothing Then img이전.Dispose()
             ' Stores the path without its drive, e.g. "D:\photos\a.jpg" becomes "photos\a.jpg".
             ' The drive always comes from the configured photo drive setting.
             PBSajin.Tag = Strings.Right(OFDial.FileName, Len(OFDial.FileName) - 3)
@@ -365,6 +367,7 @@ Partial Public Class frmJusoMain
     End Sub
 
     Private Sub btn사진삭제_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn사진삭제.Click
+        If PBSajin.Image IsNot Nothing Then PBSajin.Image.Dispose()
         PBSajin.Image = Nothing
         PBSajin.Refresh()
         ' An empty Tag marks the contact as having no photo.
