@@ -208,12 +208,14 @@ Partial Public Class frmJusoMain
 
         ' Rows arrive already sorted by the searched column, so the grid shows them in that order
         ' without sorting again.
+        Try
         Do While Rs.Read
 
             ' Rs is still open at this point, so the group name is fetched through ExecuteReader2.
             ' That reader is closed before the loop moves to the next row.
             rs2 = db.ExecuteReader2("Select f_이름 from T_Categori where f_소속 = '주소록' and f_코드 = '" & Rs!f_그룹 & "'")
 
+            GroupName = ""
             If rs2.Read Then
                 GroupName = rs2!f_이름
             End If
@@ -245,9 +247,11 @@ Partial Public Class frmJusoMain
             GrdSelectChangeStop = False
 
         Loop
-
-        ' The reader is closed only after every row has been added.
-        Rs.Close()
+        Finally
+            ' The readers are closed once the loop ends, even if a row fails.
+            Rs.Close()
+            If rs2 IsNot Nothing Then rs2.Close()
+        End Try
 
         BonmunLoad()
 
