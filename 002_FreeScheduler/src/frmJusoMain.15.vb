@@ -38,7 +38,10 @@ Partial Public Class frmJusoMain
         Else
             If btnAdd.Tag = "추가" And GrdJuso.Rows.Count.ToString > 0 Then
                 frmHolidayadd.ShowDialog(Me, "생일", False)
-                If db.ExecuteReader("Select f_특기연결1 from T_Juso where str(f_id) = '" & Str(txtiMiD.Text) & "'").Read Then
+                Dim dr As System.Data.OleDb.OleDbDataReader = db.ExecuteReader("Select f_특기연결1 from T_Juso where str(f_id) = '" & Str(txtiMiD.Text) & "'")
+                Dim 연결있음 As Boolean = dr.Read AndAlso Not IsDBNull(dr.Item("f_특기연결1")) AndAlso Trim(dr.Item("f_특기연결1")) <> ""
+                dr.Close()
+                If 연결있음 Then
                     btn생일등록.BackColor = Color.HotPink
                 Else
                     btn생일등록.BackColor = btnClose.BackColor
@@ -54,7 +57,10 @@ Partial Public Class frmJusoMain
         Else
             If btnAdd.Tag = "추가" And GrdJuso.Rows.Count.ToString > 0 Then
                 frmHolidayadd.ShowDialog(Me, "기념일", False)
-                If db.ExecuteReader("Select f_특기연결2 from T_Juso where str(f_id) = '" & Str(txtiMiD.Text) & "'").Read Then
+                Dim dr As System.Data.OleDb.OleDbDataReader = db.ExecuteReader("Select f_특기연결2 from T_Juso where str(f_id) = '" & Str(txtiMiD.Text) & "'")
+                Dim 연결있음 As Boolean = dr.Read AndAlso Not IsDBNull(dr.Item("f_특기연결2")) AndAlso Trim(dr.Item("f_특기연결2")) <> ""
+                dr.Close()
+                If 연결있음 Then
                     btn기념일등록.BackColor = Color.HotPink
                 Else
                     btn기념일등록.BackColor = btnClose.BackColor
