@@ -30,6 +30,10 @@ Partial Public Class frmJusoMain
             Dim iRet As Integer
 
             iRet = grdiLjung.Rows.GetRowCount(DataGridViewElementStates.Selected)
+            If iRet = 0 Then
+                MsgBox("삭제할 선택된 일정이 없습니다.")
+                Exit Sub
+            End If
 
             If iRet = 1 Then
                 ' Column 0 of the grid holds the entry id.
