@@ -185,11 +185,11 @@ Partial Public Class frmJusoMain
     ''' load before the lists are filled.
     ''' </summary>
     Public Sub frm이름색깔위치로드()
+        Dim rs As OleDbDataReader = Nothing
         Try
             If Db_Open_Plag = False Then
                 DbOpen()
             End If
-            Dim rs As OleDbDataReader
             ' Each T_JusoName row is picked by f_구분. 이름 gives the captions and the border option,
             ' while 배경색 and 글자색 give colours stored as ARGB integers. When several rows have the
             ' same kind, the last one read wins.
@@ -341,6 +341,9 @@ Partial Public Class frmJusoMain
             ' Any error, such as a null caption, shows the message and leaves the remaining rows
             ' unapplied.
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
+            If rs IsNot Nothing AndAlso Not rs.IsClosed Then
+                rs.Close()
+            End If
         End Try
     End Sub
 
