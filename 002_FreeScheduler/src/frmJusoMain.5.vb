@@ -278,14 +278,17 @@ Partial Public Class frmJusoMain
         Try
             Dim temp As OleDb.OleDbDataReader
             temp = db.ExecuteReader("Select distinct f_라벨인쇄존칭 from T_Juso where f_삭제여부 = '0' order by f_라벨인쇄존칭")
-            Do Until temp.Read = False
-                ' Blank and whitespace-only honorifics are skipped, so the list holds only real
-                ' entries.
-                If Trim(temp("f_라벨인쇄존칭")) = "" Then Continue Do
+            Try
+                Do Until temp.Read = False
+                    ' Null, blank and whitespace-only honorifics are skipped, so the list holds only
+                    ' real entries.
+                    If IsDBNull(temp("f_라벨인쇄존칭")) OrElse Trim(temp("f_라벨인쇄존칭")) = "" Then Continue Do
 
-                cmb라벨존칭.Items.Add(temp("f_라벨인쇄존칭"))
-            Loop
-            temp.Close()
+                    cmb라벨존칭.Items.Add(temp("f_라벨인쇄존칭"))
+                Loop
+            Finally
+                temp.Close()
+            End Try
         Catch ex As Exception
 
         End Try
