@@ -72,6 +72,7 @@ Partial Public Class frmJusoMain
                     GoTo Out
                 Else
                     iSelectCOl = iSelectCOl + 1
+                    r = -1
                 End If
             End If
         Next r
@@ -102,6 +103,7 @@ Out:    sSelectorder = " order by " & sSelectorder
 
             ' This lookup runs while DR is still open and being read, so it goes through
             ' ExecuteReader2.
+            그룹명 = ""
             sql = "Select f_이름 from T_Categori where f_소속 = '주소록' and f_코드 = '" + DR.Item("f_그룹") + "'"
             DR2 = db.ExecuteReader2(sql)
             If DR2.Read = True Then
