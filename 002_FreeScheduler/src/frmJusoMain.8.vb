@@ -7,11 +7,12 @@ Partial Public Class frmJusoMain
     ''' </summary>
     Public Sub GrdJuso칼럼넓이와보이기()
         If iM폼완전실행이후 = True Then
+            Dim Reader As OleDb.OleDbDataReader = Nothing
             Try
                 ' The database connection is opened only when Db_Open_Plag says it is closed.
                 If Db_Open_Plag = False Then Call DbOpen()
 
-                Dim Reader As OleDb.OleDbDataReader = db.ExecuteReader("Select * from T_Columnwv where f_name = '주소록1' or f_name = '주소록2'")
+                Reader = db.ExecuteReader("Select * from T_Columnwv where f_name = '주소록1' or f_name = '주소록2'")
                 Do While Reader.Read
                     ' Row 주소록1 maps f_col1..f_col13 onto grid columns 1..13.
                     If Reader("f_name") = "주소록1" Then
@@ -88,6 +89,8 @@ Partial Public Class frmJusoMain
                 If Err.Number <> 5 Then
                     MsgBox(ex.Message, vbExclamation, Me.Text)
                 End If
+            Finally
+                If Reader IsNot Nothing AndAlso Not Reader.IsClosed Then Reader.Close()
             End Try
         End If
     End Sub
