@@ -10,6 +10,7 @@ Partial Public Class frmJusoMain
     ''' column menu's captions from T_JusoName and its checked states from T_Columnwv.
     ''' </summary>
     Private Sub GrdJuso_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles GrdJuso.MouseUp
+        Dim lRead As System.Data.OleDb.OleDbDataReader = Nothing
         Try
             If e.Button = MouseButtons.Left Then
                 ' RowIndex -1 covers the column header and also empty grid space below the last
@@ -30,7 +31,7 @@ Partial Public Class frmJusoMain
             ElseIf e.Button = MouseButtons.Right Then
                 If Db_Open_Plag = False Then Call DbOpen()
                 ' Only the row with f_구분 = '이름' is used for captions.
-                Dim lRead As System.Data.OleDb.OleDbDataReader = db.ExecuteReader("Select f_구분,f_그룹,f_성명,f_직책,f_회사명,f_부서,f_회사전화,f_자택전화,f_휴대폰,f_팩스,f_홈페이지,f_이메일,f_생일,f_기념일,f_회사우편,f_회사주소,f_자택우편,f_자택주소,f_라벨인쇄,f_사용자1,f_사용자2,f_사용자3,f_사용자4,f_사용자5,f_사용자6,f_메모,f_테두리옵션 from T_JusoName where f_구분 = '이름'")
+                lRead = db.ExecuteReader("Select f_구분,f_그룹,f_성명,f_직책,f_회사명,f_부서,f_회사전화,f_자택전화,f_휴대폰,f_팩스,f_홈페이지,f_이메일,f_생일,f_기념일,f_회사우편,f_회사주소,f_자택우편,f_자택주소,f_라벨인쇄,f_사용자1,f_사용자2,f_사용자3,f_사용자4,f_사용자5,f_사용자6,f_메모,f_테두리옵션 from T_JusoName where f_구분 = '이름'")
                 ' With no matching row, every caption keeps its current text.
                 If lRead.Read Then
                     Mnu성명.Text = lRead.Item("f_성명")
@@ -104,6 +105,7 @@ Partial Public Class frmJusoMain
         Catch ex As Exception
             ' Any failure is reported in a message box titled with the form's caption, and the
             ' handler then returns.
+            If lRead IsNot Nothing AndAlso Not lRead.IsClosed Then lRead.Close()
             MsgBox(ex.Message, vbExclamation, Me.Text)
         End Try
     End Sub
