@@ -97,9 +97,10 @@ Partial Public Class frmJusoname
             ' Hiding the first address line hides the second as well.
             If ctlLabel.Visible = False Then Lbl이동주소b.Visible = False
             ' Str puts a leading space before a non-negative number, so Trim is needed to keep the
-            ' Tag a bare digit string. The second address line's Tag is always the first line's
-            ' plus one, e.g. "9" (8-1) gives "10" and hidden "120" gives "121".
-            cmb주소b.Tag = Trim(Str(Val(ctlCombo.Tag) + 1))
+            ' Tag a bare digit string. The second address line's Tag is the first line's plus one
+            ' in rows 1-5 and when hidden, and plus two from row 6 on, e.g. "9" (8-1) gives "11"
+            ' and hidden "120" gives "121".
+            cmb주소b.Tag = Trim(Str(Val(ctlCombo.Tag) + If(Val(ctlCombo.Tag) >= 5 And Val(ctlCombo.Tag) < 120, 2, 1)))
         End If
     End Sub
 
@@ -202,9 +203,10 @@ Partial Public Class frmJusoname
                 k_Lbl_X = Lbl이동사용자6
                 k_chk_X = chk짧게사용자6
         End Select
-        ' Both labels are made visible before the routine runs so that choosing "숨김" can hide them
-        ' again afterwards.
-        k_Lbl_X.Visible = True : Lbl이동주소b.Visible = True
+        ' The field's label, and for the address the second line too, is made visible before the
+        ' routine runs so that choosing "숨김" can hide it again afterwards.
+        k_Lbl_X.Visible = True
+        If k_cmb.Name = "cmb주소" Then Lbl이동주소b.Visible = True
         Lbl즉시이동루틴(k_Lbl_X, k_chk_X, k_cmb)
 
     End Sub
