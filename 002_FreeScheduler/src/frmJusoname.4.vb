@@ -10,12 +10,12 @@ Partial Public Class frmJusoname
     ''' ignored. If the table has no rows, every control keeps its designer value.
     ''' </summary>
     Private Sub frm이름색깔로드()
+        Dim dbRd As OleDbDataReader = Nothing
         Try
             ' The shared connection is opened only when the flag says it is closed, so repeated
             ' loads reuse one connection.
             If Db_Open_Plag = False Then DbOpen()
 
-            Dim dbRd As OleDbDataReader
 
             ' Columns are read below by name, not by position, so this column order can change
             ' freely. Every column named in the loop must still appear here, or Item raises and
@@ -276,12 +276,14 @@ Partial Public Class frmJusoname
                 End If
             Loop
 
-            ' The reader is closed only when every row has been read without error.
+            ' The reader is closed here once every row has been read, or in the Finally otherwise.
             dbRd.Close()
         Catch ex As Exception
             ' Any failure ends the load at the point it occurred and leaves earlier assignments in
             ' place. The message box uses the form caption as its title.
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Text)
+        Finally
+            If dbRd IsNot Nothing AndAlso Not dbRd.IsClosed Then dbRd.Close()
         End Try
     End Sub
 
