@@ -173,7 +173,7 @@ Public Class frmLink
                 ' OFDial is shared with btnUserBell_Click, which sets its own filter and start
                 ' folder, so Reset clears those before this setup.
                 .Reset()
-                If TxtCtr.Text = "" Or UCase(Microsoft.VisualBasic.Left(TxtCtr.Text, 4)) = "HTTP" Or UCase(Microsoft.VisualBasic.Left(TxtCtr.Text, 3)) <> "WWW" Then
+                If TxtCtr.Text = "" Or UCase(Microsoft.VisualBasic.Left(TxtCtr.Text, 4)) = "HTTP" Or UCase(Microsoft.VisualBasic.Left(TxtCtr.Text, 3)) = "WWW" Then
                     .InitialDirectory = tmpDir
                 Else
                     .InitialDirectory = TxtCtr.Text
