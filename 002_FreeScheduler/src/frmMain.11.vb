@@ -162,6 +162,7 @@ Partial Public Class FrmMain
             '========================================================
 
         Catch ex As Exception
+            If rdr IsNot Nothing AndAlso Not rdr.IsClosed Then rdr.Close()
             col = Nothing : cat = Nothing
             Me.Cursor = Cursors.Default
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Text)
