@@ -59,7 +59,8 @@ Partial Public Class frmMemo
         Dim targetPoint As Point = TreeView1.PointToClient(New Point(e.X, e.Y))
         Dim targetNode As TreeNode = TreeView1.GetNodeAt(targetPoint)
         ' A drop on a memo is redirected to the memo's parent folder. A drop over empty tree space
-        ' leaves targetNode Nothing, and reading its Name then raises.
+        ' leaves targetNode Nothing, and is ignored.
+        If targetNode Is Nothing Then Exit Sub
         If Not Strings.Left(targetNode.Name, 1) = "G" Then
             targetNode = targetNode.Parent
         End If
@@ -278,7 +279,7 @@ Partial Public Class frmMemo
     End Sub
 
     ''' <summary>
-    ''' The toggle direction is read once, from the character at ss + 1, and then applied to every
+    ''' The toggle direction is read once, from the character at ss, and then applied to every
     ''' selected character. Each character keeps its own italic and underline. If that character is
     ''' bold, the whole selection loses bold. With nothing selected the loop doesn't run.
     ''' </summary>
@@ -298,7 +299,7 @@ Partial Public Class frmMemo
                 ss = rtxtMemo.SelectionStart
                 sl = rtxtMemo.SelectionLength
 
-                rtxtMemo.SelectionStart = ss + 1
+                rtxtMemo.SelectionStart = ss
                 rtxtMemo.SelectionLength = 1
                 If rtxtMemo.SelectionFont.Bold Then
                     newFontStyle = FontStyle.Regular
@@ -350,7 +351,7 @@ Partial Public Class frmMemo
     End Sub
 
     ''' <summary>
-    ''' Same scheme as bold. The toggle comes from the character at ss + 1, and bold and underline
+    ''' Same scheme as bold. The toggle comes from the character at ss, and bold and underline
     ''' are kept per character.
     ''' </summary>
     Private Sub tlsitalic_Click(sender As Object, e As EventArgs) Handles tlsitalic.Click
@@ -367,7 +368,7 @@ Partial Public Class frmMemo
                 ss = rtxtMemo.SelectionStart
                 sl = rtxtMemo.SelectionLength
 
-                rtxtMemo.SelectionStart = ss + 1
+                rtxtMemo.SelectionStart = ss
                 rtxtMemo.SelectionLength = 1
                 If rtxtMemo.SelectionFont.Italic Then
                     newFontStyle = FontStyle.Regular
@@ -419,7 +420,7 @@ Partial Public Class frmMemo
     End Sub
 
     ''' <summary>
-    ''' Same scheme as bold. The toggle comes from the character at ss + 1, and bold and italic are
+    ''' Same scheme as bold. The toggle comes from the character at ss, and bold and italic are
     ''' kept per character.
     ''' </summary>
     Private Sub tlsUnderbar_Click(sender As Object, e As EventArgs) Handles tlsUnderline.Click
@@ -436,7 +437,7 @@ Partial Public Class frmMemo
                 ss = rtxtMemo.SelectionStart
                 sl = rtxtMemo.SelectionLength
 
-                rtxtMemo.SelectionStart = ss + 1
+                rtxtMemo.SelectionStart = ss
                 rtxtMemo.SelectionLength = 1
                 If rtxtMemo.SelectionFont.Underline Then
                     newFontStyle = FontStyle.Regular
@@ -520,7 +521,7 @@ Partial Public Class frmMemo
     End Sub
 
     Private Sub tlsFontColor_Click(sender As Object, e As EventArgs) Handles tlsFontColor.Click
-        ColorDialog1.ShowDialog()
+        If ColorDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         rtxtMemo.SelectionColor = ColorDialog1.Color
         LblColor.BackColor = ColorDialog1.Color
         SetAll()
@@ -577,11 +578,13 @@ Partial Public Class frmMemo
         ElseIf rtxtMemo.SelectionAlignment = HorizontalAlignment.Center Then
             tlsLeftAlign.Checked = False
             tlsCenterAlign.Checked = True
+            tlsLeftAlign.Enabled = True
             tlsRightAlign.Checked = False
         ElseIf rtxtMemo.SelectionAlignment = HorizontalAlignment.Right Then
             tlsLeftAlign.Checked = False
             tlsCenterAlign.Checked = False
             tlsRightAlign.Checked = True
+            tlsLeftAlign.Enabled = True
         End If
 
         If rtxtMemo.SelectionFont.Bold = True Then
@@ -621,7 +624,7 @@ Partial Public Class frmMemo
     ''' <summary>
     ''' The save prompt names the memo from grid column 2 of the first selected row while the tree
     ''' is hidden, and from the selected tree node otherwise. Any exception during closing is
-    ''' swallowed, so the form still closes.
+    ''' reported, and the form still closes.
     ''' </summary>
     Private Sub frmMemo_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         Try
@@ -637,7 +640,7 @@ Partial Public Class frmMemo
                         End If
                     End If
                 Else
-                    ReturnVal = MsgBox("메모 : [" & TreeView1.SelectedNode.Text & "]의 내용이 변경되었습니다." & vbCrLf & vbCrLf & "변경된 내용을 저장하시겠습니까?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "저장")
+                    ReturnVal = MsgBox("메모 : [" & If(TreeView1.SelectedNode Is Nothing, txtTitle.Text, TreeView1.SelectedNode.Text) & "]의 내용이 변경되었습니다." & vbCrLf & vbCrLf & "변경된 내용을 저장하시겠습니까?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "저장")
                     If ReturnVal = MsgBoxResult.Yes Then
                         SaveMemo()
                     End If
@@ -653,12 +656,13 @@ Partial Public Class frmMemo
                 WriteIni(IniFileName, "fsched", "MemoMax", "")
             End If
             ' The recycle list is refreshed only when FrmRecycle is the active MDI child.
-            If FrmMain.ActiveMdiChild.Name = "FrmRecycle" Then
+            If FrmMain.ActiveMdiChild?.Name = "FrmRecycle" Then
                 FrmRecycle.GrdRecycle조회()
             End If
 
             Me.Dispose()
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
     End Sub
