@@ -508,7 +508,7 @@ Partial Public Class frmMemo
                         SmSQL = "Update T_Memo set f_제목 = '" + txtTitle.Text.Trim.Replace("'", "''") +
                                 "',f_본문 = '" +
                                 Pr.ProtectSt(rtxtMemo.Rtf.Trim, "YOUR_PROTECT_PASSWORD").Replace("'", "''") + "',f_비밀글 = '1'," +
-                                "f_본문텍스트 = '" + rtxtMemo.Text.Trim.Replace("'", "''") +
+                                "f_본문텍스트 = '" +
                                 "'" +
                                 "where str(f_id) = '" + Str(iidx) + "'"
 
@@ -533,6 +533,7 @@ Partial Public Class frmMemo
                         Else
                             If txtTitle.Text.Trim = "휴지통복원메모" Then
                                 MsgBox("휴지통복원메모 이름은 사용할 수 없습니다.")
+                                SPDR.Close()
                                 Exit Sub
                             End If
                         End If
@@ -600,7 +601,7 @@ Partial Public Class frmMemo
             SmSQL = "Update T_Memo set f_제목 = '" + txtTitle.Text.Trim.Replace("'", "''") +
                     "',f_본문 = '" +
                     Pr.ProtectSt(rtxtMemo.Rtf.Trim, "YOUR_PROTECT_PASSWORD").Replace("'", "''") + "',f_비밀글 = '1'," +
-                    "f_본문텍스트 = '" + rtxtMemo.Text.Trim.Replace("'", "''") +
+                    "f_본문텍스트 = '" +
                     "'" +
                     "where str(f_id) = '" + Str(iidx) + "'"
 
