@@ -28,6 +28,7 @@ Partial Public Class frmMemo
                                 lbl보호중.Visible = False
                             Else
                                 lbl보호중.Visible = True
+                                reader.Close()
                                 Exit Sub
                             End If
                         Else
@@ -65,6 +66,7 @@ Partial Public Class frmMemo
                                 lbl보호중.Visible = False
                             Else
                                 lbl보호중.Visible = True
+                                reader.Close()
                                 Exit Sub
                             End If
                         Else
@@ -267,6 +269,7 @@ Partial Public Class frmMemo
 
             reader = db.ExecuteReader("Select * from T_Memo where (f_제목 like '%" & txtFind.Text.Trim.Replace("'", "''") & "%' or f_본문텍스트 like '%" & txtFind.Text.Trim.Replace("'", "''") & "%') and f_삭제여부 = '0'")
             While reader.Read
+                str폴더이름 = ""
                 reader2 = db.ExecuteReader("Select f_메모철제목 from T_MemoChul where f_메모철코드 = '" + reader("f_메모철코드") + "'")
                 If reader2.Read Then
                     str폴더이름 = reader2("f_메모철제목")
@@ -322,6 +325,7 @@ Partial Public Class frmMemo
             reader = db.ExecuteReader("Select f_메모철코드,f_메모철제목 from T_MemoChul where str(f_id) = '" & Str(iMId) & "'")
             If reader.Read() Then
                 If Trim(reader("f_메모철제목")) = "휴지통복원메모" Then
+                    reader.Close()
                     Exit Sub
                 End If
                 str메모철코드 = reader("f_메모철코드")
