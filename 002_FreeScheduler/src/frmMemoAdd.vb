@@ -78,7 +78,7 @@ Public Class frmMemoAdd
 
                         Else
                             If txtMemo.Text.Trim() = "휴지통복원메모" Then
-                                MsgBox("휴지통복원메모 이름으로 변경할 수 없습니다.") : Exit Sub
+                                Reader.Close() : MsgBox("휴지통복원메모 이름으로 변경할 수 없습니다.") : Exit Sub
                             End If
 
                             mstrSQL = "Update T_MemoChul set f_메모철제목 = '" & Replace(txtMemo.Text.Trim(), "'", "''") & "' where str(f_id) = '" & Str(strMID) & "'"
