@@ -104,6 +104,7 @@ Public Class frmMove
     End Sub
 
     Sub SUB일정이동및복사(ByVal striMid As String)
+        Dim rs As OleDb.OleDbDataReader = Nothing
         Try
             Dim strsql As String
             Dim strsql2 As String
@@ -141,7 +142,6 @@ Public Class frmMove
             Dim str카테고리 As String = ""
             Dim str연결문자 As String = ""
             Dim orgf_id As String = striMid
-            Dim rs As OleDb.OleDbDataReader
             '--------------------------------------------------
             If Db_Open_Plag = False Then
                 DbOpen()
@@ -364,6 +364,9 @@ Public Class frmMove
         Catch ex As Exception
             ' No transaction wraps these statements, so rows written before a failure stay in
             ' place. The message is shown and the loop in btnOk_Click moves on to the next entry.
+            If rs IsNot Nothing AndAlso Not rs.IsClosed Then
+                rs.Close()
+            End If
             Me.Cursor = Cursors.Default
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
         End Try
