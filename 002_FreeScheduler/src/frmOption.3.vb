@@ -125,13 +125,13 @@ Partial Public Class frmOption
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
         End Try
 
+        Dim Drd As OleDbDataReader = Nothing
         Try
             ' The database is opened only if it is not already open.
             If Db_Open_Plag = False Then
                 Call DbOpen()
             End If
 
-            Dim Drd As OleDbDataReader
             Dim wstrMonth As String = ""
             Dim wLen As Short
             Dim wNlen As Short
@@ -474,11 +474,11 @@ Partial Public Class frmOption
 
             ' The key chain is opened writable, in this order: SOFTWARE, Microsoft, Windows,
             ' CurrentVersion, Run.
-            Using registKey As Object = Registry.CurrentUser.OpenSubKey("SOFTWARE", True)
-                Using softKey As Object = registKey.OpenSubKey("Microsoft", True)
-                    Using windowsKey As Object = softKey.OpenSubKey("Windows", True)
-                        Using cvKey As Object = windowsKey.OpenSubKey("CurrentVersion", True)
-                            Using runKey As Object = cvKey.OpenSubKey("Run", True)
+            Using registKey As RegistryKey = Registry.CurrentUser.OpenSubKey("SOFTWARE", True)
+                Using softKey As RegistryKey = registKey.OpenSubKey("Microsoft", True)
+                    Using windowsKey As RegistryKey = softKey.OpenSubKey("Windows", True)
+                        Using cvKey As RegistryKey = windowsKey.OpenSubKey("CurrentVersion", True)
+                            Using runKey As RegistryKey = cvKey.OpenSubKey("Run", True)
                                 ' VB's = Nothing on strings is also true for "", so an empty Run
                                 ' value counts as not set. A missing key along the chain ends in
                                 ' the outer Catch.
@@ -494,6 +494,7 @@ Partial Public Class frmOption
             End Using
 
         Catch ex As Exception
+            If Drd IsNot Nothing AndAlso Not Drd.IsClosed Then Drd.Close()
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
         End Try
 
