@@ -11,8 +11,8 @@ Partial Public Class frmOption
             cmb카테고리.Items.Add(IIf(R("f_이름") = "", "없음", R("f_이름")))
         Loop
         R.Close()
-        ' An empty category query makes index 0 invalid, so this line throws.
-        cmb카테고리.SelectedIndex = 0
+        ' An empty category query makes index 0 invalid, so the first entry is selected only when present.
+        If cmb카테고리.Items.Count > 0 Then cmb카테고리.SelectedIndex = 0
         cmb카테고리.Tag = "i0"
     End Sub
 
