@@ -284,11 +284,11 @@ Partial Public Class frmOption
 
             Sub_Phrase_change()
 
-            ' A NotifyIcon text longer than 63 characters throws an exception. That would jump to
-            ' the catch below and skip the view refresh and Save_DateHourUpdate.
+            ' A NotifyIcon text longer than 63 characters throws an exception, so the tray text is
+            ' cut to 63 characters to keep the view refresh and Save_DateHourUpdate running.
             FrmMain.Text = txtPgmName.Text & "프리스케줄러"
             FrmMain.Tag = txtPgmName.Text & "프리스케줄러"
-            FrmMain.Nficon.Text = txtPgmName.Text & "프리스케줄러"
+            FrmMain.Nficon.Text = Strings.Left(txtPgmName.Text & "프리스케줄러", 63)
 
             FrmMain.Grd오늘알람조회()
 
@@ -296,7 +296,8 @@ Partial Public Class frmOption
             ff = FrmMain.ActiveMdiChild
             ' Only the active MDI child is refreshed now. Its change flag is cleared, and the
             ' other views keep theirs set.
-            If ff.Name = "FrmDaily" Then
+            If ff Is Nothing Then
+            ElseIf ff.Name = "FrmDaily" Then
                 Opt수정일별 = False
                 FrmDaily.Grd특기사항.BackgroundColor = lbl배경색일특기.BackColor
 
