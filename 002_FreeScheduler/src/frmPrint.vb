@@ -19,7 +19,8 @@ Public Class frmPrint
   End Sub
   Private Sub btn출력_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn출력.Click
     Dim str1, str2, str3, str4, str5 As String
-    Dim datareader1 As OleDbDataReader
+    Dim datareader1 As OleDbDataReader = Nothing
+    Dim dataread2 As OleDbDataReader = Nothing
     Dim str카테고리 As String = ""
 
     Try
@@ -123,7 +124,6 @@ Public Class frmPrint
         frmReport.Show(Me, QUERY_STRING, str1, str2, "RptMonmemo.rdlc")
         '특기사항
       ElseIf tbc1.SelectedIndex = 4 Then
-        Dim dataread2 As OleDbDataReader
         Dim str카테고리이름 As String = ""
         If Db_Open_Plag = False Then DbOpen()
         ' T_PrintTask is a scratch table. It is emptied on every print, refilled with display text
@@ -200,7 +200,11 @@ Public Class frmPrint
 
         If Db_Open_Plag = True Then DbClose()
         If Db_Open_Plag = False Then DbOpen()
-        QUERY_STRING = "SELECT * FROM T_PrintTask order by f_시간"
+        If rbtn제목.Checked = True Then
+          QUERY_STRING = "SELECT * FROM T_PrintTask order by f_내용,f_시간"
+        Else
+          QUERY_STRING = "SELECT * FROM T_PrintTask order by f_시간"
+        End If
         DATATABLE_NAME = "T_PrintTask"
 
         If cmb특기카테고리.SelectedIndex = 0 Then
@@ -215,6 +219,8 @@ Public Class frmPrint
       End If
 
     Catch ex As Exception
+      If dataread2 IsNot Nothing AndAlso Not dataread2.IsClosed Then dataread2.Close()
+      If datareader1 IsNot Nothing AndAlso Not datareader1.IsClosed Then datareader1.Close()
       ' Any failure ends the print with a message. For special days, T_PrintTask may be left
       ' partly filled until the next print empties it.
       MsgBox(ex.Message, MsgBoxStyle.Exclamation, Text)
