@@ -34,6 +34,7 @@ Public Class frmReport
         Dim cmd As OleDb.OleDbCommand
         conn.Open()
         cmd = New OleDb.OleDbCommand
+        Try
         cmd.CommandText = strQueryOLEDB
         cmd.Connection = conn
 
@@ -70,9 +71,11 @@ Public Class frmReport
 
         Me.ReportViewer1.RefreshReport()
 
+        Finally
         cmd.Dispose()
         conn.Close()
         daClient.Dispose()
+        End Try
 
     End Sub
 
