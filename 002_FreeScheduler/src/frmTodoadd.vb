@@ -80,7 +80,6 @@ Public Class frmTodoadd
         Me.Height = ReadIni(IniFileName, "fsched", "intTodoaddHeight", "600")
 
 
-        Dtp시작일시.Value = FrmDaily.MCalen.SelectionStart.Date '현재 캘린더에서 선택된 날짜로...
 
         acmb = New clsColorCombo(cmb카테고리)
         cmb카테고리조회()
@@ -113,9 +112,9 @@ Public Class frmTodoadd
         lbl링크4.Text = ""
         lbl링크5.Text = ""
 
-        Dtp시작일시.Value = Now
         Dtp예정일시.Value = Now
         Dtp완료일시.Value = Now
+        Dtp시작일시.Value = FrmDaily.MCalen.SelectionStart.Date '현재 캘린더에서 선택된 날짜로...
         Lbl글자색.Visible = False
 
         If Db_Open_Plag = False Then DbOpen()
@@ -152,8 +151,10 @@ Public Class frmTodoadd
                 ' Any value from 0 to 99 is in progress, with that value as the percent done.
                 ' Anything else also shows as in progress.
                 If rdr("f_상태") = "100" Then
-                    Dtp완료일시.Value = New DateTime(Val(Mid(rdr("f_완료일시"), 1, 4)), Val(Mid(rdr("f_완료일시"), 5, 2)), Val(Mid(rdr("f_완료일시"), 7, 2)), _
-                                        Val(Mid(rdr("f_완료일시"), 9, 2)), Val(Mid(rdr("f_완료일시"), 11, 2)), Val(Mid(rdr("f_완료일시"), 13, 2)))
+                    If rdr("f_완료일시") <> "" Then
+                        Dtp완료일시.Value = New DateTime(Val(Mid(rdr("f_완료일시"), 1, 4)), Val(Mid(rdr("f_완료일시"), 5, 2)), Val(Mid(rdr("f_완료일시"), 7, 2)), _
+                                            Val(Mid(rdr("f_완료일시"), 9, 2)), Val(Mid(rdr("f_완료일시"), 11, 2)), Val(Mid(rdr("f_완료일시"), 13, 2)))
+                    End If
                     cmb상태.SelectedIndex = 2
                 ElseIf rdr("f_상태") = "999" Then
                     cmb상태.SelectedIndex = 0
