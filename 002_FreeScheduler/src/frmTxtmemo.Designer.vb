@@ -121,7 +121,7 @@ Partial Class frmTxtmemo
         'mnu종료후링크1
         '
         Me.mnu종료후링크1.Index = 9
-        Me.mnu종료후링크1.Shortcut = System.Windows.Forms.Shortcut.CtrlL
+        Me.mnu종료후링크1.Shortcut = System.Windows.Forms.Shortcut.CtrlShiftL
         Me.mnu종료후링크1.Text = "종류 후 링크 걸기(&L)"
         '
         'MenuItem2
@@ -220,7 +220,7 @@ Partial Class frmTxtmemo
         'mnu종료후링크2
         '
         Me.mnu종료후링크2.Index = 3
-        Me.mnu종료후링크2.Shortcut = System.Windows.Forms.Shortcut.CtrlL
+        Me.mnu종료후링크2.Shortcut = System.Windows.Forms.Shortcut.CtrlShiftL
         Me.mnu종료후링크2.Text = "종료 후 링크 걸기(&L)"
         '
         'ps
