@@ -34,6 +34,7 @@ Public Class frmTxtmemo
             If MsgBox("변경 내용이 있습니다." & vbCrLf & "저장하시겠습니까?", MsgBoxStyle.YesNo, "저장확인") = vbYes Then
                 kk = True
                 MenuItem7_Click(1, e)
+                If ne Then Exit Sub
                 exit_plag = True
             Else
                 exit_plag = True
@@ -65,8 +66,9 @@ Public Class frmTxtmemo
     Private Sub MenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem7.Click
         ' 단축키 CTRL+S
         If fn = "" Then
-            ne = False
             MenuItem8_Click(1, e)
+            ' A cancelled Save As leaves fn empty and the note still changed.
+            If fn <> "" Then ne = False
             Exit Sub
         End If
         ne = False
@@ -81,7 +83,13 @@ Public Class frmTxtmemo
         Dim encode As System.Text.Encoding = System.Text.Encoding.GetEncoding(949)
         of1.Filter = "모든파일(*.*) |*.*|텍스트파일(*.txt)|*.txt"
         of1.FilterIndex = 2
-        Call of1.ShowDialog()
+        If ne Then
+            If MsgBox("변경 내용이 있습니다." & vbCrLf & "저장하시겠습니까?", MsgBoxStyle.YesNo, "저장확인") = vbYes Then
+                MenuItem7_Click(1, e)
+                If ne Then Exit Sub
+            End If
+        End If
+        If of1.ShowDialog() <> DialogResult.OK Then Exit Sub
         If of1.FileName = "" Then Exit Sub
 
         ' Set before the text is replaced, so the TextChanged raised by loading is not counted as
@@ -91,6 +99,7 @@ Public Class frmTxtmemo
         Dim strr1 As New System.IO.StreamReader(of1.FileName, encode)
         fn = of1.FileName
         TextBox1.Text = strr1.ReadToEnd()
+        fl = False
         strr1.Close()
         strr1 = Nothing
         System.Windows.Forms.Form.ActiveForm.Text = Me.fn
@@ -134,6 +143,7 @@ Public Class frmTxtmemo
             If MsgBox("변경 내용이 있습니다." & vbCrLf & "저장하시겠습니까?", MsgBoxStyle.YesNo, "저장확인") = vbYes Then
                 kk = True
                 MenuItem7_Click(1, e)
+                If ne Then e.Cancel = True : Exit Sub
             End If
         End If
         Dispose()
@@ -175,7 +185,7 @@ Public Class frmTxtmemo
         sf1.Filter = "모든파일(*.*) |*.*|텍스트파일(*.txt)|*.txt"
         sf1.FileName = "noname"
         sf1.FilterIndex = 2
-        sf1.ShowDialog()
+        If sf1.ShowDialog() <> DialogResult.OK Then Exit Sub
 
         Dim strw1 As New System.IO.StreamWriter(sf1.FileName, False, System.Text.Encoding.Default)
         ' Keeping the chosen path in fn makes later Ctrl+S write to the same file.
@@ -190,6 +200,7 @@ Public Class frmTxtmemo
         If ne Then
             If MsgBox("변경 내용이 있습니다." & vbCrLf & "저장하시겠습니까?", MsgBoxStyle.YesNo, "저장확인") = vbYes Then
                 MenuItem7_Click(1, e)
+                If ne Then Exit Sub
             End If
         End If
         MenuItem28.Checked = True
@@ -199,6 +210,7 @@ Public Class frmTxtmemo
         fl = True
         System.Windows.Forms.Form.ActiveForm.Text = "제목없음"
         TextBox1.Clear()
+        fl = False
     End Sub
 
     Private Sub MenuItem22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem22.Click
@@ -216,7 +228,9 @@ Public Class frmTxtmemo
 
         ' Nothing further ahead, so it wraps to the first match from the top.
         If strr = 0 Then
-            TextBox1.SelectionStart = (InStr(1, TextBox1.Text, tt, CompareMethod.Text) - 1)
+            strr = InStr(1, TextBox1.Text, tt, CompareMethod.Text)
+            If strr = 0 Then Exit Sub
+            TextBox1.SelectionStart = (strr - 1)
             TextBox1.SelectionLength = st
             Exit Sub
         Else
@@ -253,6 +267,7 @@ Public Class frmTxtmemo
             If MsgBox("변경 내용이 있습니다." & vbCrLf & "저장하시겠습니까?", MsgBoxStyle.YesNo, "저장확인") = vbYes Then
                 kk = True
                 MenuItem7_Click(1, e)
+                If ne Then Exit Sub
                 exit_plag = True
             Else
                 exit_plag = True
