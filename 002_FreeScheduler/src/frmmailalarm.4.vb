@@ -26,7 +26,7 @@ Partial Public Class frmmailalarm
             If Sujung_Plag(15) Then AlarmSave("16", chk사용16, txt내용16, chk일16, chk월16, chk화16, chk수16, chk목16, chk금16, chk토16, btn소리16, dtp시간a16, dtp시간b16, dtp시간c16, dtp시간d16, dtp시간e16)
             If Sujung_Plag(16) Then AlarmSave("17", chk사용17, txt내용17, chk일17, chk월17, chk화17, chk수17, chk목17, chk금17, chk토17, btn소리17, dtp시간a17, dtp시간b17, dtp시간c17, dtp시간d17, dtp시간e17)
             ' Rows 18 to 34 are saved only when the second page was opened. The flag is reset
-            ' after they are saved, so later saves skip them until that page is opened again.
+            ' after they are saved with no failed check, so later saves skip them until that page is opened again.
             If Page2Click Then '단독 팝업창에서 24 버튼 클릭한 경우
                 If Sujung_Plag(17) Then AlarmSave("18", chk사용18, txt내용18, chk일18, chk월18, chk화18, chk수18, chk목18, chk금18, chk토18, btn소리18, dtp시간a18, dtp시간b18, dtp시간c18, dtp시간d18, dtp시간e18)
                 If Sujung_Plag(18) Then AlarmSave("19", chk사용19, txt내용19, chk일19, chk월19, chk화19, chk수19, chk목19, chk금19, chk토19, btn소리19, dtp시간a19, dtp시간b19, dtp시간c19, dtp시간d19, dtp시간e19)
@@ -45,7 +45,7 @@ Partial Public Class frmmailalarm
                 If Sujung_Plag(31) Then AlarmSave("32", chk사용32, txt내용32, chk일32, chk월32, chk화32, chk수32, chk목32, chk금32, chk토32, btn소리32, dtp시간a32, dtp시간b32, dtp시간c32, dtp시간d32, dtp시간e32)
                 If Sujung_Plag(32) Then AlarmSave("33", chk사용33, txt내용33, chk일33, chk월33, chk화33, chk수33, chk목33, chk금33, chk토33, btn소리33, dtp시간a33, dtp시간b33, dtp시간c33, dtp시간d33, dtp시간e33)
                 If Sujung_Plag(33) Then AlarmSave("34", chk사용34, txt내용34, chk일34, chk월34, chk화34, chk수34, chk목34, chk금34, chk토34, btn소리34, dtp시간a34, dtp시간b34, dtp시간c34, dtp시간d34, dtp시간e34)
-                Page2Click = False
+                If Not NotExit_Plag Then Page2Click = False
             End If
 
             ' A failed check in one row does not stop the calls for later rows, so those rows are
