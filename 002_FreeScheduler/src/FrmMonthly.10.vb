@@ -129,7 +129,7 @@ Partial Public Class FrmMonthly
 
                 str현재 = Format(Now.Date, "yyyyMMdd") + Format(Now.Hour, "00") + Format(Now.Minute, "00") + Format(Now.Second, "00")
 
-                strSql = "Update T_Daymemo set f_삭제여부 = '" + str현재 + "'" + "where f_년월일 = '" + str날짜 + "'"
+                strSql = "Update T_Daymemo set f_삭제여부 = '" + str현재 + "'" + "where f_년월일 = '" + str날짜 + "'" + " and f_삭제여부 = '0'"
                 db.ExecuteNonQuery(strSql)
                 Save_DateHourUpdate()
 
