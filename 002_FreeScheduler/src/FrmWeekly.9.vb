@@ -21,7 +21,7 @@ Partial Public Class FrmWeekly
                 ' the trash; reads treat only '0' as not deleted.
                 strV = Format(Now.Date, "yyyyMMdd") + Format(Now.Hour, "00") + Format(Now.Minute, "00") + Format(Now.Second, "00")
                 ' Single quotes are doubled so the key can't end the SQL string literal.
-                Updatestr = "Update T_Monthmemo set f_삭제여부 = '" & strV & "'where f_년월 = '" & Replace(strYearMonth, "'", "''") & "'"
+                Updatestr = "Update T_Monthmemo set f_삭제여부 = '" & strV & "'where f_년월 = '" & Replace(strYearMonth, "'", "''") & "' and f_삭제여부 = '0'"
                 db.ExecuteNonQuery(Updatestr)
                 Save_DateHourUpdate()
                 MonthMemo조회()
@@ -50,7 +50,7 @@ Partial Public Class FrmWeekly
                     DbOpen()
                 End If
                 strV = Format(Now.Date, "yyyyMMdd") + Format(Now.Hour, "00") + Format(Now.Minute, "00") + Format(Now.Second, "00")
-                Updatestr = "Update T_Daymemo set f_삭제여부 = '" & strV & "'where f_년월일 = '" & Replace(str년월일, "'", "''") & "'"
+                Updatestr = "Update T_Daymemo set f_삭제여부 = '" & strV & "'where f_년월일 = '" & Replace(str년월일, "'", "''") & "' and f_삭제여부 = '0'"
                 db.ExecuteNonQuery(Updatestr)
                 Save_DateHourUpdate()
                 DayMemoQuery()
