@@ -16,12 +16,12 @@ Partial Public Class FrmWeekly
             Dim originalFilePath As String = My.Application.Info.DirectoryPath & "\rptmonthxls.rpt"
             Dim copiedFilePath As String = My.Application.Info.DirectoryPath & "\report\주간보기.xls"
             Try
-                ' Each export overwrites the previous file. A failed copy only shows a message,
-                ' and the code still opens whatever is at the destination; any failure there is
-                ' reported by the inner catch.
+                ' Each export overwrites the previous file. A failed copy is reported and the
+                ' export stops, so an older file at the destination is never reused.
                 System.IO.File.Copy(originalFilePath, copiedFilePath, True)
             Catch ex As Exception
                 MsgBox(ex.ToString)
+                Exit Sub
             End Try
 
 
