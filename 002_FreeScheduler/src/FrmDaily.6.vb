@@ -93,6 +93,7 @@ Partial Class FrmDaily
                         ' here to match the database.
                         If Trim(Grd할일(11, hrd선택여러행(Lngi)).Value) = "Y" Then
                             MsgBox(Microsoft.VisualBasic.Left(Grd할일(5, hrd선택여러행(Lngi)).Value, 20) & vbCrLf & vbCrLf & "선택한 위의 일정은 반복일정 중 마지막 일정입니다. ." & vbCrLf & vbCrLf & "마지막 일정은 개별적으로 삭제하십시오. 삭제가 종료됩니다.")
+                            If Lngi > 0 Then Call Save_DateHourUpdate()
                             Call Grd할일조회()
                             Call Grd특기사항조회()
                             FrmMain.Grd오늘알람조회()
