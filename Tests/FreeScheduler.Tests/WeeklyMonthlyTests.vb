@@ -349,4 +349,49 @@ Public Class WeeklyMonthlyTests
             StrHolidaySelect = "1"
         End Try
     End Sub
+
+    ' Two tasks of 년월일 for a multi-delete: a plain one at 9:00, then at 10:00 the last (and only)
+    ' row of a repeat, which stops the batch. The change time is set back, so a save shows.
+    Private Function 다중삭제준비(년월일 As String) As String()
+        Dim a As String = 일정추가("먼저 버림", 년월일)
+        Dim b As String = 일정추가("반복 끝", 년월일)
+        db.ExecuteNonQuery("update T_Task set f_시분초 = '100000', f_연결문자 = '20240101000000000000" & 년월일 & "' where f_id = " & b)
+        db.ExecuteNonQuery("update T_Option set f_네트워크자료저장날짜시간 = '20000101000000'")
+        ' A month memo already in the trash, and the live one of the same month.
+        db.ExecuteNonQuery("insert into T_Monthmemo (f_년월,f_월메모,f_입력일시,f_삭제여부) values ('" & Left(년월일, 6) & "','지난 메모','20240101000000','20240301120000')")
+        db.ExecuteNonQuery("insert into T_Monthmemo (f_년월,f_월메모,f_입력일시,f_삭제여부) values ('" & Left(년월일, 6) & "','이번 메모','20240102000000','0')")
+        Return {a, b}
+    End Function
+
+    ' Selects both tasks of the grid and trashes them with the view's delete menu, then trashes
+    ' the month memo: the batch stops at the repeat's last row, and only the live memo is stamped.
+    Private Sub 다중삭제확인(g As DataGridView, ids As String(), 일정삭제 As ToolStripMenuItem, 월메모삭제 As ToolStripMenuItem)
+        누름(g, "OnClick")
+        g.ClearSelection()
+        For Each r As DataGridViewRow In g.Rows
+            If Trim(CStr(r.Cells(1).Value)).EndsWith("먼저 버림") OrElse Trim(CStr(r.Cells(1).Value)).EndsWith("반복 끝") Then r.Selected = True
+        Next
+        대화(Of Form)(Sub() 일정삭제.PerformClick())
+        Assert.NotEqual("0", 값("select f_삭제여부 from T_Task where f_id = " & ids(0)))
+        Assert.Equal("0", 값("select f_삭제여부 from T_Task where f_id = " & ids(1)))
+        Assert.NotEqual("20000101000000", 값("select f_네트워크자료저장날짜시간 from T_Option"))
+
+        대화(Of Form)(Sub() 월메모삭제.PerformClick())
+        Assert.Equal("20240301120000", 값("select f_삭제여부 from T_Monthmemo where f_월메모 = '지난 메모'"))
+        Assert.NotEqual("0", 값("select f_삭제여부 from T_Monthmemo where f_월메모 = '이번 메모'"))
+    End Sub
+
+    <Fact>
+    Public Sub Monthly_MultiDeleteStoppedAtARepeatSavesTheChangeTimeAndMemoTrashKeepsOlderStamps()
+        Dim ids As String() = 다중삭제준비("20240515")
+        Dim f As FrmMonthly = 월간(New Date(2024, 5, 15))
+        다중삭제확인(날짜칸(f, "20240515"), ids, f.Mnu일정삭제, f.Mnu월메모삭제)
+    End Sub
+
+    <Fact>
+    Public Sub Weekly_MultiDeleteStoppedAtARepeatSavesTheChangeTimeAndMemoTrashKeepsOlderStamps()
+        Dim ids As String() = 다중삭제준비("20240515")
+        Dim f As FrmWeekly = 주간(New Date(2024, 5, 15))
+        다중삭제확인(날짜칸(f, "20240515"), ids, f.Mnu일정삭제, f.Mnu월메모삭제)
+    End Sub
 End Class
