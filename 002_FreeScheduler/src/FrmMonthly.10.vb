@@ -4,6 +4,7 @@ Partial Public Class FrmMonthly
     Inherits System.Windows.Forms.Form
 
     Public Sub DayMemoQuery()
+        Dim rd As OleDb.OleDbDataReader = Nothing
         Try
 
             Dim strDday As String
@@ -13,8 +14,6 @@ Partial Public Class FrmMonthly
             strDday = Format(DtpMdate.Value.Year, "0000") & Format(DtpMdate.Value.Month, "00") & Format(DtpMdate.Value.Day, "00")
 
             If Db_Open_Plag = False Then DbOpen()
-
-            Dim rd As OleDb.OleDbDataReader
 
             ' Without a T_Option2 row, the label falls back to the fixed caption.
             rd = db.ExecuteReader("Select f_일메모이름 from T_Option2")
@@ -49,6 +48,7 @@ Partial Public Class FrmMonthly
             txtDayMemo.SelectionLength = 0
 
         Catch ex As Exception
+            If rd IsNot Nothing AndAlso Not rd.IsClosed Then rd.Close()
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Text)
         End Try
     End Sub
