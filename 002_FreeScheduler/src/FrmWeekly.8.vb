@@ -486,6 +486,7 @@ Partial Public Class FrmWeekly
             txtDayMemo.SelectionStart = 0
             txtDayMemo.SelectionLength = 0
         Catch ex As Exception
+            If reader IsNot Nothing AndAlso Not reader.IsClosed Then reader.Close()
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
         End Try
 
