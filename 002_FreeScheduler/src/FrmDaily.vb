@@ -421,6 +421,7 @@ Partial Friend Class FrmDaily
             Me.txt일별메모.SelectionStart = 0
             Me.txt일별메모.SelectionLength = 0
         Catch ex As Exception
+            If db_adocmd IsNot Nothing AndAlso Not db_adocmd.IsClosed Then db_adocmd.Close()
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
         End Try
 
@@ -459,6 +460,7 @@ Partial Friend Class FrmDaily
             Me.txt월별메모.SelectionLength = 0
 
         Catch ex As Exception
+            If db_adocmd IsNot Nothing AndAlso Not db_adocmd.IsClosed Then db_adocmd.Close()
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
         End Try
 
