@@ -394,4 +394,26 @@ Public Class WeeklyMonthlyTests
         Dim f As FrmWeekly = 주간(New Date(2024, 5, 15))
         다중삭제확인(날짜칸(f, "20240515"), ids, f.Mnu일정삭제, f.Mnu월메모삭제)
     End Sub
+
+    ' A task dragged to another day (a move: the text is the source grid's tag, "2" and the id)
+    ' takes its alarm along, also when the sound file's path holds an apostrophe.
+    <Fact>
+    Public Sub Weekly_DragMovesATaskWithItsAlarmSound()
+        Dim id As String = 일정추가("현장 점검", "20240508")
+        db.ExecuteNonQuery("update T_Task set f_알람유무 = '1' where f_id = " & id)
+        db.ExecuteNonQuery("insert into T_HalAlarm (f_일정코드,f_알람시간,f_알람몇분전,f_알람소리) values ('" & id & "','20240508085000','0010','C:\sound\O''Neil.wav')")
+        Dim f As FrmWeekly = 주간(New Date(2024, 5, 8))
+
+        Dim 원본 As DataGridView = 날짜칸(f, "20240508")
+        Dim 대상 As DataGridView = 날짜칸(f, "20240510")
+        Dim 끌기 As New DragEventArgs(New DataObject(DataFormats.Text, CStr(원본.Tag) & "2" & id), 0, 0, 0, DragDropEffects.Move, DragDropEffects.Move)
+        대화(Of Form)(Sub() GetType(DataGridView).GetMethod("OnDragDrop", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(대상, {끌기}))
+
+        Dim newId As String = 값("select f_id from T_Task where f_일정내용 = '현장 점검'")
+        Assert.Equal("20240510", 값("select f_년월일 from T_Task where f_id = " & newId))
+        Assert.Equal("1", 값("select count(*) from T_Task"))
+        Assert.Equal("C:\sound\O'Neil.wav", 값("select f_알람소리 from T_HalAlarm where f_일정코드 = '" & newId & "'"))
+        Assert.Equal("20240510085000", 값("select f_알람시간 from T_HalAlarm where f_일정코드 = '" & newId & "'"))
+        Assert.True(있다(날짜칸(f, "20240510"), "현장 점검"), String.Join(" | ", 메시지))
+    End Sub
 End Class
