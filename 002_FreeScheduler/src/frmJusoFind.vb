@@ -238,6 +238,7 @@ Public Class frmJusoFind
         ' read.
         Do While db검색1.Read
             DbTorender이름 = db.ExecuteReader2("Select f_이름 from T_Categori where f_소속 = '주소록' and f_코드 = '" + db검색1("f_그룹") + "'")
+            tmpSrc = ""
             If DbTorender이름.Read Then tmpSrc = DbTorender이름("f_이름")
             DbTorender이름.Close()
             Dim tmp생일, tmp기념일 As String
@@ -462,6 +463,7 @@ Public Class frmJusoFind
         Do While db검색1.Read
             ' The group name is fetched per row through ExecuteReader2 while db검색1 is still open.
             DbTorender이름 = db.ExecuteReader2("Select f_이름 from T_Categori where f_소속 = '주소록' and f_코드 = '" + db검색1("f_그룹") + "'")
+            tmpSrc = ""
             If DbTorender이름.Read Then tmpSrc = DbTorender이름("f_이름")
             DbTorender이름.Close()
             Dim tmp생일, tmp기념일 As String
