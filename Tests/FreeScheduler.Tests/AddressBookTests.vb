@@ -375,4 +375,39 @@ Public Class AddressBookTests
         메시지답(Sub() f.btnDelete.PerformClick())
         Assert.EndsWith("1 / 1", f.Lbl건수.Text)
     End Sub
+
+    ' A person whose group is gone shows no group name, not the one of the row above it, both in
+    ' the group list and under an initial button.
+    <Fact>
+    Public Sub Grid_PersonOfAGroupThatIsGoneShowsNoGroupName()
+        Dim f As frmJusoMain = 주소록()
+        사람추가(f, "가나", "친구", "", "", "", False)
+        사람추가(f, "가다", "친구", "", "", "", False)
+        db.ExecuteNonQuery("update T_Juso set f_그룹 = 'j999' where f_성명 = '가다'")
+        Dim 그룹들 = Function() f.GrdJuso.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value) & ":" & Convert.ToString(r.Cells(4).Value)).ToArray()
+
+        f.SUB그룹변경조회()
+        Assert.Equal({"가나:친구", "가다:"}, 그룹들())
+        f.btn가.PerformClick()
+        Assert.Equal({"가나:친구", "가다:"}, 그룹들())
+    End Sub
+
+    ' A date cell of ten characters that is no date is saved as no date, and the rows after it
+    ' are saved too.
+    <Fact>
+    Public Sub Excel_ImportSavesADateThatIsNoDateAsEmpty()
+        Dim f As frmJusoMain = 주소록()
+        Dim 파일 As String = Path.Combine(strWork, "날짜.xls")
+        File.WriteAllText(파일, "\SSheet1" & vbLf & "날짜아님" & vbTab & "abcd-ef-gh" & vbLf & "날짜맞음" & vbTab & "1999-02-03" & vbLf)
+        열파일 = 파일
+        대화(Of frmJusoExcelim)(Sub() FreeScheduler.My.MyProject.Forms.frmJusoExcelim.ShowDialog(f),
+            Sub(d)
+                d.btn파일열기.PerformClick()
+                d.Cmb0.SelectedIndex = 2      ' 성명
+                d.Cmb1.SelectedIndex = 12     ' 생일
+                d.btn저장.PerformClick()
+            End Sub)
+        Assert.Equal("1", 값("select count(*) from T_Juso where f_성명 = '날짜아님' and f_생일 = ''"))
+        Assert.Equal("19990203", 값("select f_생일 from T_Juso where f_성명 = '날짜맞음'"))
+    End Sub
 End Class
