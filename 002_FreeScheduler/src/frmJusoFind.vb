@@ -497,9 +497,9 @@ Public Class frmJusoFind
     ''' later row of the same kind overwrites an earlier one.
     ''' </summary>
     Public Sub frm이름색깔로드()
+        Dim DbReader As System.Data.OleDb.OleDbDataReader = Nothing
         Try
             If Not Db_Open_Plag Then DbOpen()
-            Dim DbReader As System.Data.OleDb.OleDbDataReader
             DbReader = db.ExecuteReader("Select f_구분,f_그룹,f_성명,f_직책,f_회사명,f_부서,f_회사전화,f_자택전화,f_휴대폰,f_팩스,f_홈페이지,f_이메일,f_생일,f_기념일,f_회사우편,f_회사주소,f_자택우편,f_자택주소,f_라벨인쇄,f_사용자1,f_사용자2,f_사용자3,f_사용자4,f_사용자5,f_사용자6,f_메모,f_테두리옵션 from T_JusoName")
             Do While DbReader.Read
                 If DbReader("f_구분") = "이름" Then
@@ -629,6 +629,8 @@ Public Class frmJusoFind
             ' Any failure stops applying the remaining rows. Settings already applied stay, the
             ' designer defaults remain for the rest, and the dialog still opens.
             MsgBox(Exp.Message, MsgBoxStyle.Exclamation, Me.Text)
+        Finally
+            If DbReader IsNot Nothing AndAlso Not DbReader.IsClosed Then DbReader.Close()
         End Try
     End Sub
 
