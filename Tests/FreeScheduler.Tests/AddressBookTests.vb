@@ -410,4 +410,17 @@ Public Class AddressBookTests
         Assert.Equal("1", 값("select count(*) from T_Juso where f_성명 = '날짜아님' and f_생일 = ''"))
         Assert.Equal("19990203", 값("select f_생일 from T_Juso where f_성명 = '날짜맞음'"))
     End Sub
+
+    ' The day buttons turn pink only when the day is linked, not when the dialog is left unsaved.
+    <Fact>
+    Public Sub Person_DayButtonsTurnPinkOnlyForALinkedDay()
+        Dim f As frmJusoMain = 주소록()
+        사람추가(f, "기념사람", "친구", "", "", "1980.05.17", False)
+        f.txt기념일.Text = "2001.02.03"
+        대화(Of frmHolidayadd)(Sub() f.btn생일등록.PerformClick(), Sub(d) d.Refresh())
+        대화(Of frmHolidayadd)(Sub() f.btn기념일등록.PerformClick(), Sub(d) d.Refresh())
+        Assert.Equal("", 값("select f_특기연결1 || f_특기연결2 from T_Juso where f_성명 = '기념사람'"))
+        Assert.NotEqual(Drawing.Color.HotPink, f.btn생일등록.BackColor)
+        Assert.NotEqual(Drawing.Color.HotPink, f.btn기념일등록.BackColor)
+    End Sub
 End Class
