@@ -426,10 +426,10 @@ Partial Public Class FrmMain
 
         If Dr.Read() Then
 
-            f_ftp주소 = Trim(Dr.Item("f_ftp주소"))
-            f_ftp저장폴더 = Trim(Dr.Item("f_ftp저장폴더"))
-            f_ftp사용자id = Trim(Dr.Item("f_ftp사용자id"))
-            f_ftp비번 = Trim(Dr.Item("f_ftp비번"))
+            f_ftp주소 = Trim(Dr.Item("f_ftp주소").ToString())
+            f_ftp저장폴더 = Trim(Dr.Item("f_ftp저장폴더").ToString())
+            f_ftp사용자id = Trim(Dr.Item("f_ftp사용자id").ToString())
+            f_ftp비번 = Trim(Dr.Item("f_ftp비번").ToString())
 
         End If
         Dr.Close()
@@ -468,10 +468,10 @@ Partial Public Class FrmMain
 
 
         If Dr.Read() Then
-            f_ftp주소 = Trim(Dr.Item("f_ftp주소"))
-            f_ftp저장폴더 = Trim(Dr.Item("f_ftp저장폴더"))
-            f_ftp사용자id = Trim(Dr.Item("f_ftp사용자id"))
-            f_ftp비번 = Trim(Dr.Item("f_ftp비번"))
+            f_ftp주소 = Trim(Dr.Item("f_ftp주소").ToString())
+            f_ftp저장폴더 = Trim(Dr.Item("f_ftp저장폴더").ToString())
+            f_ftp사용자id = Trim(Dr.Item("f_ftp사용자id").ToString())
+            f_ftp비번 = Trim(Dr.Item("f_ftp비번").ToString())
         End If
         Dr.Close()
 
