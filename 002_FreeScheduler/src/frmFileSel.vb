@@ -267,7 +267,7 @@ Public Class frmFileSel
         With Me.OFDial
             .Reset()
 
-            .InitialDirectory = txtUser3.Text
+            .InitialDirectory = If(My.Computer.FileSystem.FileExists(txtUser3.Text), System.IO.Path.GetDirectoryName(txtUser3.Text), txtUser3.Text)
             .AddExtension = False
             .CheckFileExists = True
             .CheckPathExists = True
