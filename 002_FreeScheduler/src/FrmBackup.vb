@@ -38,7 +38,7 @@ Public Class frmBackup
             Else
                 With OFDial
                     .Reset()
-                    .InitialDirectory = txtbackup.Text
+                    .InitialDirectory = If(My.Computer.FileSystem.FileExists(txtbackup.Text), System.IO.Path.GetDirectoryName(txtbackup.Text), txtbackup.Text)
                     .AddExtension = False
                     .CheckFileExists = True
                     .CheckPathExists = True
