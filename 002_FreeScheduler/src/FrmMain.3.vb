@@ -152,7 +152,7 @@ Partial Public Class FrmMain
             Me.Text = strTitle + "프리스케줄러"
             Me.Tag = strTitle + "프리스케줄러"
 
-            Nficon.Text = strTitle + "프리스케줄러"
+            Nficon.Text = Strings.Left(strTitle + "프리스케줄러", 63)
 
             If Val(strDBsuJungDate) < 20101001 Then
                 DbsuJung20101001()
