@@ -387,7 +387,7 @@ Partial Public Class FrmMain
                 Process_Start_Link(sTmp)
             Else
                 If Web알림실행 = True Then                                     '20200126 
-                    If html > "4.7.6" Then
+                    If New Version(html.Trim) > New Version("4.7.6") Then
 
                         Try
                             Process.Start(My.Application.Info.DirectoryPath & "\AutoUpdate.exe", "")
