@@ -68,6 +68,7 @@ Partial Public Class frmFileTran
                         f2_db.Close()
                         f2_Chk = False
                         Cursor = Cursors.Default
+                        If Db_Open_Plag = False Then DbOpen()
                         Exit Sub
                     End If
                     If (Val(f1_Reader("db수정일자")) < 20070325) And (Val(f1_Reader("db수정일자")) > 20060801) Then
@@ -78,6 +79,7 @@ Partial Public Class frmFileTran
                         f2_db.Close()
                         f2_Chk = False
                         Cursor = Cursors.Default
+                        If Db_Open_Plag = False Then DbOpen()
                         Exit Sub
                     End If
 
@@ -92,6 +94,7 @@ Partial Public Class frmFileTran
                             f2_db.Close()
                             f2_Chk = False
                             Cursor = Cursors.Default
+                            If Db_Open_Plag = False Then DbOpen()
                             Exit Sub
                         End If
                     End If
@@ -116,6 +119,7 @@ Partial Public Class frmFileTran
                             f2_db.Close()
                             f2_Chk = False
                             Cursor = Cursors.Default
+                            If Db_Open_Plag = False Then DbOpen()
                             Exit Sub
                         End If
                     End If
@@ -1068,6 +1072,8 @@ Partial Public Class frmFileTran
         Catch ex As Exception
             ' This reports failures that occur before the inner block, such as the backup copies
             ' at the start.
+            Cursor = Cursors.Default
+            If Db_Open_Plag = False Then DbOpen()
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Text)
         End Try
     End Sub
