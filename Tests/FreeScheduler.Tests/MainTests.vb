@@ -263,6 +263,20 @@ Public Class MainTests
     End Sub
 
     <Fact>
+    Public Sub DateMenus_DoNothingWhenNoViewIsOpen()
+        Dim main = 시작()
+        작업(Sub() main.ActiveMdiChild.Close())
+        Assert.Null(main.ActiveMdiChild)
+        작업(Sub() main.MnuD이전해이동.PerformClick())
+        작업(Sub() main.MnuD다음해이동.PerformClick())
+        작업(Sub() main.MnuD이전달이동.PerformClick())
+        작업(Sub() main.MnuD다음달이동.PerformClick())
+        작업(Sub() main.MnuD오늘이동.PerformClick())
+        Assert.Empty(오류)
+        Assert.Empty(메시지)
+    End Sub
+
+    <Fact>
     Public Sub PrintScreen_PutsTheWindowOnTheDefaultPrinter()
         Dim main = 시작()
         Dim 출력폴더 = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
