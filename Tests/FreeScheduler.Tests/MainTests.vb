@@ -277,6 +277,31 @@ Public Class MainTests
     End Sub
 
     <Fact>
+    Public Sub LongSchedulerName_IsSavedByTheOptionsAndTheNextStartShowsTheFirstScreen()
+        Dim 이름 As New String("가"c, 70)
+        Dim main = 시작()
+        작업(Of frmOption)(Sub() main.OptionsToolStripMenuItem.PerformClick(),
+                           Sub(f)
+                               f.txtPgmName.Text = 이름
+                               f.BtnOk.PerformClick()
+                           End Sub)
+        Assert.Equal(이름, 값("select f_스케줄러이름 from T_Option"))
+        Assert.Equal(이름 & "프리스케줄러", main.Tag)
+        Assert.NotEqual("", ReadIni(IniFileName, "fsched", "NetworkSaveDateHour", ""))
+
+        ' The next start: the data file names the long title.
+        Bln_DB처음연결 = False
+        폼정리()
+        폼.FrmMain = Nothing
+        폼.FrmMonthly = Nothing
+        If Db_Open_Plag Then DbClose()
+        메시지.Clear()
+        main = 시작()
+        Assert.True(폼.FrmMonthly.Visible)
+        Assert.Empty(메시지)
+    End Sub
+
+    <Fact>
     Public Sub PrintScreen_PutsTheWindowOnTheDefaultPrinter()
         Dim main = 시작()
         Dim 출력폴더 = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
