@@ -70,8 +70,11 @@ Public Class frmFtp
 
         If Db_Open_Plag = True Then
             DbClose()
-            File.Copy(DbFile_Path, filepath, True)
-            DbOpen()
+            Try
+                File.Copy(DbFile_Path, filepath, True)
+            Finally
+                DbOpen()
+            End Try
         Else
             File.Copy(DbFile_Path, filepath, True)
         End If
@@ -247,8 +250,11 @@ Public Class frmFtp
                     clsDb = Nothing
 
                     If Db_Open_Plag = True Then DbClose()
-                    File.Copy(My.Application.Info.DirectoryPath & "\" & filename, DbFile_Path, True)
-                    If Db_Open_Plag = False Then DbOpen()
+                    Try
+                        File.Copy(My.Application.Info.DirectoryPath & "\" & filename, DbFile_Path, True)
+                    Finally
+                        If Db_Open_Plag = False Then DbOpen()
+                    End Try
                     bln특기사항알림 = False
 
                     Try
