@@ -184,6 +184,7 @@ Partial Public Class FrmRecycle
                 End If
 
                 Dbcmd추가 = db.ExecuteReader2("Select f_이름,f_필터 from T_Categori where f_소속 = '일정' and f_코드 = '" & Replace(DbCmd.Item("f_카테고리").ToString(), "'", "''") & "'")
+                str카테고리 = ""
                 If Dbcmd추가.Read = True Then
                     str카테고리 = Dbcmd추가.Item("f_이름")
                     str상태 = Trim(Dbcmd추가.Item("f_필터"))
