@@ -153,6 +153,7 @@ Public Class frmPrint
       ' This runs while datareader1 is still open over T_Holiday, so it goes through
       ' ExecuteReader2 rather than ExecuteReader.
       dataread2 = db.ExecuteReader2("Select f_이름 from T_Categori where f_소속 = '특기' and f_코드 = '" & SqlText(datareader1.Item("f_카테고리")) & "'")
+      str카테고리이름 = ""
       If dataread2.Read Then
         str카테고리이름 = dataread2.Item("f_이름")
       End If
