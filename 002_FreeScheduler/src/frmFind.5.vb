@@ -133,6 +133,7 @@ Partial Public Class frmFind
 
                 ' One category lookup is made per listed row.
                 RsMain = db.ExecuteReader2("Select f_이름,f_필터 from T_Categori where f_소속 = '일정' and f_코드 = '" + SqlText(Rs("f_카테고리")) + "'")
+                str카테고리 = ""
                 If RsMain.Read Then
                     str카테고리 = RsMain("f_이름")
                     strRule = Trim(RsMain("f_필터"))
