@@ -344,4 +344,60 @@ Public Class FindReportTests
         Assert.Empty(메시지)
     End Sub
 
+    <Fact>
+    Public Sub Todo_InProgressAtAHundredPercentOpensAgainForEdit_AndANewOneStartsOnTheCalendarDay()
+        Dim main As FrmMain = 폼.FrmMain
+        작업(Sub() main.Show())
+        폼.FrmDaily.MCalen.SetDate(#3/5/2024#)
+        Dim 시작일 As Date
+        작업(Of frmTodoadd)(Sub() main.MMnu추진추가.PerformClick(),
+            Sub(f)
+                시작일 = f.Dtp시작일시.Value
+                f.txt추진내용.Text = "백퍼센트 진행"
+                f.cmb상태.SelectedIndex = 1
+                f.txt완료.Text = "100"
+                f.btn저장.PerformClick()
+            End Sub)
+        Assert.Equal(#3/5/2024#, 시작일.Date)
+        Assert.Equal("100", 값("select f_상태 from T_TodoTask where f_추진내용 = '백퍼센트 진행'"))
+
+        ' Reopened from the search, the saved to-do loads into the edit dialog.
+        Dim find = 검색창()
+        검색(find, "백퍼센트")
+        선택(find, 0)
+        Dim 내용 As String = ""
+        작업(Of frmTodoadd)(Sub() find.Mnu검색수정.PerformClick(), Sub(f) 내용 = f.txt추진내용.Text)
+        Assert.Equal("백퍼센트 진행", 내용)
+        Assert.Empty(메시지)
+    End Sub
+
+    <Fact>
+    Public Sub Birthday_RegisteredAgainFromTheAddressBookMovesItsSpecialDay()
+        실행("insert into T_Categori (f_코드,f_소속,f_이름,f_필터,f_카테고리색,f_카테고리글자색,f_카테고리순서) values ('j902','주소록','친구','1','-1','-16777216',9)")
+        Dim main As FrmMain = 폼.FrmMain
+        작업(Sub() main.Show())
+        작업(Sub() main.Mnu주소록.PerformClick())
+        Dim f As frmJusoMain = 폼.frmJusoMain
+        작업(Sub()
+               f.btnAdd.PerformClick()
+               f.txt성명.Text = "박생일"
+               f.cmb그룹.Text = "친구"
+               f.txt생일.Text = "1980.05.17"
+               f.btnSave.PerformClick()
+           End Sub)
+        ' Its questions are answered Yes by the timer; the dialog closes itself once saved.
+        작업(Of frmHolidayadd)(Sub() f.btn생일등록.PerformClick(), Sub(h) h.BeginInvoke(New Action(Sub() h.btn저장.PerformClick())), 닫기:=False)
+        Dim 연결 As String = 값("select f_특기연결1 from T_Juso where f_성명 = '박생일'")
+        Assert.NotEqual("", 연결)
+        Assert.Equal("19800517", 값("select f_년월일 from T_Holiday where f_특기연결1 = '" & 연결 & "'"))
+
+        ' A new date registered again overwrites the linked special day, once confirmed.
+        f.txt생일.Text = "1980.06.20"
+        작업(Of frmHolidayadd)(Sub() f.btn생일등록.PerformClick(), Sub(h) h.BeginInvoke(New Action(Sub() h.btn저장.PerformClick())), 닫기:=False)
+        Assert.Contains(메시지, Function(m) m.Contains("덮어쓰시겠습니까"))
+        Assert.Equal("19800620", 값("select f_생일 from T_Juso where f_성명 = '박생일'"))
+        Assert.Equal("19800620", 값("select f_년월일 from T_Holiday where f_특기연결1 = '" & 연결 & "'"))
+        Assert.Equal("1", 값("select count(*) from T_Holiday where f_특기내용 like '박생일%'"))
+    End Sub
+
 End Class
