@@ -400,4 +400,25 @@ Public Class FindReportTests
         Assert.Equal("1", 값("select count(*) from T_Holiday where f_특기내용 like '박생일%'"))
     End Sub
 
+    <Fact>
+    Public Sub RecycleBin_ShowsEachRowsOwnCategoryAndTheSpecialDaysPeriod()
+        실행("insert into T_Categori (f_소속,f_코드,f_이름,f_카테고리순서,f_카테고리색,f_카테고리글자색,f_필터) values ('일정','i93','회계','93','-1','0','1')")
+        일정("버린 회계 일정", "20240305", 카테고리:="i93", 삭제여부:="20240401101010")
+        일정("버린 옛 일정", "20240306", 카테고리:="i77", 삭제여부:="20240402101010")
+        실행("insert into T_Holiday (f_년월일,f_시분초,f_특기내용,f_음력,f_반복,f_주순서,f_요일,f_카테고리,f_이전예고일,f_이후예고일,f_주년표시,f_글자색,f_글자굵게,f_글자색여부,f_알람예고일,f_삭제여부) " &
+             "values ('20200815','000000','버린 음력 특기','1','1','0','9','t0','0','0','0','0','0','0','9999','20240403101010')")
+        Dim main As FrmMain = 폼.FrmMain
+        작업(Sub() main.Show())
+        Dim 행들 As New List(Of String)
+        작업(Of FrmRecycle)(Sub() main.Menu휴지통.PerformClick(),
+            Sub(f)
+                For Each r As DataGridViewRow In f.GrdRecycle.Rows
+                    행들.Add(CStr(r.Cells(6).Value) & "|" & CStr(r.Cells(4).Value) & "|" & CStr(r.Cells(5).Value))
+                Next
+            End Sub)
+        Assert.Contains(행들, Function(r) r.StartsWith("버린 회계 일정|회계|"))
+        Assert.Contains(행들, Function(r) r.StartsWith("버린 옛 일정||"))
+        Assert.Contains("버린 음력 특기||2020.08.15 매년(음)", 행들)
+    End Sub
+
 End Class
