@@ -92,7 +92,7 @@ Partial Public Class FrmRecycle
                     str알람 = ""
                 End If
 
-                If Trim(DbCmd.Item("f_완료")) = "1" Then
+                If Trim(DbCmd.Item("f_완료")) <> "0" Then
                     str완료 = "Yes"
                     Dbcmd추가 = db.ExecuteReader2("Select f_완료시글자색 from T_Option")
                     If Dbcmd추가.Read = True Then str완료시글자색 = Dbcmd추가.Item("f_완료시글자색")
