@@ -683,6 +683,7 @@ Public Class frmDayMemo
         End If
     End Sub
     Private Sub dtpMonthMemo_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpMonthMemo.ValueChanged
+        txt그룹1위치.Text = Format(Me.dtpMonthMemo.Value.Year, "0000")
 
         ' The picker already shows the new value when this runs, so the prompt offers only Yes or
         ' No.
@@ -695,7 +696,6 @@ Public Class frmDayMemo
         End If
         ' txt그룹1위치 is the key that GrdGroup1조회 selects: yyyy here, yyyyMM in day mode. Lbl이전일 is
         ' the key the next save or delete uses.
-        txt그룹1위치.Text = Format(Me.dtpMonthMemo.Value.Year, "0000")
         lbl선택일.Text = Me.dtpMonthMemo.Value.Year & "년 " & Me.dtpMonthMemo.Value.Month & "월  월메모"
         Lbl이전일.Text = Format(Me.dtpMonthMemo.Value.Year, "0000") + Format(Me.dtpMonthMemo.Value.Month, "00")
         ' This is skipped while a grid selection handler drives the change, because that handler
