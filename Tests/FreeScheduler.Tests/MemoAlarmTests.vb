@@ -26,7 +26,8 @@ Public Class MemoAlarmTests
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
             Try
-                frm.Close()
+                ' Closing the main window ends the process (End): it is only disposed.
+                If TypeOf frm IsNot FrmMain Then frm.Close()
                 frm.Dispose()
             Catch
             End Try
@@ -41,6 +42,8 @@ Public Class MemoAlarmTests
         폼.frmAlarm = Nothing
         폼.frmMemoFind = Nothing
         폼.frmmailalarm = Nothing
+        폼.frmDayMemo = Nothing
+        폼.FrmDaily = Nothing
         폼.FrmMain = Nothing
         tmr응답.Stop()
         tmr응답.Dispose()
@@ -224,6 +227,7 @@ Public Class MemoAlarmTests
         Dim id As String = 값("select f_id from T_Memo where f_제목 = '일기'")
         Assert.Equal("1", 값("select f_비밀글 from T_Memo where f_id = " & id))
         Assert.DoesNotContain("secret", 값("select f_본문 from T_Memo where f_id = " & id))
+        Assert.DoesNotContain("secret", 값("select f_본문텍스트 from T_Memo where f_id = " & id))
 
         Dim node As TreeNode = memo.TreeView1.Nodes.Find("M" & id, True)(0)
         ' A wrong password is refused; cancelling leaves the memo shut.
@@ -425,6 +429,105 @@ Public Class MemoAlarmTests
         Dim grd As DataGridView = 폼.FrmMain.Grd오늘알람
         Assert.Contains(grd.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(1).Value) = 연기 AndAlso CStr(r.Cells(7).Value) = "9")
         Assert.Contains(grd.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(1).Value) = 연기2 AndAlso CStr(r.Cells(6).Value) = "일정")
+    End Sub
+
+    ' Snoozing, or confirming, rows picked apart with Ctrl leaves the row between them alone.
+    <Fact>
+    Public Sub Snooze_OnlyTheChosenRows()
+        Dim 시각 As DateTime = DateTime.Now.AddSeconds(2)
+        For Each 순서 As String In {"1", "2", "3", "4", "5"}
+            매일알람(순서, "알람" & 순서, 시각.ToString("HHmmss"), "기본소리")
+        Next
+        Dim alarm As frmAlarm = 알람대기()
+        Assert.NotNull(alarm)
+        Assert.Equal(5, alarm.grdAlarm.RowCount)
+        Dim 내용 = Function() alarm.grdAlarm.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value)).ToList()
+        Dim 처음 As List(Of String) = 내용()
+
+        alarm.grdAlarm.ClearSelection()
+        alarm.grdAlarm.Rows(0).Selected = True
+        alarm.grdAlarm.Rows(2).Selected = True
+        alarm.btnOneOk.PerformClick()
+        Assert.Equal({처음(1), 처음(3), 처음(4)}, 내용())
+
+        ' Of those, the first and the last are put off; the one between stays, with no delay.
+        alarm.grdAlarm.ClearSelection()
+        alarm.grdAlarm.Rows(0).Selected = True
+        alarm.grdAlarm.Rows(2).Selected = True
+        alarm.cmbAlarmDelay.SelectedIndex = 1
+        alarm.btn연기확인.PerformClick()
+        Assert.Equal({처음(3)}, 내용())
+        Assert.True(alarm.Visible)
+        Assert.Equal("2", 값("select count(*) from T_Mailalarmdelay"))
+        Assert.Equal("0", 값("select count(*) from T_Mailalarmdelay d, T_Mailalarm m where d.f_매일알람코드 = m.f_id and m.f_내용 = '" & 처음(3) & "'"))
+    End Sub
+
+    ' The day memo window as the daily view opens it on 날짜, in its day ("일메모") or month ("월메모")
+    ' mode. The main window opens the data file the settings name: the copy, as data file 2.
+    Private Function 메모창(구분 As String, 날짜 As Date) As frmDayMemo
+        설정("strFirstscreen", "day")
+        설정("fsDbPathStart", "2")
+        설정("fsDbPath2", DbFile_Path)
+        ' Today's start already ran: no update check.
+        설정("MainRunYmd", Format(Now, "yyyyMMdd"))
+        Dim main As FrmMain = 폼.FrmMain
+        main.Show()
+        Application.DoEvents()
+        main.TbtnDaily.PerformClick()
+        Application.DoEvents()
+        Dim daily As FrmDaily = 폼.FrmDaily
+        daily.MCalen.SetDate(날짜)
+        Application.DoEvents()
+        If 구분 = "일메모" Then daily.Mnu일메모추가.PerformClick() Else daily.Mnu월메모추가.PerformClick()
+        Application.DoEvents()
+        Return 폼.frmDayMemo
+    End Function
+
+    ' Saving a day memo leaves the trashed memos of that day as they were; picking another month
+    ' after the save prompt shows that month, so the text in the editor is the day it will be saved to.
+    <Fact>
+    Public Sub DayMemo_SaveKeepsTheTrashAndFollowsTheMonthPicked()
+        실행("insert into T_Daymemo (f_년월일,f_일메모,f_입력일시,f_삭제여부) values ('20240607','버린 메모','20240101000000','20240102000000')")
+        실행("insert into T_Daymemo (f_년월일,f_일메모,f_입력일시,f_삭제여부) values ('20240607','우산','20240101000000','0')")
+        실행("insert into T_Daymemo (f_년월일,f_일메모,f_입력일시,f_삭제여부) values ('20240601','유월 첫날','20240101000000','0')")
+        Dim memo As frmDayMemo = 메모창("일메모", New Date(2024, 6, 7))
+        Assert.Equal("우산", memo.txtMemo.Text)
+        memo.txtMemo.Text = "우산 챙기기"
+        memo.tbtn저장.PerformClick()
+        Assert.Equal("우산 챙기기", 값("select f_일메모 from T_Daymemo where f_년월일 = '20240607' and f_삭제여부 = '0'"))
+        Assert.Equal("버린 메모", 값("select f_일메모 from T_Daymemo where f_년월일 = '20240607' and f_삭제여부 <> '0'"))
+
+        ' An edit, then May picked in the month list: the edit is saved (Yes) to 7 June, and May 1 is shown.
+        memo.txtMemo.Text = "우산과 장화"
+        memo.GrdGroup1.Rows(11).Selected = True
+        Application.DoEvents()
+        Assert.Contains(메시지, Function(m) m.Contains("07일 메모 내용이 변경되었습니다"))
+        Assert.Equal("우산과 장화", 값("select f_일메모 from T_Daymemo where f_년월일 = '20240607' and f_삭제여부 = '0'"))
+        Assert.Equal(New Date(2024, 5, 1), memo.DtpDayMemo.Value.Date)
+        Assert.Equal("202405", CStr(memo.GrdGroup1(0, memo.GrdGroup1.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value))
+        Assert.Equal("", memo.txtMemo.Text)
+        Assert.Equal("1", 값("select count(*) from T_Daymemo where f_일메모 = '유월 첫날'"))
+        memo.Close()
+    End Sub
+
+    ' The month memo window opened on 29 February: another year row goes to the 28th of that
+    ' February, the edit is saved to its own month, the trashed memo of that month stays, and the
+    ' memo shown is the one of the month picked.
+    <Fact>
+    Public Sub MonthMemo_OtherYearFrom29February()
+        실행("insert into T_Monthmemo (f_년월,f_월메모,f_입력일시,f_삭제여부) values ('202402','버린 월메모','20240101000000','20240102000000')")
+        실행("insert into T_Monthmemo (f_년월,f_월메모,f_입력일시,f_삭제여부) values ('202302','작년 이월','20230101000000','0')")
+        Dim memo As frmDayMemo = 메모창("월메모", New Date(2024, 2, 29))
+        memo.txtMemo.Text = "이월 계획"
+        memo.GrdGroup1.Rows(11).Selected = True
+        Application.DoEvents()
+        Assert.Contains(메시지, Function(m) m.Contains("02월 메모 내용이 변경되었습니다"))
+        Assert.Equal(New Date(2023, 2, 28), memo.dtpMonthMemo.Value.Date)
+        Assert.Equal("이월 계획", 값("select f_월메모 from T_Monthmemo where f_년월 = '202402' and f_삭제여부 = '0'"))
+        Assert.Equal("버린 월메모", 값("select f_월메모 from T_Monthmemo where f_년월 = '202402' and f_삭제여부 <> '0'"))
+        Assert.Equal("2023", CStr(memo.GrdGroup1(0, memo.GrdGroup1.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value))
+        Assert.Equal("작년 이월", memo.txtMemo.Text)
+        memo.Close()
     End Sub
 
     ' Bold gives the selection new fonts; the fonts the text had, and the new ones, stay the text
