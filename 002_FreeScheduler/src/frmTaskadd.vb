@@ -757,7 +757,7 @@ Public Class frmTaskadd
 
             With OFDial
                 .Reset()
-                If (txt링크1.Text = "") Or (UCase(Strings.Left(txt링크1.Text, 4)) = "HTTP") Then
+                If (txt링크1.Text = "") Or (UCase(Strings.Left(txt링크1.Text, 4)) = "HTTP") Or (UCase(Strings.Left(txt링크1.Text, 3)) = "WWW") Then
                     .InitialDirectory = sLinkLastFolder
                 Else
                     .InitialDirectory = txt링크1.Text
