@@ -24,7 +24,7 @@ Public Class frmTxtmemo
 
     Private Sub MenuItem29_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem29.Click
         ' 단축키 CTRL+L
-        fd.ShowDialog()
+        If fd.ShowDialog() <> DialogResult.OK Then Exit Sub
         Me.TextBox1.Font = fd.Font
     End Sub
 
