@@ -43,6 +43,7 @@ Public Class MemoAlarmTests
         폼.frmMemoFind = Nothing
         폼.frmmailalarm = Nothing
         폼.frmDayMemo = Nothing
+        폼.frmTxtmemo = Nothing
         폼.FrmDaily = Nothing
         폼.FrmMain = Nothing
         tmr응답.Stop()
@@ -528,6 +529,42 @@ Public Class MemoAlarmTests
         Assert.Equal("2023", CStr(memo.GrdGroup1(0, memo.GrdGroup1.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value))
         Assert.Equal("작년 이월", memo.txtMemo.Text)
         memo.Close()
+    End Sub
+
+    ' A note whose Save As is cancelled is written nowhere and stays changed: closing asks again,
+    ' and a save cancelled there too keeps the note open.
+    <Fact>
+    Public Sub TextNote_CancelledSaveKeepsTheEdits()
+        Dim 파일창 As Integer = 0
+        Dim 취소 As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler 취소.Tick,
+            Sub()
+                For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
+                    If frm.GetType().Name = "DialogForm" AndAlso frm.Visible Then
+                        파일창 += 1
+                        frm.DialogResult = DialogResult.Cancel
+                    End If
+                Next
+            End Sub
+        취소.Start()
+        Try
+            대화(Of frmTxtmemo)(Sub() 폼.frmTxtmemo.ShowDialog(Nothing, "일정1"),
+                Sub(f)
+                    f.TextBox1.Text = "note text"
+                    f.MenuItem7.PerformClick()
+                    Assert.Equal(1, 파일창)
+                    Assert.Equal("제목없음", f.Text)
+                    f.Close()
+                    Assert.True(f.Visible)
+                    답.Enqueue(DialogResult.No)
+                    f.Close()
+                End Sub)
+        Finally
+            취소.Stop()
+            취소.Dispose()
+        End Try
+        Assert.Equal(2, 파일창)
+        Assert.Equal(2, 메시지.Where(Function(m) m.Contains("변경 내용이 있습니다")).Count())
     End Sub
 
     ' Bold gives the selection new fonts; the fonts the text had, and the new ones, stay the text
