@@ -382,6 +382,27 @@ Public Class MemoAlarmTests
         Assert.Equal("0", 값("select count(*) from T_Mailalarm where f_순서 = '2'"))
     End Sub
 
+    ' A row of the second page that fails a check is saved once it is corrected.
+    <Fact>
+    Public Sub DailyAlarm_SecondPageSavedOnceCorrected()
+        대화(Of frmmailalarm)(Sub() 폼.frmmailalarm.ShowDialog(),
+            Sub(f)
+                f.TabControl1.SelectedIndex = 1
+                GetType(frmmailalarm).GetMethod("TabControl1_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                    Invoke(f, {f.TabControl1, EventArgs.Empty})
+                f.chk사용18.Checked = True
+                f.chk월18.Checked = True
+                f.dtp시간a18.Checked = True
+                f.btn저장.PerformClick()
+                Assert.True(f.Visible)
+                f.txt내용18.Text = "스트레칭"
+                f.btn저장.PerformClick()
+            End Sub)
+        Assert.Contains(메시지, Function(m) m.Contains("18번째줄의 내용을 입력하지 않았습니다"))
+        Assert.Equal("스트레칭", 값("select f_내용 from T_Mailalarm where f_순서 = '18'"))
+        Assert.Equal("1", 값("select f_사용 from T_Mailalarm where f_순서 = '18'"))
+    End Sub
+
     <Fact>
     Public Sub Alarm_DueNowPopsUpWithItsMessageAndSound()
         Dim 소리 As String = 소리파일()
