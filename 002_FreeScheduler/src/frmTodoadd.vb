@@ -842,7 +842,7 @@ L0:
                 .Reset()
                 ' When the link is a path, the dialog opens there. Otherwise it opens in the last
                 ' used folder.
-                If (txt링크1.Text = "") Or (UCase(Strings.Left(txt링크1.Text, 4)) = "HTTP") Then
+                If (txt링크1.Text = "") Or (UCase(Strings.Left(txt링크1.Text, 4)) = "HTTP") Or (UCase(Strings.Left(txt링크1.Text, 3)) = "WWW") Then
                     .InitialDirectory = sLinkLastFolder
                 Else
                     .InitialDirectory = txt링크1.Text
