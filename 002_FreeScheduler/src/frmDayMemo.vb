@@ -89,7 +89,9 @@ Public Class frmDayMemo
         ' changes made here.
         Dim imForm As Form
         imForm = FrmMain.ActiveMdiChild
-        If imForm.Name = "FrmDaily" Then
+        If imForm Is Nothing Then
+            ' No view is open, so there is nothing to refresh.
+        ElseIf imForm.Name = "FrmDaily" Then
             FrmDaily.DayMemo조회()
             FrmDaily.MonthMemo조회()
         ElseIf imForm.Name = "FrmMonthly" Then
