@@ -1013,7 +1013,7 @@ Public Class frmDayMemo
                     ' Trash is a soft delete. f_삭제여부 gets the deletion time as yyyyMMddHHmmss
                     ' instead of '0'; for example, 2024-03-15 09:05:07 gives "20240315090507".
                     ' Every query here that lists or counts memos keeps only rows with '0'.
-                    strSQL = "Update T_Daymemo set f_삭제여부 = '" + ikeyid + "'where f_년월일 = '" + imdate + "'"
+                    strSQL = "Update T_Daymemo set f_삭제여부 = '" + ikeyid + "'where f_년월일 = '" + imdate + "'" + " and f_삭제여부 = '0'"
                     db.ExecuteNonQuery(strSQL)
                     MemoChange_Plag = False
 
@@ -1026,7 +1026,7 @@ Public Class frmDayMemo
                     If Db_Open_Plag = False Then DbOpen()
                     Dim strSQL As String
                     Dim ikeyid As String = Format(Now.Date(), "yyyyMMdd") + Format(Now.Hour, "00") + Format(Now.Minute, "00") + Format(Now.Second, "00")
-                    strSQL = "Update T_Monthmemo set f_삭제여부 = '" + ikeyid + "'where f_년월 = '" + imdate + "'"
+                    strSQL = "Update T_Monthmemo set f_삭제여부 = '" + ikeyid + "'where f_년월 = '" + imdate + "'" + " and f_삭제여부 = '0'"
                     db.ExecuteNonQuery(strSQL)
                     MemoChange_Plag = False
                 End If
