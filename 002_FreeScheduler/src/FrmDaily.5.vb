@@ -277,7 +277,7 @@ Partial Class FrmDaily
         Dim Sum넓이 As Integer = 0
         Dim Moveobj As DataGridViewColumn = Nothing
         Dim i As Integer = 0
-        Dim Mdi As Integer = 0
+        Dim Mdi As Integer = -1
         ' Sums the visible widths and finds the visible column with the highest DisplayIndex. That
         ' column absorbs the difference.
         For i = 0 To Grd할일.ColumnCount - 1
