@@ -365,7 +365,7 @@ Partial Public Class frmFind
         Dim gridWidt As Integer = 0
         Dim dgvTmp As DataGridViewColumn = Nothing
         Dim maxX As Integer = 0
-        Dim maxXd As Integer = 0
+        Dim maxXd As Integer = -1
         Dim difWid As Integer
         ' Sums the visible widths and finds the visible column shown furthest right (highest
         ' DisplayIndex); that column absorbs the difference so the columns fill GrdFind.Width.
