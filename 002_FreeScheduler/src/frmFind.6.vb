@@ -341,10 +341,10 @@ Partial Public Class frmFind
                     g += 1
                 Loop
             Loop
-            ' The small leftover t moves to column 5. The toggled row still counts in the sum
-            ' below, so the saved widths of the remaining columns end up at 100 minus that
-            ' leftover, rounded to two decimals.
+            ' The small leftover t moves to column 5 and leaves the toggled row, so the saved
+            ' widths of the remaining columns end up at 100.
             ColPreViewField(VGrd_SW2, 1) = Trim(Str(CSng(ColPreViewField(VGrd_SW2, 1)) + CSng(ColPreViewField(VGrd_SW, 1))))
+            ColPreViewField(VGrd_SW, 1) = "0"
 
             Sum_Val = 0
             g = 0
