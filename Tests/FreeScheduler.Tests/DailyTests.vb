@@ -197,6 +197,72 @@ Public Class DailyTests
     End Sub
 
     <Fact>
+    Public Sub Task_CompletingTwoNoticeRowsLeavesTheRowBetweenThem()
+        Dim daily As FrmDaily = 일별화면(New Date(2024, 7, 8))
+        For Each 날 As Integer In {10, 11, 12}
+            대화(Of frmTaskadd)(Sub() daily.Mnu일정추가.PerformClick(),
+                Sub(f)
+                    f.txt일정내용.Text = "마감" & 날
+                    f.Dtp일자.Value = New Date(2024, 7, 날)
+                    f.chk이전예고.Checked = True
+                    f.num이전예고.Value = 5
+                    f.btn저장.PerformClick()
+                End Sub)
+        Next
+        daily.MCalen.SetDate(New Date(2024, 7, 9))
+        daily.MCalen.SetDate(New Date(2024, 7, 8))
+        Application.DoEvents()
+
+        ' The notices of the 10th and the 12th are selected; the 11th sits between them.
+        daily.Grd특기사항.ClearSelection()
+        For Each r As DataGridViewRow In daily.Grd특기사항.Rows
+            Dim t As String = Convert.ToString(r.Cells(1).Value)
+            If t.EndsWith("마감10") OrElse t.EndsWith("마감12") Then r.Selected = True
+        Next
+        Assert.Equal(2, daily.Grd특기사항.SelectedRows.Count)
+        daily.Mnu일정완료표시.PerformClick()
+        Assert.Equal(Format(Now.Date, "yyyyMMdd"), 값("select f_완료 from T_Task where f_일정내용 = '마감10'"))
+        Assert.Equal(Format(Now.Date, "yyyyMMdd"), 값("select f_완료 from T_Task where f_일정내용 = '마감12'"))
+        Assert.Equal("0", 값("select f_완료 from T_Task where f_일정내용 = '마감11'"))
+    End Sub
+
+    <Fact>
+    Public Sub Columns_AHiddenColumnsShareGoesToTheShownOnes()
+        Dim daily As FrmDaily = 일별화면(New Date(2024, 5, 2))
+        ' Time (10 of 100) in the task grid, start time (13 of 100) in the to-do grid.
+        daily.Mnu시간.Checked = True
+        daily.Mnu시간.PerformClick()
+        Assert.False(daily.Grd할일.Columns(1).Visible)
+        Assert.Equal("0", 값("select f_col1v from T_Columnwv where f_name = '일정'"))
+        Assert.Equal(100.0, CDbl(값("select round(f_col3w + f_col4w + f_col5w + f_col6w + f_col7w + f_col8w + f_col9w + f_col10w, 2) from T_Columnwv where f_name = '일정'")))
+
+        daily.Mnu추진시작일시.Checked = True
+        daily.Mnu추진시작일시.PerformClick()
+        Assert.Equal("0", 값("select f_col4v from T_Columnwv where f_name = '추진'"))
+        Assert.Equal(100.0, CDbl(값("select round(f_col1w + f_col2w + f_col3w + f_col5w + f_col6w + f_col7w + f_col8w, 2) from T_Columnwv where f_name = '추진'")))
+    End Sub
+
+    <Fact>
+    Public Sub DateMove_WithNoViewOpenJustCloses()
+        Dim daily As FrmDaily = 일별화면(New Date(2024, 5, 2))
+        ' The calendar's worker posts back to the view, so the view closes once it is done.
+        Assert.True(기다림(Function() Not daily.BackgroundWorker2.IsBusy))
+        Application.DoEvents()
+        daily.Close()
+        Application.DoEvents()
+        Dim 오류 As Exception = Nothing
+        대화(Of frmDateMove)(Sub() 폼.FrmMain.Mnu빠른날짜이동.PerformClick(),
+            Sub(f)
+                Try
+                    f.btn이동.PerformClick()
+                Catch ex As Exception
+                    오류 = ex
+                End Try
+            End Sub)
+        Assert.Null(오류)
+    End Sub
+
+    <Fact>
     Public Sub Todo_AddedAndShownInTheDailyView()
         Dim daily As FrmDaily = 일별화면(New Date(2024, 5, 2))
         대화(Of frmTodoadd)(Sub() daily.Mnu추진추가.PerformClick(),
