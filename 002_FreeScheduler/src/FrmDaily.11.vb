@@ -356,7 +356,7 @@ Partial Friend Class FrmDaily
                 ' The memo row is not removed. f_삭제여부 gets a 14-digit yyyyMMddHHmmss stamp, and
                 ' that stamp is what sends the memo to the trash.
                 dec삭제여부 = Format(Now.Date, "yyyyMMdd") & Format(Now.Hour, "00") & Format(Now.Minute, "00") & Format(Now.Second, "00")
-                gStrSql = "Update T_Daymemo set f_삭제여부 = '" & dec삭제여부 & "'where f_년월일 = '" & dec년월일 & "'"
+                gStrSql = "Update T_Daymemo set f_삭제여부 = '" & dec삭제여부 & "'where f_년월일 = '" & dec년월일 & "' and f_삭제여부 = '0'"
                 db.ExecuteNonQuery(gStrSql)
                 Save_DateHourUpdate()
                 Call DayMemo조회()
@@ -378,7 +378,7 @@ Partial Friend Class FrmDaily
             If MsgBox(s메세지, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "삭제") = MsgBoxResult.Yes Then
                 If Db_Open_Plag = False Then DbOpen()
                 dec삭제여부 = Format(Now.Date, "yyyyMMdd") & Format(Now.Hour, "00") & Format(Now.Minute, "00") & Format(Now.Second, "00")
-                gStrSql = "Update T_Monthmemo set f_삭제여부 = '" & dec삭제여부 & "'where f_년월 = '" & dec년월 & "'"
+                gStrSql = "Update T_Monthmemo set f_삭제여부 = '" & dec삭제여부 & "'where f_년월 = '" & dec년월 & "' and f_삭제여부 = '0'"
                 db.ExecuteNonQuery(gStrSql)
                 Save_DateHourUpdate()
                 Call MonthMemo조회()
