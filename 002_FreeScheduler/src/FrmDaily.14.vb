@@ -198,7 +198,7 @@ Partial Friend Class FrmDaily
                 Dim intTaskId2 As Integer = db.ExecuteScalar(strSelect)
 
                 'T_Halalarm에 삽입
-                strInsert = String.Format("insert into T_HalAlarm (f_일정코드,f_알람시간,f_알람몇분전,f_알람소리)" & "values ('{0}','{1}','{2}','{3}')", intTaskId2, Change_Alarm_Time, strHalalarmMin, strsound)
+                strInsert = String.Format("insert into T_HalAlarm (f_일정코드,f_알람시간,f_알람몇분전,f_알람소리)" & "values ('{0}','{1}','{2}','{3}')", intTaskId2, Change_Alarm_Time, strHalalarmMin, Replace(strsound, "'", "''"))
                 db.ExecuteNonQuery(strInsert)
             End If
 
