@@ -499,7 +499,7 @@ Partial Public Class frmFileTran
                                           Sql & "','" & _
                                           strField13.Replace("'", "''") & "','" & _
                                           strField14.Replace("'", "''") & "','" & _
-                                          strField15 & "')"
+                                          strField15.Replace("'", "''") & "')"
                                 f1_db.ExecuteNonQuery(Sql1)
                             End If
                         End If
