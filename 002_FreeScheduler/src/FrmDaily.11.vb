@@ -245,10 +245,10 @@ Partial Friend Class FrmDaily
             iCount2 = Grd특기사항.Rows.GetRowCount(DataGridViewElementStates.Selected)
             Dim iStart = Grd특기사항.Rows.GetFirstRow(DataGridViewElementStates.Selected)
             Dim iEnd As Integer = Grd특기사항.Rows.GetLastRow(DataGridViewElementStates.Selected)
-            ' Every row index from the first selected row to the last is visited, and only rows
-            ' marked "Y" in cell 6 are changed.
+            ' Every row index from the first selected row to the last is visited, and only selected
+            ' rows marked "Y" in cell 6 are changed.
             For i = iStart To iEnd '선택 행 시작행부터 끝행까지 변경
-                If Trim(Grd특기사항(6, i).Value) = "Y" Then '일정일경우만
+                If Grd특기사항.Rows(i).Selected AndAlso Trim(Grd특기사항(6, i).Value) = "Y" Then '일정일경우만
                     s계획코드 = Trim(Grd특기사항(0, i).Value)
                     dec반복최종여부 = Trim(Grd특기사항(5, i).Value) '반복최종여부 체크(Y-최종, N-중간)
                     ' The last instance of a repeating schedule is never marked here. The message
@@ -356,7 +356,7 @@ Partial Friend Class FrmDaily
                 ' The memo row is not removed. f_삭제여부 gets a 14-digit yyyyMMddHHmmss stamp, and
                 ' that stamp is what sends the memo to the trash.
                 dec삭제여부 = Format(Now.Date, "yyyyMMdd") & Format(Now.Hour, "00") & Format(Now.Minute, "00") & Format(Now.Second, "00")
-                gStrSql = "Update T_Daymemo set f_삭제여부 = '" & dec삭제여부 & "'where f_년월일 = '" & dec년월일 & "'"
+                gStrSql = "Update T_Daymemo set f_삭제여부 = '" & dec삭제여부 & "'where f_년월일 = '" & dec년월일 & "' and f_삭제여부 = '0'"
                 db.ExecuteNonQuery(gStrSql)
                 Save_DateHourUpdate()
                 Call DayMemo조회()
@@ -378,7 +378,7 @@ Partial Friend Class FrmDaily
             If MsgBox(s메세지, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "삭제") = MsgBoxResult.Yes Then
                 If Db_Open_Plag = False Then DbOpen()
                 dec삭제여부 = Format(Now.Date, "yyyyMMdd") & Format(Now.Hour, "00") & Format(Now.Minute, "00") & Format(Now.Second, "00")
-                gStrSql = "Update T_Monthmemo set f_삭제여부 = '" & dec삭제여부 & "'where f_년월 = '" & dec년월 & "'"
+                gStrSql = "Update T_Monthmemo set f_삭제여부 = '" & dec삭제여부 & "'where f_년월 = '" & dec년월 & "' and f_삭제여부 = '0'"
                 db.ExecuteNonQuery(gStrSql)
                 Save_DateHourUpdate()
                 Call MonthMemo조회()
@@ -458,7 +458,7 @@ Partial Friend Class FrmDaily
     Private Sub MCalen_MouseUp(ByVal sender As Object, ByVal e As MouseEventArgs) Handles MCalen.MouseUp
         If e.Button = Windows.Forms.MouseButtons.Left Then '왼쪽마우스
             Exit Sub
-        ElseIf e.Button = Windows.Forms.MouseButtons.Left Then
+        ElseIf e.Button = Windows.Forms.MouseButtons.Right Then
             If Db_Open_Plag = False Then DbOpen()
             Dim zRs = db.ExecuteReader("Select f_일간달력주번표시 from T_Option")
             If zRs.Read Then
@@ -470,6 +470,7 @@ Partial Friend Class FrmDaily
                     MCalen.ShowWeekNumbers = False
                 End If
             End If
+            zRs.Close()
         End If
     End Sub
 

@@ -203,8 +203,8 @@ Partial Class FrmDaily
     ''' </summary>
     Public Sub CalenSize()
         Dim Col As Short = 1, Row As Short = 1
-        Col = Math.Floor(PnlCalen.Width / MCalen_W)
-        Row = Math.Floor(PnlCalen.Height / MCalen_H)
+        Col = Math.Max(1, Math.Floor(PnlCalen.Width / MCalen_W))
+        Row = Math.Max(1, Math.Floor(PnlCalen.Height / MCalen_H))
         MCalen.CalendarDimensions = New Size(Col, Row)
         MCalen.Left = (PnlCalen.Width - MCalen.Width) / 2
     End Sub
@@ -277,7 +277,7 @@ Partial Class FrmDaily
         Dim Sum넓이 As Integer = 0
         Dim Moveobj As DataGridViewColumn = Nothing
         Dim i As Integer = 0
-        Dim Mdi As Integer = 0
+        Dim Mdi As Integer = -1
         ' Sums the visible widths and finds the visible column with the highest DisplayIndex. That
         ' column absorbs the difference.
         For i = 0 To Grd할일.ColumnCount - 1

@@ -152,7 +152,7 @@ Partial Public Class FrmMain
             Me.Text = strTitle + "프리스케줄러"
             Me.Tag = strTitle + "프리스케줄러"
 
-            Nficon.Text = strTitle + "프리스케줄러"
+            Nficon.Text = Strings.Left(strTitle + "프리스케줄러", 63)
 
             If Val(strDBsuJungDate) < 20101001 Then
                 DbsuJung20101001()
@@ -387,7 +387,7 @@ Partial Public Class FrmMain
                 Process_Start_Link(sTmp)
             Else
                 If Web알림실행 = True Then                                     '20200126 
-                    If html > "4.7.6" Then
+                    If New Version(html.Trim) > New Version("4.7.6") Then
 
                         Try
                             Process.Start(My.Application.Info.DirectoryPath & "\AutoUpdate.exe", "")

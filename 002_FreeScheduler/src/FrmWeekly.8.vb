@@ -16,18 +16,18 @@ Partial Public Class FrmWeekly
             Dim originalFilePath As String = My.Application.Info.DirectoryPath & "\rptmonthxls.rpt"
             Dim copiedFilePath As String = My.Application.Info.DirectoryPath & "\report\주간보기.xls"
             Try
-                ' Each export overwrites the previous file. A failed copy only shows a message,
-                ' and the code still opens whatever is at the destination; any failure there is
-                ' reported by the inner catch.
+                ' Each export overwrites the previous file. A failed copy is reported and the
+                ' export stops, so an older file at the destination is never reused.
                 System.IO.File.Copy(originalFilePath, copiedFilePath, True)
             Catch ex As Exception
                 MsgBox(ex.ToString)
+                Exit Sub
             End Try
 
 
             ' 엑셀 열기
+            Dim xlapp As Object = Nothing
             Try
-                Dim xlapp As Object
                 Dim xlbk As Object
                 Dim xlsheet As Object
 
@@ -82,6 +82,7 @@ Partial Public Class FrmWeekly
                 xlapp.Visible = True
 
             Catch ex As Exception
+                If xlapp IsNot Nothing Then xlapp.Visible = True
                 MsgBox(ex.ToString)
             End Try
         Catch ex As Exception
@@ -485,6 +486,7 @@ Partial Public Class FrmWeekly
             txtDayMemo.SelectionStart = 0
             txtDayMemo.SelectionLength = 0
         Catch ex As Exception
+            If reader IsNot Nothing AndAlso Not reader.IsClosed Then reader.Close()
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
         End Try
 

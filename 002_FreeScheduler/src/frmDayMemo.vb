@@ -89,7 +89,9 @@ Public Class frmDayMemo
         ' changes made here.
         Dim imForm As Form
         imForm = FrmMain.ActiveMdiChild
-        If imForm.Name = "FrmDaily" Then
+        If imForm Is Nothing Then
+            ' No view is open, so there is nothing to refresh.
+        ElseIf imForm.Name = "FrmDaily" Then
             FrmDaily.DayMemo조회()
             FrmDaily.MonthMemo조회()
         ElseIf imForm.Name = "FrmMonthly" Then
@@ -563,7 +565,7 @@ Public Class frmDayMemo
             ' inserted. Single quotes in the text are doubled for the SQL literal.
             If oleReader.Read Then
                 oleReader.Close()
-                strSQL = "Update T_Daymemo set f_일메모 = '" + Replace(txtMemo.Text, "'", "''") + "'where f_년월일 = '" + imdate + "'"
+                strSQL = "Update T_Daymemo set f_일메모 = '" + Replace(txtMemo.Text, "'", "''") + "'where f_년월일 = '" + imdate + "' and f_삭제여부 = '0'"
                 db.ExecuteNonQuery(strSQL)
 
             Else
@@ -658,7 +660,7 @@ Public Class frmDayMemo
             oleReader = db.ExecuteReader("Select f_id from T_Monthmemo where f_년월 = '" + imdate + "' and f_삭제여부 = '0'")
             If oleReader.Read Then
                 oleReader.Close()
-                strSQL = "Update T_Monthmemo set f_월메모 = '" + Replace(txtMemo.Text, "'", "''") + "'where f_년월 = '" + imdate + "'"
+                strSQL = "Update T_Monthmemo set f_월메모 = '" + Replace(txtMemo.Text, "'", "''") + "'where f_년월 = '" + imdate + "' and f_삭제여부 = '0'"
                 db.ExecuteNonQuery(strSQL)
 
             Else
@@ -683,6 +685,7 @@ Public Class frmDayMemo
         End If
     End Sub
     Private Sub dtpMonthMemo_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpMonthMemo.ValueChanged
+        txt그룹1위치.Text = Format(Me.dtpMonthMemo.Value.Year, "0000")
 
         ' The picker already shows the new value when this runs, so the prompt offers only Yes or
         ' No.
@@ -695,7 +698,6 @@ Public Class frmDayMemo
         End If
         ' txt그룹1위치 is the key that GrdGroup1조회 selects: yyyy here, yyyyMM in day mode. Lbl이전일 is
         ' the key the next save or delete uses.
-        txt그룹1위치.Text = Format(Me.dtpMonthMemo.Value.Year, "0000")
         lbl선택일.Text = Me.dtpMonthMemo.Value.Year & "년 " & Me.dtpMonthMemo.Value.Month & "월  월메모"
         Lbl이전일.Text = Format(Me.dtpMonthMemo.Value.Year, "0000") + Format(Me.dtpMonthMemo.Value.Month, "00")
         ' This is skipped while a grid selection handler drives the change, because that handler
@@ -710,6 +712,7 @@ Public Class frmDayMemo
         End If
     End Sub
     Private Sub DtpDayMemo_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DtpDayMemo.ValueChanged
+        txt그룹1위치.Text = Format(Me.DtpDayMemo.Value.Year, "0000") + Format(Me.DtpDayMemo.Value.Month, "00")
         If MemoChange_Plag Then
             Dim imsg As String = ""
             imsg = MsgBox(Mid(Lbl이전일.Text, 1, 4) + "년 " + Mid(Lbl이전일.Text, 5, 2) + "월 " + Mid(Lbl이전일.Text, 7, 2) + "일 메모 내용이 변경되었습니다." + vbCrLf + "변경된 내용을 저장하시겠습니까?.", MsgBoxStyle.YesNo)
@@ -717,7 +720,6 @@ Public Class frmDayMemo
                 Btn저장()
             End If
         End If
-        txt그룹1위치.Text = Format(Me.DtpDayMemo.Value.Year, "0000") + Format(Me.DtpDayMemo.Value.Month, "00")
         lbl선택일.Text = Me.DtpDayMemo.Value.Year & "년 " & Me.DtpDayMemo.Value.Month & "월" & " " & Me.DtpDayMemo.Value.Day & "일 " & " 일메모"
         Lbl이전일.Text = Format(Me.DtpDayMemo.Value.Year, "0000") + Format(Me.DtpDayMemo.Value.Month, "00") + Format(Me.DtpDayMemo.Value.Day, "00")
         If bln그룹변경중 = False Then
@@ -739,7 +741,7 @@ Public Class frmDayMemo
                 ' shorter month.
                 Me.DtpDayMemo.Value = New DateTime(Val(Mid(GrdGroup1(0, GrdGroup1.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value, 1, 4)), Val(Mid(GrdGroup1(0, GrdGroup1.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value, 5, 2)), 1)
             Else
-                Me.dtpMonthMemo.Value = New DateTime(Val(Mid(GrdGroup1(0, GrdGroup1.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value, 1, 4)), Me.dtpMonthMemo.Value.Month, Me.dtpMonthMemo.Value.Day)
+                Me.dtpMonthMemo.Value = New DateTime(Val(Mid(GrdGroup1(0, GrdGroup1.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value, 1, 4)), Me.dtpMonthMemo.Value.Month, Math.Min(Me.dtpMonthMemo.Value.Day, DateTime.DaysInMonth(Val(Mid(GrdGroup1(0, GrdGroup1.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value, 1, 4)), Me.dtpMonthMemo.Value.Month)))
             End If
             bln그룹변경중 = False
         End If
@@ -1011,7 +1013,7 @@ Public Class frmDayMemo
                     ' Trash is a soft delete. f_삭제여부 gets the deletion time as yyyyMMddHHmmss
                     ' instead of '0'; for example, 2024-03-15 09:05:07 gives "20240315090507".
                     ' Every query here that lists or counts memos keeps only rows with '0'.
-                    strSQL = "Update T_Daymemo set f_삭제여부 = '" + ikeyid + "'where f_년월일 = '" + imdate + "'"
+                    strSQL = "Update T_Daymemo set f_삭제여부 = '" + ikeyid + "'where f_년월일 = '" + imdate + "'" + " and f_삭제여부 = '0'"
                     db.ExecuteNonQuery(strSQL)
                     MemoChange_Plag = False
 
@@ -1024,7 +1026,7 @@ Public Class frmDayMemo
                     If Db_Open_Plag = False Then DbOpen()
                     Dim strSQL As String
                     Dim ikeyid As String = Format(Now.Date(), "yyyyMMdd") + Format(Now.Hour, "00") + Format(Now.Minute, "00") + Format(Now.Second, "00")
-                    strSQL = "Update T_Monthmemo set f_삭제여부 = '" + ikeyid + "'where f_년월 = '" + imdate + "'"
+                    strSQL = "Update T_Monthmemo set f_삭제여부 = '" + ikeyid + "'where f_년월 = '" + imdate + "'" + " and f_삭제여부 = '0'"
                     db.ExecuteNonQuery(strSQL)
                     MemoChange_Plag = False
                 End If
