@@ -1,4 +1,0 @@
-Partial Class FrmDaily
-    Inherits System.Windows.Forms.Form
-
-End Class

@@ -1,4 +1,0 @@
-Partial Public Class frmJusoname
-    Inherits System.Windows.Forms.Form
-
-End Class
