@@ -560,8 +560,7 @@ Public Class frmHolidayadd
         Else
             MSG = MsgBox("위의 내용을 " & Mid(frmJusoMain.txt기념일.Text, 1, 4) & "년 " & Mid(frmJusoMain.txt기념일.Text, 6, 2) & "월 " & Mid(frmJusoMain.txt기념일.Text, 9, 2) & "일에 저장하시겠습니까?.", vbYesNo)
         End If
-        ' 7 is the No result of MsgBox.
-        If MSG = 7 Then Exit Sub
+        If MSG = vbNo Then Exit Sub
         If Db_Open_Plag = False Then DbOpen()
         글자색 = Lbl글자색.BackColor.ToArgb
         If chk글자색.Checked = True Then
@@ -610,7 +609,7 @@ Public Class frmHolidayadd
             If DR.Read Then
                 DR.Close()
                 ' Answering No leaves both tables unchanged.
-                If MsgBox("이미 등록된 " & frmJusoMain.Lbl생일.Text & "입니다." & vbCrLf & vbCrLf & "덮어쓰시겠습니까?", MsgBoxStyle.YesNo) = 7 Then Exit Sub    '아니요. 덮어쓰지말라는 것.
+                If MsgBox("이미 등록된 " & frmJusoMain.Lbl생일.Text & "입니다." & vbCrLf & vbCrLf & "덮어쓰시겠습니까?", MsgBoxStyle.YesNo) = vbNo Then Exit Sub    '아니요. 덮어쓰지말라는 것.
                 시분초 = Format(Dtp알람시분초.Value.Hour, "00") & Format(Dtp알람시분초.Value.Minute, "00") & Format(Dtp알람시분초.Value.Second, "00")
                 음력 = IIf(frmJusoMain.chk생일음력.Checked = True, "1", "0")
                 주년표시 = IIf(chk주년표시.Checked = True, "1", "0")
@@ -678,7 +677,7 @@ Public Class frmHolidayadd
             DR = db.ExecuteReader("Select f_id from T_Juso where f_특기연결2 = '" & MSG & "'")
             If DR.Read Then
                 DR.Close()
-                If MsgBox("이미 등록된 " & frmJusoMain.Lbl기념일.Text & "입니다." & vbCrLf & vbCrLf & "덮어쓰시겠습니까?", MsgBoxStyle.YesNo) = 7 Then Exit Sub    '아니요. 덮어쓰지말라는 것.
+                If MsgBox("이미 등록된 " & frmJusoMain.Lbl기념일.Text & "입니다." & vbCrLf & vbCrLf & "덮어쓰시겠습니까?", MsgBoxStyle.YesNo) = vbNo Then Exit Sub    '아니요. 덮어쓰지말라는 것.
                 시분초 = Format(Dtp알람시분초.Value.Hour, "00") & Format(Dtp알람시분초.Value.Minute, "00") & Format(Dtp알람시분초.Value.Second, "00")
                 음력 = IIf(frmJusoMain.chk기념일음력.Checked = True, "1", "0")
                 주년표시 = IIf(chk주년표시.Checked = True, "1", "0")
