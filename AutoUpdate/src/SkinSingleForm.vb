@@ -24,7 +24,7 @@ Public Class SkinSingleForm
     Private Sub PanelTop_MouseMove(sender As Object, e As MouseEventArgs) Handles PanelTop.MouseMove, LabelCaption.MouseMove, PictureBoxTitle.MouseMove, FlowLayoutPanelControlBox.MouseMove
         If e.Button = System.Windows.Forms.MouseButtons.Left Then
             ReleaseCapture()
-            Dim l As Long = SendMessage(Me.Handle.ToInt32, &HA1&, &H2&, 0)
+            SendMessage(Me.Handle.ToInt32, &HA1&, &H2&, 0)
         End If
     End Sub
     Private Sub PanelBottomMove_MouseMove(sender As Object, e As MouseEventArgs)
@@ -32,7 +32,7 @@ Public Class SkinSingleForm
             ReleaseCapture()
             ' Hit-test 17 is HTBOTTOMRIGHT, so the same message starts a bottom-right resize
             ' instead of a move.
-            Dim l As Long = SendMessage(Me.Handle.ToInt32, &HA1&, 17&, 0)
+            SendMessage(Me.Handle.ToInt32, &HA1&, 17&, 0)
         End If
     End Sub
     Private Sub PictureBoxCtlBox_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBoxCls.MouseClick, PictureBoxMax.MouseClick, PictureBoxMdi.MouseClick, PictureBoxMin.MouseClick
