@@ -280,7 +280,7 @@ Namespace Global.ADOX
         Default Public ReadOnly Property Item(ByVal name As Object) As Column
             Get
                 Dim strName As String = Nothing
-                For Each s As String In Names_()
+                For Each s As String In ColumnNames()
                     If String.Equals(s, CStr(name), StringComparison.OrdinalIgnoreCase) Then strName = s
                 Next
                 If strName Is Nothing Then Throw New ArgumentException("Item cannot be found in the collection corresponding to the requested name or ordinal.")
@@ -292,7 +292,7 @@ Namespace Global.ADOX
             End Get
         End Property
 
-        Private Function Names_() As List(Of String)
+        Private Function ColumnNames() As List(Of String)
             If m_Table.ParentCatalog Is Nothing OrElse Not m_Table.Exists Then
                 Dim l As New List(Of String)
                 For Each c As Column In Pending
