@@ -157,14 +157,14 @@ Partial Public Class FrmRecycle
     ''' </summary>
     Public Sub grd칼럼조정()
         With GrdRecycle
-            .Columns(2).Width = .Width * 0.08F
-            .Columns(3).Width = .Width * 0.1F
-            .Columns(4).Width = .Width * 0.1F
-            .Columns(5).Width = .Width * sng항목일자칼럼넓이
-            .Columns(6).Width = .Width * sng내용칼럼넓이
-            .Columns(7).Width = .Width * 0.08F
-            .Columns(8).Width = .Width * 0.08F
-            .Columns(9).Width = .Width * 0.08F
+            .Columns(sht항목종류칼럼위치).Width = .Width * sng항목종류칼럼넓이
+            .Columns(sht삭제일자칼럼위치).Width = .Width * sng삭제일자칼럼넓이
+            .Columns(sht카테고리칼럼위치).Width = .Width * sng카테고리칼럼넓이
+            .Columns(sht항목일자칼럼위치).Width = .Width * sng항목일자칼럼넓이
+            .Columns(sht내용칼럼위치).Width = .Width * sng내용칼럼넓이
+            .Columns(sht항목1칼럼위치).Width = .Width * sng항목1칼럼넓이
+            .Columns(sht항목2칼럼위치).Width = .Width * sng항목2칼럼넓이
+            .Columns(sht항목3칼럼위치).Width = .Width * sng항목3칼럼넓이
         End With
 
         ' The text box runs from the label's left edge to 10 px short of the panel edge.

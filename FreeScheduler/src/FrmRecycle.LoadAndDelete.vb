@@ -117,7 +117,7 @@ Partial Public Class FrmRecycle
             If GrdRecycle.Rows.GetRowCount(DataGridViewElementStates.Selected) = 0 Then Exit Sub
 
             행 = GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)
-            종류 = Trim(GrdRecycle(2, 행).Value)
+            종류 = Trim(GrdRecycle(sht항목종류칼럼위치, 행).Value)
             아이디 = Trim(GrdRecycle(0, 행).Value)
             lbl종류.Text = 종류
 
@@ -281,7 +281,7 @@ Partial Public Class FrmRecycle
                 R1 = GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)
                 K1 = GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)
 
-                If Trim(GrdRecycle(2, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "일정" Then
+                If Trim(GrdRecycle(sht항목종류칼럼위치, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "일정" Then
                     If Db_Open_Plag = False Then DbOpen()
                     If MsgBox("선택한 일정을 영구히 삭제합니다." & vbCrLf & vbCrLf & "삭제하시겠습니까?", vbQuestion + vbYesNo, "삭제") = vbYes Then
                         ' Both sides go through Str, so the leading space Str puts before a
@@ -302,7 +302,7 @@ Partial Public Class FrmRecycle
                     Else
                         Exit Sub
                     End If
-                ElseIf Trim(GrdRecycle(2, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "추진" Then
+                ElseIf Trim(GrdRecycle(sht항목종류칼럼위치, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "추진" Then
                     If MsgBox("선택하신 " & F1 & "개의 추진사항을 영구히 삭제하시겠습니까?", vbQuestion + vbYesNo, "삭제") = vbYes Then
                         If Db_Open_Plag = False Then DbOpen()
                         S = "delete from T_Link where str(f_코드) = '" & Str(T) & "' and f_구분 = '추진'"
@@ -312,7 +312,7 @@ Partial Public Class FrmRecycle
                     Else
                         Exit Sub
                     End If
-                ElseIf Trim(GrdRecycle(2, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "일메모" Then
+                ElseIf Trim(GrdRecycle(sht항목종류칼럼위치, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "일메모" Then
                     If MsgBox("선택하신 " & F1 & "개의 일메모를 영구히 삭제하시겠습니까?", vbQuestion + vbYesNo, "삭제") = vbYes Then
                         If Db_Open_Plag = False Then DbOpen()
                         S = "delete from T_Daymemo where str(f_id) = '" & Str(T) & "'"
@@ -320,7 +320,7 @@ Partial Public Class FrmRecycle
                     Else
                         Exit Sub
                     End If
-                ElseIf Trim(GrdRecycle(2, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "월메모" Then
+                ElseIf Trim(GrdRecycle(sht항목종류칼럼위치, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "월메모" Then
                     If MsgBox("선택하신 " & F1 & "개의 월메모를 영구히 삭제하시겠습니까?", vbQuestion + vbYesNo, "삭제") = vbYes Then
                         If Db_Open_Plag = False Then DbOpen()
                         S = "delete from T_Monthmemo where str(f_id) = '" & Str(T) & "'"
@@ -328,7 +328,7 @@ Partial Public Class FrmRecycle
                     Else
                         Exit Sub
                     End If
-                ElseIf Trim(GrdRecycle(2, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "주소록" Then
+                ElseIf Trim(GrdRecycle(sht항목종류칼럼위치, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "주소록" Then
                     확인 = MsgBox("선택하신 " & F1 & "개의 주소록을 영구히 삭제하시겠습니까?", vbQuestion + vbYesNo, "삭제")
                     Dim RS1 As OleDbDataReader
                     Dim 특기연결1 As String = ""
@@ -360,7 +360,7 @@ Partial Public Class FrmRecycle
                     Else
                         Exit Sub
                     End If
-                ElseIf Trim(GrdRecycle(2, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "특기" Then
+                ElseIf Trim(GrdRecycle(sht항목종류칼럼위치, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "특기" Then
                     If MsgBox("선택하신 " & F1 & "개의 특기사항을 영구히 삭제하시겠습니까?", vbQuestion + vbYesNo, "삭제") = vbYes Then
                         If Db_Open_Plag = False Then DbOpen()
                         S = "delete from T_Holiday where str(f_id) = '" & Str(T) & "'"
@@ -368,7 +368,7 @@ Partial Public Class FrmRecycle
                     Else
                         Exit Sub
                     End If
-                ElseIf Trim(GrdRecycle(2, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "메모관리" Then
+                ElseIf Trim(GrdRecycle(sht항목종류칼럼위치, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "메모관리" Then
                     If MsgBox("선택하신 " & F1 & "개의 메모를 영구히 삭제하시겠습니까?", vbQuestion + vbYesNo, "삭제") = vbYes Then
                         If Db_Open_Plag = False Then DbOpen()
                         S = "delete from T_Memo where str(f_id) = '" & Str(T) & "'"
@@ -395,19 +395,19 @@ Partial Public Class FrmRecycle
                     ' later call the next selected row below it.
                     R3 = GrdRecycle.Rows.GetNextRow(R3, DataGridViewElementStates.Selected)
                     A구분(0, R2) = R3
-                    If Trim(GrdRecycle(2, R3).Value) = "일정" Then
+                    If Trim(GrdRecycle(sht항목종류칼럼위치, R3).Value) = "일정" Then
                         A구분(1, R2) = 1
-                    ElseIf Trim(GrdRecycle(2, R3).Value) = "추진" Then
+                    ElseIf Trim(GrdRecycle(sht항목종류칼럼위치, R3).Value) = "추진" Then
                         A구분(1, R2) = 2
-                    ElseIf Trim(GrdRecycle(2, R3).Value) = "일메모" Then
+                    ElseIf Trim(GrdRecycle(sht항목종류칼럼위치, R3).Value) = "일메모" Then
                         A구분(1, R2) = 3
-                    ElseIf Trim(GrdRecycle(2, R3).Value) = "월메모" Then
+                    ElseIf Trim(GrdRecycle(sht항목종류칼럼위치, R3).Value) = "월메모" Then
                         A구분(1, R2) = 4
-                    ElseIf Trim(GrdRecycle(2, R3).Value) = "주소록" Then
+                    ElseIf Trim(GrdRecycle(sht항목종류칼럼위치, R3).Value) = "주소록" Then
                         A구분(1, R2) = 5
-                    ElseIf Trim(GrdRecycle(2, R3).Value) = "특기" Then
+                    ElseIf Trim(GrdRecycle(sht항목종류칼럼위치, R3).Value) = "특기" Then
                         A구분(1, R2) = 6
-                    ElseIf Trim(GrdRecycle(2, R3).Value) = "메모관리" Then
+                    ElseIf Trim(GrdRecycle(sht항목종류칼럼위치, R3).Value) = "메모관리" Then
                         A구분(1, R2) = 7
                     End If
                     R2 += 1

@@ -77,7 +77,7 @@ Partial Public Class FrmRecycle
 
                 Str복원ID = Trim(GrdRecycle.Item(0, 첫행).Value)
 
-                If Trim(GrdRecycle.Item(2, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "일정" Then
+                If Trim(GrdRecycle.Item(sht항목종류칼럼위치, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "일정" Then
 
                     If Db_Open_Plag = False Then
                         DbOpen()
@@ -142,18 +142,18 @@ Partial Public Class FrmRecycle
                     End If
                     r임시.Close()
 
-                ElseIf Trim(GrdRecycle.Item(2, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "추진" Then
+                ElseIf Trim(GrdRecycle.Item(sht항목종류칼럼위치, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "추진" Then
 
                     Sql문장 = "Update T_Todotask set f_삭제여부 = '0'" & "where str(f_id) = '" & Str(Str복원ID) & "'"
                     db.ExecuteNonQuery(Sql문장)
 
-                ElseIf Trim(GrdRecycle.Item(2, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "일메모" Then
+                ElseIf Trim(GrdRecycle.Item(sht항목종류칼럼위치, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "일메모" Then
 
                     ' Keeps positions 1-4, 6-7 and 9-10 of column 5, so yyyy-mm-dd becomes
                     ' yyyymmdd.
-                    Str날짜 = Trim(Mid(GrdRecycle.Item(5, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value, 1, 4)) & _
-                              Trim(Mid(GrdRecycle.Item(5, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value, 6, 2)) & _
-                              Trim(Mid(GrdRecycle.Item(5, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value, 9, 2))
+                    Str날짜 = Trim(Mid(GrdRecycle.Item(sht항목일자칼럼위치, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value, 1, 4)) & _
+                              Trim(Mid(GrdRecycle.Item(sht항목일자칼럼위치, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value, 6, 2)) & _
+                              Trim(Mid(GrdRecycle.Item(sht항목일자칼럼위치, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value, 9, 2))
 
                     ' Only one live day memo per date is allowed. If one exists, the deleted memo
                     ' is refused rather than overwriting it.
@@ -177,11 +177,11 @@ Partial Public Class FrmRecycle
 
                     End If
 
-                ElseIf Trim(GrdRecycle.Item(2, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "월메모" Then
+                ElseIf Trim(GrdRecycle.Item(sht항목종류칼럼위치, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "월메모" Then
 
                     ' Month memos are keyed by yyyymm, taken from positions 1-4 and 6-7.
-                    Str날짜 = Trim(Mid(GrdRecycle.Item(5, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value, 1, 4)) & _
-                              Trim(Mid(GrdRecycle.Item(5, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value, 6, 2))
+                    Str날짜 = Trim(Mid(GrdRecycle.Item(sht항목일자칼럼위치, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value, 1, 4)) & _
+                              Trim(Mid(GrdRecycle.Item(sht항목일자칼럼위치, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value, 6, 2))
                     r임시 = db.ExecuteReader("Select f_id from T_Monthmemo where f_년월 = '" & Sql문자(Str날짜) & "' and f_삭제여부 = '0'")
                     If r임시.Read Then     '동일한 월에 새로저장된 메모가  있을 경우
                         r임시.Close()
@@ -196,17 +196,17 @@ Partial Public Class FrmRecycle
 
                     End If
 
-                ElseIf Trim(GrdRecycle.Item(2, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "주소록" Then
+                ElseIf Trim(GrdRecycle.Item(sht항목종류칼럼위치, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "주소록" Then
 
                     Sql문장 = "Update T_Juso set f_삭제여부 = '0'" & "where str(f_id) = '" & Str(Str복원ID) & "'"
                     db.ExecuteNonQuery(Sql문장)
 
-                ElseIf Trim(GrdRecycle.Item(2, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "특기" Then
+                ElseIf Trim(GrdRecycle.Item(sht항목종류칼럼위치, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "특기" Then
 
                     Sql문장 = "Update T_Holiday set f_삭제여부 = '0'" & "where str(f_id) = '" & Str(Str복원ID) & "'"
                     db.ExecuteNonQuery(Sql문장)
 
-                ElseIf Trim(GrdRecycle.Item(2, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "메모관리" Then
+                ElseIf Trim(GrdRecycle.Item(sht항목종류칼럼위치, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "메모관리" Then
 
                     r임시 = db.ExecuteReader("Select f_id,f_메모철코드 from T_Memo where str(f_id) = '" & Str(Str복원ID) & "'")
 
@@ -311,7 +311,7 @@ Partial Public Class FrmRecycle
 
                             Str복원ID = Trim(GrdRecycle.Item(0, b임시선택(Sel_cnt)).Value)
 
-                            If Trim(GrdRecycle.Item(2, b임시선택(Sel_cnt)).Value) = "일정" Then
+                            If Trim(GrdRecycle.Item(sht항목종류칼럼위치, b임시선택(Sel_cnt)).Value) = "일정" Then
 
                                 r임시 = db.ExecuteReader("Select f_id, f_년월일, f_연결문자 from T_Task where str(f_id) = '" & Str(Str복원ID) & "'")
                                 If r임시.Read Then
@@ -357,16 +357,16 @@ Partial Public Class FrmRecycle
                                 End If
                                 r임시.Close()
 
-                            ElseIf Trim(GrdRecycle.Item(2, b임시선택(Sel_cnt)).Value) = "추진" Then
+                            ElseIf Trim(GrdRecycle.Item(sht항목종류칼럼위치, b임시선택(Sel_cnt)).Value) = "추진" Then
 
                                 Sql문장 = "Update T_Todotask set f_삭제여부 = '0'" & "where str(f_id) = '" & Str(Str복원ID) & "'"
                                 db.ExecuteNonQuery(Sql문장)
 
-                            ElseIf Trim(GrdRecycle.Item(2, b임시선택(Sel_cnt)).Value) = "일메모" Then
+                            ElseIf Trim(GrdRecycle.Item(sht항목종류칼럼위치, b임시선택(Sel_cnt)).Value) = "일메모" Then
 
-                                Str날짜 = Trim(Mid(GrdRecycle.Item(5, b임시선택(Sel_cnt)).Value, 1, 4)) & _
-                                    Trim(Mid(GrdRecycle.Item(5, b임시선택(Sel_cnt)).Value, 6, 2)) & _
-                                    Trim(Mid(GrdRecycle.Item(5, b임시선택(Sel_cnt)).Value, 9, 2))
+                                Str날짜 = Trim(Mid(GrdRecycle.Item(sht항목일자칼럼위치, b임시선택(Sel_cnt)).Value, 1, 4)) & _
+                                    Trim(Mid(GrdRecycle.Item(sht항목일자칼럼위치, b임시선택(Sel_cnt)).Value, 6, 2)) & _
+                                    Trim(Mid(GrdRecycle.Item(sht항목일자칼럼위치, b임시선택(Sel_cnt)).Value, 9, 2))
 
                                 r임시 = db.ExecuteReader("Select f_id from T_Daymemo where f_년월일 = '" & Sql문자(Str날짜) & "' and f_삭제여부 = '0'")
 
@@ -386,10 +386,10 @@ Partial Public Class FrmRecycle
                                     db.ExecuteNonQuery(Sql문장)
 
                                 End If
-                            ElseIf Trim(GrdRecycle.Item(2, b임시선택(Sel_cnt)).Value) = "월메모" Then
+                            ElseIf Trim(GrdRecycle.Item(sht항목종류칼럼위치, b임시선택(Sel_cnt)).Value) = "월메모" Then
 
-                                Str날짜 = Trim(Mid(GrdRecycle.Item(5, b임시선택(Sel_cnt)).Value, 1, 4)) & _
-                                    Trim(Mid(GrdRecycle.Item(5, b임시선택(Sel_cnt)).Value, 6, 2))
+                                Str날짜 = Trim(Mid(GrdRecycle.Item(sht항목일자칼럼위치, b임시선택(Sel_cnt)).Value, 1, 4)) & _
+                                    Trim(Mid(GrdRecycle.Item(sht항목일자칼럼위치, b임시선택(Sel_cnt)).Value, 6, 2))
                                 r임시 = db.ExecuteReader("Select f_id from T_Monthmemo where f_년월 = '" & Sql문자(Str날짜) & "' and f_삭제여부 = '0'")
                                 If r임시.Read Then     '동일한 월에 새로저장된 메모가  있을 경우
                                     r임시.Close()
@@ -403,17 +403,17 @@ Partial Public Class FrmRecycle
 
                                 End If
 
-                            ElseIf Trim(GrdRecycle.Item(2, b임시선택(Sel_cnt)).Value) = "주소록" Then
+                            ElseIf Trim(GrdRecycle.Item(sht항목종류칼럼위치, b임시선택(Sel_cnt)).Value) = "주소록" Then
 
                                 Sql문장 = "Update T_Juso set f_삭제여부 = '0'" & "where str(f_id) = '" & Str(Str복원ID) & "'"
                                 db.ExecuteNonQuery(Sql문장)
 
-                            ElseIf Trim(GrdRecycle.Item(2, b임시선택(Sel_cnt)).Value) = "특기" Then
+                            ElseIf Trim(GrdRecycle.Item(sht항목종류칼럼위치, b임시선택(Sel_cnt)).Value) = "특기" Then
 
                                 Sql문장 = "Update T_Holiday set f_삭제여부 = '0'" & "where str(f_id) = '" & Str(Str복원ID) & "'"
                                 db.ExecuteNonQuery(Sql문장)
 
-                            ElseIf Trim(GrdRecycle.Item(2, b임시선택(Sel_cnt)).Value) = "메모관리" Then
+                            ElseIf Trim(GrdRecycle.Item(sht항목종류칼럼위치, b임시선택(Sel_cnt)).Value) = "메모관리" Then
 
                                 r임시 = db.ExecuteReader("Select f_id,f_메모철코드 from T_Memo where str(f_id) = '" & Str(Str복원ID) & "'")
 
