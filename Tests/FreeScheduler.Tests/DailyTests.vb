@@ -39,19 +39,6 @@ Public Class DailyTests
         TestSupport.대화(Of T)(메시지, 답, show, script)
     End Sub
 
-    ' The main window and its daily view, on the given day.
-    Private Function 일별화면(날짜 As Date) As FrmDaily
-        Dim main As FrmMain = 폼.FrmMain
-        main.Show()
-        Application.DoEvents()
-        main.TbtnDaily.PerformClick()
-        Application.DoEvents()
-        Dim daily As FrmDaily = 폼.FrmDaily
-        daily.MCalen.SetDate(날짜)
-        Application.DoEvents()
-        Return daily
-    End Function
-
     ' The rows of the task grid whose content is 내용, with the given column.
     Private Function 할일칸(daily As FrmDaily, 내용 As String, 칸 As Integer) As List(Of String)
         Return daily.Grd할일.Rows.Cast(Of DataGridViewRow)().

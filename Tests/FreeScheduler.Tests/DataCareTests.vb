@@ -285,6 +285,10 @@ Public Class DataCareTests
         Dim schedule As String = Path.Combine(strWork, "schedule.mdb")
         Dim schedmem As String = Path.Combine(strWork, "schedmem.mdb")
         이전자료만들기(schedule, schedmem)
+        ' An alarm saved with its first time only.
+        Dim 옛 As New Clscdb("Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & schedule & "' ;Mode=Share Deny None")
+        옛.ExecuteNonQuery("update T_Alarm set db시분초2 = null")
+        옛.Close()
         ' The transfer fills daily-alarm slots the file already has, as one whose alarms were saved.
         실행("insert into T_Mailalarm (f_순서, f_사용, f_내용) values ('1', '0', '')")
 
@@ -301,32 +305,10 @@ Public Class DataCareTests
         Assert.Equal("1", 값("select count(*) from T_Daymemo where f_년월일 = '20070301' and f_일메모 = '옛일메모'"))
         Assert.Equal("1", 값("select count(*) from T_Holiday where f_특기내용 = '옛특기'"))
         Assert.Equal("1", 값("select count(*) from T_Juso where f_성명 = '옛사람'"))
-        Assert.Equal("옛알람", 값("select f_내용 from T_Mailalarm where f_순서 = '1'"))
+        Assert.Equal("옛알람|090000|00000n", 값("select f_내용 || '|' || f_시분초1 || '|' || f_시분초2 from T_Mailalarm where f_순서 = '1'"))
         ' The group and the special-day kind come over as new categories, and the rows point at them.
         Assert.Equal(값("select f_코드 from T_Categori where f_소속 = '주소록' and f_이름 = '옛그룹'"), 값("select f_그룹 from T_Juso where f_성명 = '옛사람'"))
         Assert.Equal(값("select f_코드 from T_Categori where f_소속 = '특기' and f_이름 = '옛기념일'"), 값("select f_카테고리 from T_Holiday where f_특기내용 = '옛특기'"))
-    End Sub
-
-    <Fact>
-    Public Sub Transfer_TakesAnAlarmWithoutItsLaterTimes_AndARefusedFileLeavesTheDataFileOpen()
-        Dim schedule As String = Path.Combine(strWork, "schedule.mdb")
-        Dim schedmem As String = Path.Combine(strWork, "schedmem.mdb")
-        이전자료만들기(schedule, schedmem)
-        ' An alarm saved with its first time only.
-        Dim 옛 As New Clscdb("Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & schedule & "' ;Mode=Share Deny None")
-        옛.ExecuteNonQuery("update T_Alarm set db시분초2 = null")
-        옛.Close()
-        실행("insert into T_Mailalarm (f_순서, f_사용, f_내용) values ('1', '0', '')")
-
-        대화(Of frmFileTran)(Sub() Call New frmFileTran().ShowDialog(),
-            Sub(f)
-                f.rbtn282.Checked = True
-                f.txtFileName.Text = schedule
-                f.txtFileName2.Text = schedmem
-                f.btn변환.PerformClick()
-            End Sub)
-        Assert.Contains(메시지, Function(m) m.Contains("자료 가져오기가 완료되었습니다"))
-        Assert.Equal("옛알람|090000|00000n", 값("select f_내용 || '|' || f_시분초1 || '|' || f_시분초2 from T_Mailalarm where f_순서 = '1'"))
 
         ' A v2.7 file offered as v2.82 is refused, and the program's data file is open again.
         옛 = New Clscdb("Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & schedule & "' ;Mode=Share Deny None")

@@ -492,14 +492,7 @@ Public Class MemoAlarmTests
         설정("fsDbPath2", DbFile_Path)
         ' Today's start already ran: no update check.
         설정("MainRunYmd", Format(Now, "yyyyMMdd"))
-        Dim main As FrmMain = 폼.FrmMain
-        main.Show()
-        Application.DoEvents()
-        main.TbtnDaily.PerformClick()
-        Application.DoEvents()
-        Dim daily As FrmDaily = 폼.FrmDaily
-        daily.MCalen.SetDate(날짜)
-        Application.DoEvents()
+        Dim daily As FrmDaily = 일별화면(날짜)
         If 구분 = "일메모" Then daily.Mnu일메모추가.PerformClick() Else daily.Mnu월메모추가.PerformClick()
         Application.DoEvents()
         Return 폼.frmDayMemo

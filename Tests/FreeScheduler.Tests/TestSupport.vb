@@ -166,4 +166,17 @@ Friend Module TestSupport
         End If
     End Sub
 
+    ' The main window and its daily view, on the given day.
+    Friend Function 일별화면(날짜 As Date) As FrmDaily
+        Dim main As FrmMain = 폼.FrmMain
+        main.Show()
+        Application.DoEvents()
+        main.TbtnDaily.PerformClick()
+        Application.DoEvents()
+        Dim daily As FrmDaily = 폼.FrmDaily
+        daily.MCalen.SetDate(날짜)
+        Application.DoEvents()
+        Return daily
+    End Function
+
 End Module
