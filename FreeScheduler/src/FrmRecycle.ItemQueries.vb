@@ -318,12 +318,8 @@ Partial Public Class FrmRecycle
 
                 ' Only "1" marks a lunar date and adds "(음)". Any other value leaves the suffix
                 ' blank.
-                If Trim(DbCmd.Item("f_음력")) = "0" Then
-                    str기간 = str기간 & ""
-                ElseIf Trim(DbCmd.Item("f_음력")) = "1" Then
+                If Trim(DbCmd.Item("f_음력")) = "1" Then
                     str기간 = str기간 & "(음)"
-                Else
-                    str기간 = str기간 & ""
                 End If
 
                 ' "9" in f_요일 marks a fixed calendar date. Any other value describes an nth
