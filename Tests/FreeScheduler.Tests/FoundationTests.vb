@@ -25,7 +25,6 @@ Public Class FoundationTests
         폼.FrmDaily = Nothing
         폼.FrmWeekly = Nothing
         폼.FrmMonthly = Nothing
-        폼.frmLogin = Nothing
         If Db_Open_Plag Then DbClose()
         폴더삭제(strWork)
     End Sub

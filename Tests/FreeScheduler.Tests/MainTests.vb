@@ -45,8 +45,6 @@ Public Class MainTests
         폼.frmFind = Nothing
         폼.frmJusoMain = Nothing
         폼.frmMemo = Nothing
-        ' The password dialog is only hidden; left to the finalizer it takes the process down under Mono.
-        폼.frmLogin = Nothing
         If Db_Open_Plag Then DbClose()
         RemoveHandler Application.ThreadException, 오류처리
         폴더삭제(strWork)

@@ -83,11 +83,13 @@ Friend Module TestSupport
         Return cond()
     End Function
 
-    ' Disposes every open form.
+    ' Disposes every open form, and the password dialog, which is only hidden: left to the
+    ' finalizer it takes the process down under Mono.
     Friend Sub 폼정리()
         For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
             frm.Dispose()
         Next
+        폼.frmLogin = Nothing
     End Sub
 
     ' Deletes the work folder, if it can.
