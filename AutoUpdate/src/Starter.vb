@@ -109,7 +109,7 @@ Module Starter
 				End If
 
 				If blnUpdate Then
-					UpdateFileList.Add(uInfo.Name, uInfo)
+					UpdateFileList.Add(SetBackslash(uInfo.Path) & uInfo.Name, uInfo)
 				End If
 			Next
 

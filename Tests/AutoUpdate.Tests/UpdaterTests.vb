@@ -62,12 +62,12 @@ Public Class UpdaterTests
         server = Nothing
     End Sub
 
-    ' Serves an update list: each file is (name on the server, type, content, last write time).
+    ' Serves an update list: each file is (name on the server, type, content, last write time[, folder]).
     Private Sub ServeList(ParamArray files As String()())
         Dim xml As New Text.StringBuilder("<?xml version=""1.0"" encoding=""utf-8""?><UpdateList><RunApplication>runapp.sh</RunApplication>")
         For Each f In files
             File.WriteAllText(IO.Path.Combine(strServerDir, f(0)), f(2))
-            xml.Append("<File><Name>" & f(0) & "</Name><Path>uptest</Path><Type>" & f(1) & "</Type><Length>" & f(2).Length & "</Length><LastWriteTime>" & f(3) & "</LastWriteTime></File>")
+            xml.Append("<File><Name>" & f(0) & "</Name><Path>" & If(f.Length > 4, f(4), "uptest") & "</Path><Type>" & f(1) & "</Type><Length>" & f(2).Length & "</Length><LastWriteTime>" & f(3) & "</LastWriteTime></File>")
         Next
         File.WriteAllText(IO.Path.Combine(strServerDir, "UpdateList.xml"), xml.Append("</UpdateList>").ToString())
     End Sub
@@ -124,7 +124,7 @@ Public Class UpdaterTests
                        frm.ProCommandCtlBox("PictureBoxCls")
                    End Sub)
 
-        Assert.Equal({"new.tx_", "old.tx_"}, listed.OrderBy(Function(s) s).ToArray())
+        Assert.Equal({"uptest\new.tx_", "uptest\old.tx_"}, listed.OrderBy(Function(s) s).ToArray())
         Assert.Equal("runapp.sh", Starter.strProjectName)
     End Sub
 
@@ -132,12 +132,15 @@ Public Class UpdaterTests
     Public Sub UpdateDownloadsSwapsAndStartsTheProgram()
         File.WriteAllText(IO.Path.Combine(strUpDir, "data.txt"), "version 1")
         File.SetLastWriteTime(IO.Path.Combine(strUpDir, "data.txt"), New DateTime(2020, 1, 1))
-        ServeList({"data.tx_", "txt", "version 2", "20300101000000"})
+        ' The same file is listed for a second folder too.
+        Directory.CreateDirectory(IO.Path.Combine(strUpDir, "sub"))
+        ServeList({"data.tx_", "txt", "version 2", "20300101000000"}, {"data.tx_", "txt", "version 2", "20300101000000", "uptest\sub"})
         StartServer()
 
         RunStarter(Sub(frm) frm.btnUpdate.PerformClick())
 
         Assert.Equal("version 2", File.ReadAllText(IO.Path.Combine(strUpDir, "data.txt")))
+        Assert.Equal("version 2", File.ReadAllText(IO.Path.Combine(strUpDir, "sub", "data.txt")))
         Assert.False(File.Exists(IO.Path.Combine(strUpDir, "data.tx_")))
         Assert.True(WaitForRun(), "RunApplication was not started")
     End Sub
