@@ -186,6 +186,17 @@ Public Class AddressBookTests
                 d.btnFind.PerformClick()
             End Sub)
         Assert.Equal({"이찾기"}, f.GrdJuso.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value)).ToArray())
+
+        ' A month-day range across the year end finds the solar birthday of 30 November.
+        대화(Of frmJusoFind)(Sub() FreeScheduler.My.MyProject.Forms.frmJusoFind.ShowDialog(f),
+            Sub(d)
+                d.chk생일.Checked = True
+                d.chk월일.Checked = True
+                d.dtp생일1.Value = New Date(2000, 11, 15)
+                d.dtp생일2.Value = New Date(2001, 1, 15)
+                d.btnFind.PerformClick()
+            End Sub)
+        Assert.Equal({"박다른"}, f.GrdJuso.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value)).ToArray())
     End Sub
 
     <Fact>
