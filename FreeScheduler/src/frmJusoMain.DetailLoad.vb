@@ -170,6 +170,7 @@ Partial Public Class frmJusoMain
         Dim rsTask As OleDbDataReader
         Dim rsTask2 As OleDbDataReader
         Dim strGubun As String = ""
+        Dim i행수 As Integer
 
         Dim str홀수줄배경색 As String = "0"
         Dim str홀수줄배경색여부 As String = "0"
@@ -262,6 +263,7 @@ Partial Public Class frmJusoMain
 
 
                     If rsTask2.Read Then
+                        i행수 = grdiLjung.Rows.Count
 
                         If Me.chk일정내용한줄표시.Checked = True Then
 
@@ -293,7 +295,8 @@ Partial Public Class frmJusoMain
                             End If
                         End If
 
-                        If Trim(rsTask2("f_완료")) <> "0" Then
+                        ' Only a row just added is struck out; a skipped series adds none.
+                        If Trim(rsTask2("f_완료")) <> "0" And grdiLjung.Rows.Count > i행수 Then
                             grdiCellStyle1.Font = New Font(grdiLjung.Font, FontStyle.Strikeout)
 
                             grdiLjung.Rows(grdiLjung.Rows.Count - 1).DefaultCellStyle = grdiCellStyle1

@@ -344,11 +344,14 @@ Public Class AddressBookTests
         사람추가(f, "일정사람", "거래처", "", "", "", False)
         Dim id As String = f.txtiMiD.Text
         Dim 오늘 As String = Format(Now, "yyyyMMdd")
+        Dim 일정추가 = Sub(내용 As String, 연결 As String, 완료 As String)
+                          db.ExecuteNonQuery("insert into T_Task (f_년월일,f_시분초,f_종료시간,f_일정내용,f_카테고리,f_연결문자,f_완료,f_이전예고일,f_이후예고일,f_글자굵게,f_글자색,f_글자색여부,f_알람유무,f_링크유무,f_하루종일,f_우선순위,f_입력일시,f_삭제여부,f_인명참여여부) values ('" &
+                                             오늘 & "','090000','100000','" & 내용 & "','i0','" & 연결 & "','" & 완료 & "','0','0','0','-16777216','0','0','0','0','0','" & 오늘 & "090000','0','1')")
+                          db.ExecuteNonQuery("insert into T_TaskJuso (f_일정코드,f_주소록코드,f_이름,f_그룹,f_구분) values (" &
+                                             값("select max(f_id) from T_Task") & "," & id & ",'일정사람','j901','일정')")
+                      End Sub
         For Each 내용 In {"거래처 미팅", "점심 약속"}
-            db.ExecuteNonQuery("insert into T_Task (f_년월일,f_시분초,f_종료시간,f_일정내용,f_카테고리,f_연결문자,f_완료,f_이전예고일,f_이후예고일,f_글자굵게,f_글자색,f_글자색여부,f_알람유무,f_링크유무,f_하루종일,f_우선순위,f_입력일시,f_삭제여부,f_인명참여여부) values ('" &
-                               오늘 & "','090000','100000','" & 내용 & "','i0','','0','0','0','0','-16777216','0','0','0','0','0','" & 오늘 & "090000','0','1')")
-            db.ExecuteNonQuery("insert into T_TaskJuso (f_일정코드,f_주소록코드,f_이름,f_그룹,f_구분) values (" &
-                               값("select max(f_id) from T_Task") & "," & id & ",'일정사람','j901','일정')")
+            일정추가(내용, "", "0")
         Next
         f.FilterTextChange()
         Assert.Equal(2, f.grdiLjung.Rows.Count)
@@ -367,6 +370,14 @@ Public Class AddressBookTests
         f.grdiLjung.Rows(0).Selected = True
         대화(Of frmTaskadd)(Sub() f.Mnu선택일정수정.PerformClick(), Sub(d) 열린내용 = d.txt일정내용.Text)
         Assert.Equal("거래처 미팅", 열린내용)
+
+        ' One row per series: the series' later, finished task is left out and strikes out no other row.
+        일정추가("반복 미팅", "S1", "0")
+        일정추가("반복 미팅", "S1", "1")
+        f.chk반복일정하나만.Checked = True
+        f.FilterTextChange()
+        Assert.Equal(2, f.grdiLjung.Rows.Count)
+        Assert.DoesNotContain(f.grdiLjung.Rows.Cast(Of DataGridViewRow), Function(r) r.DefaultCellStyle.Font IsNot Nothing AndAlso r.DefaultCellStyle.Font.Strikeout)
     End Sub
 
     ' A click on a row first clears the selection, then selects the row.
