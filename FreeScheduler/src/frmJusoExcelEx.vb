@@ -221,9 +221,9 @@ Public Class frmJusoExcelEx
     Private Sub btn출력_Click(sender As Object, e As EventArgs) Handles btn출력.Click
         Dim W_항목정보 As String
 
-        ' This only checks that the main grid has rows. The selected rows themselves are read in
-        ' B선택한영역출력루틴.
-        If rbtn선택영역출력.Checked = True And frmJusoMain.GrdJuso.Rows.Count = 0 Then
+        ' This checks that the main grid has a selected row. The selected rows themselves are read
+        ' in B선택한영역출력루틴.
+        If rbtn선택영역출력.Checked = True And frmJusoMain.GrdJuso.Rows.GetRowCount(DataGridViewElementStates.Selected) = 0 Then
             MsgBox("선택한주소록 항목이 없습니다.")
             Exit Sub
         End If
@@ -679,6 +679,8 @@ Public Class frmJusoExcelEx
 
 
             For W_Row = W_RowStart To W_RowLast                                       '내용을...
+                ' A row between two selected rows that is not selected itself is skipped.
+                If Not frmJusoMain.GrdJuso.Rows(W_Row).Selected Then Continue For
 
                 W_Rowinteger = W_Rowinteger + 1
                 ' Column 0 of the main grid is taken as the record id used for the lookup.

@@ -251,6 +251,25 @@ Public Class AddressBookTests
         ' the way in.
         Assert.Equal("19700109", 가져온.First(Function(r) r(0) = "최엑셀")(3))
         Assert.Equal("", 가져온.First(Function(r) r(0) = "정엑셀")(3))
+
+        ' The selected-rows export takes only the grid's selected rows, not the row between them;
+        ' with no row selected it is refused with its message.
+        Dim 선택출력 As Action(Of frmJusoExcelEx) =
+            Sub(d)
+                d.btn전체해제.PerformClick()
+                d.Chk성명.Checked = True
+                d.rbtn선택영역출력.Checked = True
+                d.btn출력.PerformClick()
+            End Sub
+        f.GrdJuso.ClearSelection()
+        f.GrdJuso.Rows(0).Selected = True
+        f.GrdJuso.Rows(2).Selected = True
+        Dim 고른 = {CStr(f.GrdJuso(1, 0).Value), CStr(f.GrdJuso(1, 2).Value)}
+        대화(Of frmJusoExcelEx)(Sub() FreeScheduler.My.MyProject.Forms.frmJusoExcelEx.ShowDialog(f), 선택출력)
+        Assert.Equal(고른, File.ReadAllLines(엑셀파일).Skip(3).TakeWhile(Function(l) Not l.StartsWith("\S")).ToArray())
+        f.GrdJuso.ClearSelection()
+        대화(Of frmJusoExcelEx)(Sub() FreeScheduler.My.MyProject.Forms.frmJusoExcelEx.ShowDialog(f), 선택출력)
+        Assert.Contains("선택한주소록 항목이 없습니다.", 메시지)
     End Sub
 
     ' 성명, 휴대폰, 이메일, 생일 of a group's people, by name.
