@@ -362,6 +362,7 @@ Public Class frmJusoExcelEx
         Dim W_그룹코드 As String
         Dim W_Rowinteger As Integer
         Dim W_ColInteger As Integer
+        Dim oExcel, oBook, oSheet
 
 
         Try
@@ -378,7 +379,6 @@ Public Class frmJusoExcelEx
 
 
         Try
-            Dim oExcel, oBook, oSheet
 
             ' Excel stays hidden while the cells are filled. It is shown at the end with the
             ' workbook unsaved, for the user to save or print.
@@ -621,6 +621,9 @@ Public Class frmJusoExcelEx
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, Text)
+            ' As on success, the reader is closed and the hidden Excel is shown, not left running.
+            If Not RecSet1 Is Nothing Then RecSet1.Close()
+            If Not oExcel Is Nothing Then oExcel.Visible = True
 
         End Try
 
@@ -639,6 +642,7 @@ Public Class frmJusoExcelEx
         Dim W_Rowinteger As Integer
         Dim W_ColInteger As Integer
         Dim W_Id As String
+        Dim oExcel, oBook, oSheet
 
         Try
             W_RptFileXls = My.Application.Info.DirectoryPath & "\" & "rptjusoxls" & ".rpt"
@@ -650,7 +654,6 @@ Public Class frmJusoExcelEx
         End Try
 
         Try
-            Dim oExcel, oBook, oSheet
 
             oExcel = CreateObject("excel.application")
             oBook = oExcel.Workbooks
@@ -871,6 +874,9 @@ Public Class frmJusoExcelEx
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, Text)
+            ' As on success, the reader is closed and the hidden Excel is shown, not left running.
+            If Not RecSet1 Is Nothing Then RecSet1.Close()
+            If Not oExcel Is Nothing Then oExcel.Visible = True
 
         End Try
 
