@@ -359,14 +359,14 @@ Public Class frmFilter
         FrmMain.Grd오늘알람조회()
 
         ' The open view is chosen by its form Name. Only the daily, monthly and weekly views are
-        ' reloaded.
+        ' reloaded; with no view open, none is.
         Frmid = FrmMain.ActiveMdiChild
 
-        If Frmid.Name = "FrmDaily" Then
+        If Frmid?.Name = "FrmDaily" Then
             FrmDaily.Grd할일조회()
             FrmDaily.Grd특기사항조회()
             FrmDaily.Grd추진사항조회()
-        ElseIf Frmid.Name = "FrmMonthly" Then
+        ElseIf Frmid?.Name = "FrmMonthly" Then
             FrmMonthly.Calender_build(FrmMonthly.DtpMdate.Value.Year, FrmMonthly.DtpMdate.Value.Month, FrmMonthly.DtpMdate.Value.Day)
             If FrmMonthly.blnLeftView = True Then
                 If FrmMonthly.chkCategoryiLjung.Checked = True Or FrmMonthly.chkCategoryiLjung.Checked = True Then
@@ -374,7 +374,7 @@ Public Class frmFilter
                     FrmMonthly.GrdCategoryHolidayView()
                 End If
             End If
-        ElseIf Frmid.Name = "FrmWeekly" Then
+        ElseIf Frmid?.Name = "FrmWeekly" Then
             FrmWeekly.Calender_build()
             If FrmWeekly.blnLeftView = True Then
                 If FrmWeekly.chkCategoryiLjung.Checked = True Or FrmWeekly.chkCategoryiLjung.Checked = True Then

@@ -341,6 +341,16 @@ Public Class FindReportTests
         main.TsTxtFilter.Text = "가릴"
         Assert.True(기다림(Function() 할일().Count = 1))
         Assert.Equal({"가릴 일정"}, 할일())
+
+        ' With no view open, OK saves the filter and closes the dialog.
+        daily.Close()
+        Dim 닫힘 As Boolean = False
+        작업(Of frmFilter)(Sub() main.FilterMenu.PerformClick(),
+            Sub(f)
+                f.btn확인.PerformClick()
+                닫힘 = Not f.Visible
+            End Sub)
+        Assert.True(닫힘)
         Assert.Empty(메시지)
     End Sub
 
