@@ -105,6 +105,7 @@ Partial Public Class FrmMain
                         Else
                             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Text)
                         End If
+                        End
 
                     End Try
                 Else

@@ -263,6 +263,26 @@ Public Class MainTests
     End Sub
 
     <Fact>
+    Public Sub Start_EndsWhenTheDataFileIsNewerAndTheUpdaterIsMissing()
+        ' The start runs in a runner of its own (End stops it), from a copy of bin/ without AutoUpdate.exe.
+        Dim 사본 = Path.Combine(strWork, "bin")
+        Directory.CreateDirectory(사본)
+        For Each f In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory)
+            If Path.GetFileName(f) <> "AutoUpdate.exe" Then File.Copy(f, Path.Combine(사본, Path.GetFileName(f)))
+        Next
+        실행(자료2, "update T_Option set f_프로그램버전 = '4.7.7'")
+        Dim 결과 = Path.Combine(strWork, "run.txt")
+        Dim psi As New ProcessStartInfo("mono", "xunit.console.exe FreeScheduler.Tests.dll -noshadow -noappdomain -class FreeScheduler.Tests.NewerDataStartRun") With {.WorkingDirectory = 사본, .UseShellExecute = False}
+        psi.EnvironmentVariables("FS_NEWER_RUN") = 결과
+        Dim p = Process.Start(psi)
+        Assert.True(p.WaitForExit(120000), "the runner did not end")
+        Dim 줄 = File.ReadAllText(결과)
+        Assert.Contains("AutoUpdate.exe 파일을 찾을 수 없습니다.", 줄)
+        Assert.DoesNotContain("opened", 줄)
+        Assert.Equal(0, p.ExitCode)
+    End Sub
+
+    <Fact>
     Public Sub DateMenus_DoNothingWhenNoViewIsOpen()
         Dim main = 시작()
         작업(Sub() main.ActiveMdiChild.Close())
@@ -421,4 +441,19 @@ Public Class MainTests
         End Try
     End Sub
 
+End Class
+
+' The runner's start of the main window on a data file of a newer version. Only MainTests runs it; it
+' writes the messages it answered to the file FS_NEWER_RUN names as the process ends.
+Public Class NewerDataStartRun
+    <Fact>
+    Public Sub Start()
+        Dim 결과 = Environment.GetEnvironmentVariable("FS_NEWER_RUN")
+        If 결과 Is Nothing Then Return
+        IniFileName = Path.Combine(Path.GetDirectoryName(결과), "fsched.ini")
+        Dim 메시지 As New List(Of String)
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() File.WriteAllText(결과, String.Join(" | ", 메시지))
+        대화(Of Form)(메시지, Nothing, Sub() 폼.FrmMain.Show())
+        메시지.Add("opened")
+    End Sub
 End Class
