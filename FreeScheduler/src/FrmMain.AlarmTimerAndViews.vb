@@ -72,18 +72,23 @@ Partial Public Class FrmMain
 
 
                     Dim f As String = Format(Now.Year, "0000") & Format(Now.Month, "00") & Format(Now.Day, "00")
-                    Dim web As New System.Net.WebClient
-                    web.Encoding = System.Text.Encoding.UTF8 ''앞에 문자열도 10/294/343 나옴
-                    Dim str버전문자열 As String = web.DownloadString("http://www.scheduler-notice.example/fsver.txt")
+                    ' A failed read, as at start-up, skips the rest of this block; the tick goes on.
+                    Try
+                        Dim web As New System.Net.WebClient
+                        web.Encoding = System.Text.Encoding.UTF8 ''앞에 문자열도 10/294/343 나옴
+                        Dim str버전문자열 As String = web.DownloadString("http://www.scheduler-notice.example/fsver.txt")
 
-                    ' A reply over 20 characters jumps to TickEnd. That also skips the INI write,
-                    ' the quote change and this tick's alarm check, so alarms due at 00:00:00 are
-                    ' not raised.
-                    If Len(str버전문자열) > 20 Then GoTo TickEnd   '20자 이하가 아니면 메일로 경고를 보낸것 임
-                    If Mid(str버전문자열, 1, 1) = "0" Then Call Process_Start_Link("http://www.scheduler-notice.example/ver/inforpage.php") '### 한번만 경고 -> 이파일에서 건너뜀
+                        ' A reply over 20 characters jumps to TickEnd. That also skips the INI write,
+                        ' the quote change and this tick's alarm check, so alarms due at 00:00:00 are
+                        ' not raised.
+                        If Len(str버전문자열) > 20 Then GoTo TickEnd   '20자 이하가 아니면 메일로 경고를 보낸것 임
+                        If Mid(str버전문자열, 1, 1) = "0" Then Call Process_Start_Link("http://www.scheduler-notice.example/ver/inforpage.php") '### 한번만 경고 -> 이파일에서 건너뜀
 
-                    ' Stored as eight digits: year, month and day, zero-padded.
-                    WriteIni(IniFileName, "fsched", "MainRunYmd", f)   '최근시작날짜를 적어두면 3번째 부터는 구글통합 검색을 한번도 하지 않았을때 실행횟수를 정확히 3으로 유지가능
+                        ' Stored as eight digits: year, month and day, zero-padded.
+                        WriteIni(IniFileName, "fsched", "MainRunYmd", f)   '최근시작날짜를 적어두면 3번째 부터는 구글통합 검색을 한번도 하지 않았을때 실행횟수를 정확히 3으로 유지가능
+                    Catch ex As Exception
+
+                    End Try
                 End If
             End If
 

@@ -283,6 +283,25 @@ Public Class MainTests
     End Sub
 
     <Fact>
+    Public Sub Midnight_TheClockGoesOnWhenTheNoticeServerCannotBeReached()
+        Dim main = 시작()
+        ' The clock reads 00:00:00 for a second: the local zone's offset is set to minus the time of day.
+        Dim 사설 = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim zone = TimeZoneInfo.CreateCustomTimeZone("자정", TimeSpan.Zero, "자정", "자정")
+        Dim cache = GetType(TimeZoneInfo).GetField("s_cachedData", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
+        GetType(TimeZoneInfo).GetField("_baseUtcOffset", 사설).SetValue(zone, -DateTime.UtcNow.TimeOfDay)
+        cache.GetType().GetField("_localTimeZone", 사설).SetValue(cache, zone)
+        Try
+            ' The main window's clock (Tmr알람) does the midnight work; the notice server's name does not resolve here.
+            기다림(Function() Now.Second > 0)
+        Finally
+            TimeZoneInfo.ClearCachedData()
+        End Try
+        Assert.Equal("000000", GetType(FrmMain).GetField("str타이머초단위체크_자정", 사설).GetValue(main))
+        Assert.Empty(오류)
+    End Sub
+
+    <Fact>
     Public Sub DateMenus_DoNothingWhenNoViewIsOpen()
         Dim main = 시작()
         작업(Sub() main.ActiveMdiChild.Close())
