@@ -142,13 +142,13 @@ Partial Public Class frmFileTran
                     ' that does not exist receives nothing.
                     If Val(f1_Reader("db순서")) > 9 Then Exit Do
 
-                    strField01 = IIf(IsDBNull(f1_Reader("db순서")) = True, "", Trim(Str(Val(f1_Reader("db순서")) + 1)))
+                    strField01 = If(IsDBNull(f1_Reader("db순서")) = True, "", Trim(Str(Val(f1_Reader("db순서")) + 1)))
                     If IsDBNull(f1_Reader("db사용")) = True Then
                         strField02 = "0"
                     Else
                         strField02 = IIf(Trim(f1_Reader("db사용")) = "", "0", Trim(f1_Reader("db사용")))
                     End If
-                    strField03 = IIf(IsDBNull(f1_Reader("db설명")) = True, "", Trim(f1_Reader("db설명")))
+                    strField03 = If(IsDBNull(f1_Reader("db설명")) = True, "", Trim(f1_Reader("db설명")))
                     Lbl진행.Text = "잠시 기다려주세요....    매일의 알람 작업중 : " & strField03
                     Application.DoEvents()
                     If IsDBNull(f1_Reader("db일요일")) = True Then
@@ -189,7 +189,7 @@ Partial Public Class frmFileTran
                     strField11 = "기본소리"
                     ' A missing or all-zero time is stored as "00000n", the same value written to
                     ' the four unused time slots.
-                    strField12 = IIf((IsDBNull(f1_Reader("db시분초")) = True) Or (Trim(f1_Reader("db시분초")) = "000000"), "00000n", Trim(f1_Reader("db시분초")))
+                    strField12 = If((IsDBNull(f1_Reader("db시분초")) = True) OrElse (Trim(f1_Reader("db시분초")) = "000000"), "00000n", Trim(f1_Reader("db시분초")))
                     strField13 = "00000n" : strField14 = "00000n" : strField15 = "00000n" : strField16 = "00000n"
                     f2_Sql1 = "Update T_Mailalarm" & " set " & _
                         "f_사용 = '" & strField02.Replace("'", "''") & "'" & "," & _
@@ -233,12 +233,12 @@ Partial Public Class frmFileTran
                 f1_Reader = f2_db.ExecuteReader("Select * from T_Categori order by dbCode")
                 Dim f2_Cate001 As String
                 Do Until f1_Reader.Read = False
-                    strField01 = IIf(IsDBNull(f1_Reader("db소속")) = True, "", Trim(f1_Reader("db소속")))
+                    strField01 = If(IsDBNull(f1_Reader("db소속")) = True, "", Trim(f1_Reader("db소속")))
                     ' A missing category code is treated as t1. Codes are lowercased for storage
                     ' in the target.
-                    strField02 = IIf(IsDBNull(f1_Reader("dbCode")) = True, "t1", Trim(f1_Reader("dbCode")))
+                    strField02 = If(IsDBNull(f1_Reader("dbCode")) = True, "t1", Trim(f1_Reader("dbCode")))
                     strField02 = LCase(strField02)
-                    strField03 = IIf(IsDBNull(f1_Reader("db이름")) = True, "", Trim(f1_Reader("db이름")))
+                    strField03 = If(IsDBNull(f1_Reader("db이름")) = True, "", Trim(f1_Reader("db이름")))
                     strField04 = "1"
                     Lbl진행.Text = "잠시 기다려주세요....    카테고리 작업중 : " & strField03
                     Application.DoEvents()
@@ -298,8 +298,8 @@ Partial Public Class frmFileTran
                 '003 : 일메모
                 f1_Reader = f2_db.ExecuteReader("Select * from T_Daymemo order by db년월일")
                 Do Until f1_Reader.Read = False
-                    strField01 = IIf(IsDBNull(f1_Reader("db일메모")) = True, "", Trim(f1_Reader("db일메모")))
-                    strField02 = IIf(IsDBNull(f1_Reader("db년월일")) = True, "", Trim(f1_Reader("db년월일")))
+                    strField01 = If(IsDBNull(f1_Reader("db일메모")) = True, "", Trim(f1_Reader("db일메모")))
+                    strField02 = If(IsDBNull(f1_Reader("db년월일")) = True, "", Trim(f1_Reader("db년월일")))
                     ' Day memos get an entry time of the date plus "000000", so yyyymmdd becomes
                     ' yyyymmdd000000.
                     strField03 = strField02 & "000000"
@@ -324,8 +324,8 @@ Partial Public Class frmFileTran
                 '004 : 월메모
                 f1_Reader = f2_db.ExecuteReader("Select * from T_Monmemo order by db년월")
                 Do Until f1_Reader.Read = False
-                    strField01 = IIf(IsDBNull(f1_Reader("db메모")) = True, "", Trim(f1_Reader("db메모")))
-                    strField02 = IIf(IsDBNull(f1_Reader("db년월")) = True, "", Trim(f1_Reader("db년월")))
+                    strField01 = If(IsDBNull(f1_Reader("db메모")) = True, "", Trim(f1_Reader("db메모")))
+                    strField02 = If(IsDBNull(f1_Reader("db년월")) = True, "", Trim(f1_Reader("db년월")))
                     ' Month memos get an entry time of the month plus "01000000", so yyyymm
                     ' becomes yyyymm01000000.
                     strField03 = strField02 & "01000000"
@@ -357,10 +357,10 @@ Partial Public Class frmFileTran
                 ' rows of the run reuse it.
                 f1_Reader = f2_db.ExecuteReader("Select * from T_Task order by db연결문자")
                 Do Until f1_Reader.Read = False
-                    strField01 = IIf(IsDBNull(f1_Reader("db년월일")) = True, "20080101", Trim(f1_Reader("db년월일")))
-                    strField02 = IIf(IsDBNull(f1_Reader("db시분초")) = True, "000000", Trim(f1_Reader("db시분초")))
-                    strField03 = IIf(IsDBNull(f1_Reader("db일정내용")) = True, "", Trim(f1_Reader("db일정내용")))
-                    f2_연결문자 = IIf(IsDBNull(f1_Reader("db연결문자")) = True, "", Trim(f1_Reader("db연결문자")))
+                    strField01 = If(IsDBNull(f1_Reader("db년월일")) = True, "20080101", Trim(f1_Reader("db년월일")))
+                    strField02 = If(IsDBNull(f1_Reader("db시분초")) = True, "000000", Trim(f1_Reader("db시분초")))
+                    strField03 = If(IsDBNull(f1_Reader("db일정내용")) = True, "", Trim(f1_Reader("db일정내용")))
+                    f2_연결문자 = If(IsDBNull(f1_Reader("db연결문자")) = True, "", Trim(f1_Reader("db연결문자")))
                     If f2_연결문자 = f2_연계문자1 Then
                         strField04 = f2_연계문자
                     Else
@@ -457,7 +457,7 @@ Partial Public Class frmFileTran
                         Sql1 = "select max(f_id) from T_Task"
                         Sql = Trim(Str(CInt(f1_db.ExecuteScalar(Sql1))))
                         If strField10 = "1" Then
-                            strField11 = IIf(IsDBNull(f1_Reader("db링크")) = True, "", Trim(f1_Reader("db링크")))
+                            strField11 = If(IsDBNull(f1_Reader("db링크")) = True, "", Trim(f1_Reader("db링크")))
                             If strField11 <> "" Then
                                 ' T_Link rows point back at the task through f_코드 = task id. f_순서
                                 ' 1 to 3 follows the three old link columns, and f_구분 "일정" marks
@@ -469,7 +469,7 @@ Partial Public Class frmFileTran
                                           "일정" & "')"
                                 f1_db.ExecuteNonQuery(Sql1)
                             End If
-                            strField12 = IIf(IsDBNull(f1_Reader("db링크2")) = True, "", Trim(f1_Reader("db링크2")))
+                            strField12 = If(IsDBNull(f1_Reader("db링크2")) = True, "", Trim(f1_Reader("db링크2")))
                             If strField12 <> "" Then
                                 Sql1 = "insert into T_Link (f_링크,f_코드,f_순서,f_구분)" & "values ('" & _
                                           strField12.Replace("'", "''") & "','" & _
@@ -478,7 +478,7 @@ Partial Public Class frmFileTran
                                           "일정" & "')"
                                 f1_db.ExecuteNonQuery(Sql1)
                             End If
-                            strField13 = IIf(IsDBNull(f1_Reader("db링크3")) = True, "", Trim(f1_Reader("db링크3")))
+                            strField13 = If(IsDBNull(f1_Reader("db링크3")) = True, "", Trim(f1_Reader("db링크3")))
                             If strField13 <> "" Then
                                 Sql1 = "insert into T_Link (f_링크,f_코드,f_순서,f_구분)" & "values ('" & _
                                           strField13.Replace("'", "''") & "','" & _
@@ -489,11 +489,11 @@ Partial Public Class frmFileTran
                             End If
                         End If
                         If Trim(strField09) = "1" Then '알람시간테이블
-                            strField13 = IIf(IsDBNull(f1_Reader("db알람시간")) = True, "", Trim(f1_Reader("db알람시간")))
+                            strField13 = If(IsDBNull(f1_Reader("db알람시간")) = True, "", Trim(f1_Reader("db알람시간")))
                             ' An alarm row is written only when the old alarm time is non-blank.
                             ' The alarm flag alone is not enough.
                             If strField13 <> "" Then
-                                strField14 = IIf(IsDBNull(f1_Reader("db알람몇분전")) = True, "", Trim(f1_Reader("db알람몇분전")))
+                                strField14 = If(IsDBNull(f1_Reader("db알람몇분전")) = True, "", Trim(f1_Reader("db알람몇분전")))
                                 strField15 = "기본소리"
                                 Sql1 = "insert into T_HalAlarm (f_일정코드,f_알람시간,f_알람몇분전,f_알람소리)" & "values ('" & _
                                           Sql & "','" & _
@@ -510,12 +510,12 @@ Partial Public Class frmFileTran
                 '006 : 추진사항
                 f1_Reader = f2_db.ExecuteReader("Select * from T_TodoTask")
                 Do Until f1_Reader.Read = False
-                    strField01 = IIf(IsDBNull(f1_Reader("db내용")) = True, "", Trim(f1_Reader("db내용")))
-                    strField02 = IIf(IsDBNull(f1_Reader("db완료")) = True, "0", Trim(f1_Reader("db완료")))
-                    strField03 = IIf(IsDBNull(f1_Reader("db항목강조")) = True, "0", Trim(f1_Reader("db항목강조")))
-                    strField04 = IIf(IsDBNull(f1_Reader("db링크")) = True, "", Trim(f1_Reader("db링크")))
-                    strField05 = IIf(IsDBNull(f1_Reader("db링크2")) = True, "", Trim(f1_Reader("db링크2")))
-                    strField06 = IIf(IsDBNull(f1_Reader("db링크3")) = True, "", Trim(f1_Reader("db링크3")))
+                    strField01 = If(IsDBNull(f1_Reader("db내용")) = True, "", Trim(f1_Reader("db내용")))
+                    strField02 = If(IsDBNull(f1_Reader("db완료")) = True, "0", Trim(f1_Reader("db완료")))
+                    strField03 = If(IsDBNull(f1_Reader("db항목강조")) = True, "0", Trim(f1_Reader("db항목강조")))
+                    strField04 = If(IsDBNull(f1_Reader("db링크")) = True, "", Trim(f1_Reader("db링크")))
+                    strField05 = If(IsDBNull(f1_Reader("db링크2")) = True, "", Trim(f1_Reader("db링크2")))
+                    strField06 = If(IsDBNull(f1_Reader("db링크3")) = True, "", Trim(f1_Reader("db링크3")))
                     ' A completed to-do gets a completion timestamp and state "100". An open one
                     ' gets a blank timestamp and "0".
                     If strField02 = "1" Then
@@ -586,9 +586,9 @@ Partial Public Class frmFileTran
                 '007 : 특기사항(달력관리테이블)
                 f1_Reader = f2_db.ExecuteReader("Select * from T_Holiday order by db년월일")
                 Do Until f1_Reader.Read = False
-                    strField01 = IIf(IsDBNull(f1_Reader("db년월일")) = True, "", Trim(f1_Reader("db년월일")))
+                    strField01 = If(IsDBNull(f1_Reader("db년월일")) = True, "", Trim(f1_Reader("db년월일")))
                     strField02 = "000000"
-                    strField03 = IIf(IsDBNull(f1_Reader("db기념일제목")) = True, "", Trim(f1_Reader("db기념일제목")))
+                    strField03 = If(IsDBNull(f1_Reader("db기념일제목")) = True, "", Trim(f1_Reader("db기념일제목")))
                     Try
                         ' This count query works only as a probe. If it throws, the title loses
                         ' its last character and is not tested again. The same pattern repeats for
@@ -598,15 +598,15 @@ Partial Public Class frmFileTran
                     Catch ex As Exception
                         strField03 = Strings.Left(strField03, Len(strField03) - 1)
                     End Try
-                    strField04 = IIf(IsDBNull(f1_Reader("db음력")) = True, "", Trim(f1_Reader("db음력")))
-                    strField05 = IIf(IsDBNull(f1_Reader("db반복")) = True, "", Trim(f1_Reader("db반복")))
-                    strField06 = IIf(IsDBNull(f1_Reader("db주순서")) = True, "", Trim(f1_Reader("db주순서")))
-                    strField07 = IIf(IsDBNull(f1_Reader("db요일")) = True, "", Trim(f1_Reader("db요일")))
-                    strField08 = IIf(IsDBNull(f1_Reader("db종류")) = True, "", Trim(f1_Reader("db종류")))
+                    strField04 = If(IsDBNull(f1_Reader("db음력")) = True, "", Trim(f1_Reader("db음력")))
+                    strField05 = If(IsDBNull(f1_Reader("db반복")) = True, "", Trim(f1_Reader("db반복")))
+                    strField06 = If(IsDBNull(f1_Reader("db주순서")) = True, "", Trim(f1_Reader("db주순서")))
+                    strField07 = If(IsDBNull(f1_Reader("db요일")) = True, "", Trim(f1_Reader("db요일")))
+                    strField08 = If(IsDBNull(f1_Reader("db종류")) = True, "", Trim(f1_Reader("db종류")))
                     ' db종류 already holds the counter number written during step 002, so "t" plus
                     ' that number is the new category code.
                     strField08 = "t" & strField08
-                    strField09 = IIf(IsDBNull(f1_Reader("db예고일")) = True, "", Trim(f1_Reader("db예고일")))
+                    strField09 = If(IsDBNull(f1_Reader("db예고일")) = True, "", Trim(f1_Reader("db예고일")))
                     strField10 = "0"
                     If IsDBNull(f1_Reader("db특기연결1")) = True Then
                         strField11 = ""
@@ -731,64 +731,64 @@ Partial Public Class frmFileTran
                 f1_Reader = f2_db.ExecuteReader("Select * from T_Juso order by db입력일자")
                 Do Until f1_Reader.Read = False
                     ' A missing group code falls back to j1.
-                    strField01 = IIf(IsDBNull(f1_Reader("db그룹코드")) = True, "j1", Trim(f1_Reader("db그룹코드")))
-                    strField02 = IIf(IsDBNull(f1_Reader("db입력일자")) = True, "20080101", Trim(f1_Reader("db입력일자")))
-                    strField03 = IIf(IsDBNull(f1_Reader("db성명")) = True, "", Trim(f1_Reader("db성명")))
+                    strField01 = If(IsDBNull(f1_Reader("db그룹코드")) = True, "j1", Trim(f1_Reader("db그룹코드")))
+                    strField02 = If(IsDBNull(f1_Reader("db입력일자")) = True, "20080101", Trim(f1_Reader("db입력일자")))
+                    strField03 = If(IsDBNull(f1_Reader("db성명")) = True, "", Trim(f1_Reader("db성명")))
                     Try
                         f2_Sql1 = "Select count(id) from T_Juso where db회사주소 = '" & strField03.Replace("'", "''") & "'"
                         f2_Count = CInt(f2_db.ExecuteScalar(f2_Sql1))
                     Catch ex As Exception
                         strField03 = Strings.Left(strField03, Len(strField03) - 1)
                     End Try
-                    strField04 = IIf(IsDBNull(f1_Reader("db직책")) = True, "", Trim(f1_Reader("db직책")))
+                    strField04 = If(IsDBNull(f1_Reader("db직책")) = True, "", Trim(f1_Reader("db직책")))
                     Try
                         f2_Sql1 = "Select count(id) from T_Juso where db회사주소 = '" & strField04.Replace("'", "''") & "'"
                         f2_Count = CInt(f2_db.ExecuteScalar(f2_Sql1))
                     Catch ex As Exception
                         strField04 = Strings.Left(strField04, Len(strField04) - 1)
                     End Try
-                    strField05 = IIf(IsDBNull(f1_Reader("db회사")) = True, "", Trim(f1_Reader("db회사")))
+                    strField05 = If(IsDBNull(f1_Reader("db회사")) = True, "", Trim(f1_Reader("db회사")))
                     Try
                         f2_Sql1 = "Select count(id) from T_Juso where db회사주소 = '" & strField05.Replace("'", "''") & "'"
                         f2_Count = CInt(f2_db.ExecuteScalar(f2_Sql1))
                     Catch ex As Exception
                         strField05 = Strings.Left(strField05, Len(strField05) - 1)
                     End Try
-                    strField06 = IIf(IsDBNull(f1_Reader("db회사전화")) = True, "", Trim(f1_Reader("db회사전화")))
+                    strField06 = If(IsDBNull(f1_Reader("db회사전화")) = True, "", Trim(f1_Reader("db회사전화")))
                     Try
                         f2_Sql1 = "Select count(id) from T_Juso where db회사주소 = '" & strField06.Replace("'", "''") & "'"
                         f2_Count = CInt(f2_db.ExecuteScalar(f2_Sql1))
                     Catch ex As Exception
                         strField06 = Strings.Left(strField06, Len(strField06) - 1)
                     End Try
-                    strField07 = IIf(IsDBNull(f1_Reader("db자택전화")) = True, "", Trim(f1_Reader("db자택전화")))
+                    strField07 = If(IsDBNull(f1_Reader("db자택전화")) = True, "", Trim(f1_Reader("db자택전화")))
                     Try
                         f2_Sql1 = "Select count(id) from T_Juso where db회사주소 = '" & strField07.Replace("'", "''") & "'"
                         f2_Count = CInt(f2_db.ExecuteScalar(f2_Sql1))
                     Catch ex As Exception
                         strField07 = Strings.Left(strField07, Len(strField07) - 1)
                     End Try
-                    strField08 = IIf(IsDBNull(f1_Reader("db휴대폰")) = True, "", Trim(f1_Reader("db휴대폰")))
+                    strField08 = If(IsDBNull(f1_Reader("db휴대폰")) = True, "", Trim(f1_Reader("db휴대폰")))
                     Try
                         f2_Sql1 = "Select count(id) from T_Juso where db회사주소 = '" & strField08.Replace("'", "''") & "'"
                         f2_Count = CInt(f2_db.ExecuteScalar(f2_Sql1))
                     Catch ex As Exception
                         strField08 = Strings.Left(strField08, Len(strField08) - 1)
                     End Try
-                    strField09 = IIf(IsDBNull(f1_Reader("db팩스")) = True, "", Trim(f1_Reader("db팩스")))
+                    strField09 = If(IsDBNull(f1_Reader("db팩스")) = True, "", Trim(f1_Reader("db팩스")))
                     Try
                         f2_Sql1 = "Select count(id) from T_Juso where db회사주소 = '" & strField09.Replace("'", "''") & "'"
                         f2_Count = CInt(f2_db.ExecuteScalar(f2_Sql1))
                     Catch ex As Exception
                         strField09 = Strings.Left(strField09, Len(strField09) - 1)
                     End Try
-                    strField10 = IIf(IsDBNull(f1_Reader("db홈페이지")) = True, "", Trim(f1_Reader("db홈페이지")))
+                    strField10 = If(IsDBNull(f1_Reader("db홈페이지")) = True, "", Trim(f1_Reader("db홈페이지")))
 
-                    strField11 = IIf(IsDBNull(f1_Reader("db이메일")) = True, "", Trim(f1_Reader("db이메일")))
-                    strField12 = IIf(IsDBNull(f1_Reader("db생일")) = True, "", Trim(f1_Reader("db생일")))
-                    strField13 = IIf(IsDBNull(f1_Reader("db기념일")) = True, "", Trim(f1_Reader("db기념일")))
-                    strField14 = IIf(IsDBNull(f1_Reader("db생일음력")) = True, "0", Trim(f1_Reader("db생일음력")))
-                    strField15 = IIf(IsDBNull(f1_Reader("db기념일음력")) = True, "0", Trim(f1_Reader("db기념일음력")))
+                    strField11 = If(IsDBNull(f1_Reader("db이메일")) = True, "", Trim(f1_Reader("db이메일")))
+                    strField12 = If(IsDBNull(f1_Reader("db생일")) = True, "", Trim(f1_Reader("db생일")))
+                    strField13 = If(IsDBNull(f1_Reader("db기념일")) = True, "", Trim(f1_Reader("db기념일")))
+                    strField14 = If(IsDBNull(f1_Reader("db생일음력")) = True, "0", Trim(f1_Reader("db생일음력")))
+                    strField15 = If(IsDBNull(f1_Reader("db기념일음력")) = True, "0", Trim(f1_Reader("db기념일음력")))
                     If IsDBNull(f1_Reader("db우편라벨위치")) = True Then
                         strField16 = "0"
                     Else
@@ -802,21 +802,21 @@ Partial Public Class frmFileTran
                     Else
                         strField17 = Trim(f1_Reader("db호칭"))
                     End If
-                    strField18 = IIf(IsDBNull(f1_Reader("db회사우편")) = True, "", Trim(f1_Reader("db회사우편")))
+                    strField18 = If(IsDBNull(f1_Reader("db회사우편")) = True, "", Trim(f1_Reader("db회사우편")))
                     Try
                         f2_Sql1 = "Select count(id) from T_Juso where db회사주소 = '" & strField18.Replace("'", "''") & "'"
                         f2_Count = CInt(f2_db.ExecuteScalar(f2_Sql1))
                     Catch ex As Exception
                         strField18 = Strings.Left(strField18, Len(strField18) - 1)
                     End Try
-                    strField19 = IIf(IsDBNull(f1_Reader("db회사주소")) = True, "", Trim(f1_Reader("db회사주소")))
+                    strField19 = If(IsDBNull(f1_Reader("db회사주소")) = True, "", Trim(f1_Reader("db회사주소")))
                     Try
                         f2_Sql1 = "Select count(id) from T_Juso where db회사주소 = '" & strField19.Replace("'", "''") & "'"
                         f2_Count = CInt(f2_db.ExecuteScalar(f2_Sql1))
                     Catch ex As Exception
                         strField19 = Strings.Left(strField19, Len(strField19) - 1)
                     End Try
-                    strField20 = IIf(IsDBNull(f1_Reader("db회사주소2")) = True, "", Trim(f1_Reader("db회사주소2")))
+                    strField20 = If(IsDBNull(f1_Reader("db회사주소2")) = True, "", Trim(f1_Reader("db회사주소2")))
                     Try
                         f2_Sql1 = "Select count(id) from T_Juso where db회사주소 = '" & strField20.Replace("'", "''") & "'"
                         f2_Count = CInt(f2_db.ExecuteScalar(f2_Sql1))
@@ -827,21 +827,21 @@ Partial Public Class frmFileTran
                         strField20 = Strings.Right(strField19, Len(strField19) - 80) & " " & strField20
                         strField19 = Strings.Left(strField19, 80)
                     End If
-                    strField21 = IIf(IsDBNull(f1_Reader("db자택우편")) = True, "", Trim(f1_Reader("db자택우편")))
+                    strField21 = If(IsDBNull(f1_Reader("db자택우편")) = True, "", Trim(f1_Reader("db자택우편")))
                     Try
                         f2_Sql1 = "Select count(id) from T_Juso where db회사주소 = '" & strField21.Replace("'", "''") & "'"
                         f2_Count = CInt(f2_db.ExecuteScalar(f2_Sql1))
                     Catch ex As Exception
                         strField21 = Strings.Left(strField21, Len(strField21) - 1)
                     End Try
-                    strField22 = IIf(IsDBNull(f1_Reader("db자택주소")) = True, "", Trim(f1_Reader("db자택주소")))
+                    strField22 = If(IsDBNull(f1_Reader("db자택주소")) = True, "", Trim(f1_Reader("db자택주소")))
                     Try
                         f2_Sql1 = "Select count(id) from T_Juso where db회사주소 = '" & strField22.Replace("'", "''") & "'"
                         f2_Count = CInt(f2_db.ExecuteScalar(f2_Sql1))
                     Catch ex As Exception
                         strField22 = Strings.Left(strField22, Len(strField22) - 1)
                     End Try
-                    strField23 = IIf(IsDBNull(f1_Reader("db자택주소2")) = True, "", Trim(f1_Reader("db자택주소2")))
+                    strField23 = If(IsDBNull(f1_Reader("db자택주소2")) = True, "", Trim(f1_Reader("db자택주소2")))
                     Try
                         f2_Sql1 = "Select count(id) from T_Juso where db회사주소 = '" & strField23.Replace("'", "''") & "'"
                         f2_Count = CInt(f2_db.ExecuteScalar(f2_Sql1))
@@ -918,18 +918,18 @@ Partial Public Class frmFileTran
                 f1_Reader = f2_db.ExecuteReader("Select * from T_Memochul")
 
                 Do Until f1_Reader.Read = False
-                    strField01 = IIf(IsDBNull(f1_Reader("dbMemochulCode")) = True, "", Trim(f1_Reader("dbMemochulCode")))
+                    strField01 = If(IsDBNull(f1_Reader("dbMemochulCode")) = True, "", Trim(f1_Reader("dbMemochulCode")))
                     ' A missing notebook title becomes "t1".
-                    strField02 = IIf(IsDBNull(f1_Reader("dbMemochulTitle")) = True, "t1", Trim(f1_Reader("dbMemochulTitle")))
+                    strField02 = If(IsDBNull(f1_Reader("dbMemochulTitle")) = True, "t1", Trim(f1_Reader("dbMemochulTitle")))
                     ' The column may not exist in older files. Reading it then throws, and the
                     ' notebook is stored as top level with "0".
                     Try
-                        strField03 = IIf(IsDBNull(f1_Reader("db상위그룹")) = True, "", Trim(f1_Reader("db상위그룹")))
+                        strField03 = If(IsDBNull(f1_Reader("db상위그룹")) = True, "", Trim(f1_Reader("db상위그룹")))
                     Catch ex As Exception
                         strField03 = "0"
                     End Try
                     Try
-                        strField04 = IIf(IsDBNull(f1_Reader("dbmemochulbonmun")) = True, "", Trim(f1_Reader("dbmemochulbonmun")))
+                        strField04 = If(IsDBNull(f1_Reader("dbmemochulbonmun")) = True, "", Trim(f1_Reader("dbmemochulbonmun")))
                     Catch ex As Exception
                         strField04 = ""
                     End Try
@@ -967,16 +967,16 @@ Partial Public Class frmFileTran
                 '011 메모철
                 f1_Reader = f2_db.ExecuteReader("Select * from T_Memochul") '주소록에서 메모철 찾고
                 Do Until f1_Reader.Read = False
-                    strField01 = IIf(IsDBNull(f1_Reader("dbMemochulCode")) = True, "", Trim(f1_Reader("dbMemochulCode")))
-                    strField02 = IIf(IsDBNull(f1_Reader("dbMemochulTitle")) = True, "t1", Trim(f1_Reader("dbMemochulTitle")))
+                    strField01 = If(IsDBNull(f1_Reader("dbMemochulCode")) = True, "", Trim(f1_Reader("dbMemochulCode")))
+                    strField02 = If(IsDBNull(f1_Reader("dbMemochulTitle")) = True, "t1", Trim(f1_Reader("dbMemochulTitle")))
 
                     Try
-                        strField03 = IIf(IsDBNull(f1_Reader("db상위그룹")) = True, "", Trim(f1_Reader("db상위그룹")))
+                        strField03 = If(IsDBNull(f1_Reader("db상위그룹")) = True, "", Trim(f1_Reader("db상위그룹")))
                     Catch ex As Exception 'db상위그룹항목이 없는 경우가 있을 수 있다.  새로운 db
                         strField03 = "0"
                     End Try
                     Try
-                        strField04 = IIf(IsDBNull(f1_Reader("dbmemochulbonmun")) = True, "", Trim(f1_Reader("dbmemochulbonmun")))
+                        strField04 = If(IsDBNull(f1_Reader("dbmemochulbonmun")) = True, "", Trim(f1_Reader("dbmemochulbonmun")))
                     Catch ex As Exception 'dbmemochulbonmun항목이 없는 경우가 있을 수 있다.  새로운 db
                         strField04 = ""
                     End Try
@@ -991,20 +991,20 @@ Partial Public Class frmFileTran
                 '012 : 메모관리
                 f1_Reader = f2_db.ExecuteReader("Select * from T_Memo")
                 Do Until f1_Reader.Read = False
-                    strField01 = IIf(IsDBNull(f1_Reader("dbTitle")) = True, "", Trim(f1_Reader("dbTitle")))
-                    strField02 = IIf(IsDBNull(f1_Reader("dbMemochulcode")) = True, "", Trim(f1_Reader("dbMemochulcode")))
+                    strField01 = If(IsDBNull(f1_Reader("dbTitle")) = True, "", Trim(f1_Reader("dbTitle")))
+                    strField02 = If(IsDBNull(f1_Reader("dbMemochulcode")) = True, "", Trim(f1_Reader("dbMemochulcode")))
                     Try
                         ' An RTF body is loaded through the hidden rich text box so that both the
                         ' RTF and its plain text can be stored. If dbrtf is missing or the RTF is
                         ' rejected, the body is loaded as plain text instead.
-                        strField03 = IIf(IsDBNull(f1_Reader("dbrtf")) = True, "0", Trim(f1_Reader("dbrtf")))
+                        strField03 = If(IsDBNull(f1_Reader("dbrtf")) = True, "0", Trim(f1_Reader("dbrtf")))
                         If strField03 = "1" Then
-                            Me.rtxtMemo.Rtf = IIf(IsDBNull(f1_Reader("dbbonmun")) = True, "", Trim(f1_Reader("dbbonmun")))
+                            Me.rtxtMemo.Rtf = If(IsDBNull(f1_Reader("dbbonmun")) = True, "", Trim(f1_Reader("dbbonmun")))
                         Else
-                            Me.rtxtMemo.Text = IIf(IsDBNull(f1_Reader("dbbonmun")) = True, "", Trim(f1_Reader("dbbonmun")))
+                            Me.rtxtMemo.Text = If(IsDBNull(f1_Reader("dbbonmun")) = True, "", Trim(f1_Reader("dbbonmun")))
                         End If
                     Catch ex As Exception
-                        Me.rtxtMemo.Text = IIf(IsDBNull(f1_Reader("dbbonmun")) = True, "", Trim(f1_Reader("dbbonmun")))
+                        Me.rtxtMemo.Text = If(IsDBNull(f1_Reader("dbbonmun")) = True, "", Trim(f1_Reader("dbbonmun")))
                     End Try
                     strField04 = Format(Now.Date.Year, "0000")
                     strField04 = strField04 & Format(Now.Date.Month, "00")
@@ -1045,18 +1045,18 @@ Partial Public Class frmFileTran
                 ' Only the view that is currently active is refreshed, and each view type has its
                 ' own reload routine.
                 Dim f_name_inChild As Form = FrmMain.ActiveMdiChild
-                If f_name_inChild.Name = "FrmDaily" Then '매일의일정
+                If f_name_inChild?.Name = "FrmDaily" Then '매일의일정
                     FrmDaily.Grd할일조회()
                     FrmDaily.Grd추진사항조회()
                     FrmDaily.Grd특기사항조회()
                     FrmDaily.DayMemo조회()
                     FrmDaily.MonthMemo조회()
                     FrmDaily.BackgroundWorker2.RunWorkerAsync()
-                ElseIf f_name_inChild.Name = "FrmMonthly" Then '월간계획
+                ElseIf f_name_inChild?.Name = "FrmMonthly" Then '월간계획
                     Call FrmMonthly.Calender_build(FrmMonthly.DtpMdate.Value.Year, FrmMonthly.DtpMdate.Value.Month, FrmMonthly.DtpMdate.Value.Day)
-                ElseIf f_name_inChild.Name = "FrmWeekly" Then '주간계획
+                ElseIf f_name_inChild?.Name = "FrmWeekly" Then '주간계획
                     Call FrmWeekly.Calender_build()
-                ElseIf f_name_inChild.Name = "frmFind" Then '통합검색
+                ElseIf f_name_inChild?.Name = "frmFind" Then '통합검색
                     Call frmFind.Grd통합검색()
                 End If
                 Me.Close()

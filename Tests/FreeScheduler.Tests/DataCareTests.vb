@@ -256,8 +256,8 @@ Public Class DataCareTests
             "create table T_Daymemo (id integer primary key autoincrement, db년월일 text, db일메모 text)",
             "insert into T_Daymemo select null, '20070301', '옛일메모'",
             "create table T_Monmemo (id integer primary key autoincrement, db년월 text, db메모 text)",
-            "create table T_Task (id integer primary key autoincrement, db일정코드 text, db년월일 text, db시분초 text, db일정내용 text, db연결문자 text, db완료 text, db알람 text, db링크유무 text, db항목강조 text, db이전예고일 text, db이후예고일 text)",
-            "insert into T_Task select null, '1', '20070302', '100000', '옛일정', '', '0', '0', '0', '0', '0', '0'",
+            "create table T_Task (id integer primary key autoincrement, db일정코드 text, db년월일 text, db시분초 text, db일정내용 text, db연결문자 text, db완료 text, db알람 text, db링크유무 text, db항목강조 text, db이전예고일 text, db이후예고일 text, db링크 text, db링크2 text, db링크3 text)",
+            "insert into T_Task select null, '1', '20070302', '100000', '옛일정', '', '0', '0', '0', '0', '0', '0', null, null, null",
             "create table T_Link (id integer primary key autoincrement, db일정코드 text, db링크1 text, db링크2 text, db링크3 text)",
             "create table T_HalAlarm (id integer primary key autoincrement, db일정코드 text, db알람시간1 text, db알람몇분전1 text)",
             "create table T_TodoTask (id integer primary key autoincrement, db내용 text, db완료 text, db링크 text, db링크2 text, db링크3 text, db항목강조 text)",
@@ -322,6 +322,27 @@ Public Class DataCareTests
                 f.btn변환.PerformClick()
             End Sub)
         Assert.Contains(메시지, Function(m) m.Contains("2.7버전의 파일입니다"))
+        Assert.True(Db_Open_Plag)
+
+        ' Offered as v2.7 with an alarm time, a category code and an address group left empty.
+        Dim 가져오기 = Sub(첫파일 As String) 대화(Of frmFileTran)(Sub() Call New frmFileTran().ShowDialog(),
+            Sub(f)
+                f.rbtn27.Checked = True
+                f.txtFileName.Text = 첫파일
+                f.txtFileName2.Text = schedmem
+                f.btn변환.PerformClick()
+            End Sub)
+        옛 = New Clscdb("Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & schedule & "' ;Mode=Share Deny None")
+        옛.ExecuteNonQuery("update T_Alarm set db시분초 = null")
+        옛.ExecuteNonQuery("update T_Categori set dbCode = null")
+        옛.Close()
+        옛 = New Clscdb("Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & schedmem & "' ;Mode=Share Deny None")
+        옛.ExecuteNonQuery("update T_Juso set db그룹코드 = null")
+        옛.Close()
+        가져오기(schedule)
+        Assert.Contains("2.7버전 자료 가져오기가 완료되었습니다", 메시지.Last())
+        Assert.Equal("옛알람|00000n", 값("select f_내용 || '|' || f_시분초1 from T_Mailalarm where f_순서 = '1'"))
+        Assert.Equal("1", 값("select count(*) from T_Juso where f_성명 = '옛사람' and f_그룹 = 'j1'"))
         Assert.True(Db_Open_Plag)
     End Sub
 
