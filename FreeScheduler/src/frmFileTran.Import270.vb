@@ -10,6 +10,8 @@ Partial Public Class frmFileTran
     ''' earlier ones.
     ''' </summary>
     Private Sub Tran270()
+        ' The working connections are declared here so that each exit can close them.
+        Dim f1_db As Clscdb = Nothing
         Try
             Cursor = Cursors.WaitCursor
 
@@ -35,7 +37,7 @@ Partial Public Class frmFileTran
 
             Dim f1_DBPATH, f2_Sql1 As String
             f1_DBPATH = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source=|DataDirectory|\zfs30909.mdb;Jet OLEDB:Database Password=YOUR_DB_PASSWORD; Mode=Share Deny None"
-            Dim f1_db As New Clscdb(f1_DBPATH)
+            f1_db = New Clscdb(f1_DBPATH)
             Dim f1_Reader, f1_Reader1 As System.Data.OleDb.OleDbDataReader
 
 
@@ -48,8 +50,8 @@ Partial Public Class frmFileTran
 
             'txtFileName.Text 에서 선택된 파일 선택후 파일복사 
 
+            Dim f2_db As Clscdb = Nothing
             Try
-                Dim f2_db As Clscdb
                 f2_DBPATH = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source=|DataDirectory|\zfs90909.mdb;Jet OLEDB:Database Password=YOUR_OLD_DB_PASSWORD; Mode=Share Deny None"
                 f2_db = New Clscdb(f2_DBPATH)
                 Dim f2_Chk As Boolean = True
@@ -66,6 +68,7 @@ Partial Public Class frmFileTran
                                "[프리스케줄러 v2.82 -> 프리스케줄러 v3.0]을 선택한 후 재 시도하세요.")
                         f1_Reader.Close()
                         f2_db.Close()
+                        f1_db.Close()
                         f2_Chk = False
                         Cursor = Cursors.Default
                         If Db_Open_Plag = False Then DbOpen()
@@ -77,6 +80,7 @@ Partial Public Class frmFileTran
                                "그 후에 다시 [이전버전 자료가져오기]를 실행하십시오.")
                         f1_Reader.Close()
                         f2_db.Close()
+                        f1_db.Close()
                         f2_Chk = False
                         Cursor = Cursors.Default
                         If Db_Open_Plag = False Then DbOpen()
@@ -92,6 +96,7 @@ Partial Public Class frmFileTran
                                    "그 후에 다시 [이전버전 자료가져오기]를 실행해 [프리스케줄러 v2.7 -> 프리스케줄러 v3.0]을 선택한 후 재 시도하십시오.")
                             f1_Reader.Close()
                             f2_db.Close()
+                            f1_db.Close()
                             f2_Chk = False
                             Cursor = Cursors.Default
                             If Db_Open_Plag = False Then DbOpen()
@@ -117,6 +122,7 @@ Partial Public Class frmFileTran
                         If blnPass_Plag = False Then
                             f1_Reader.Close()
                             f2_db.Close()
+                            f1_db.Close()
                             f2_Chk = False
                             Cursor = Cursors.Default
                             If Db_Open_Plag = False Then DbOpen()
@@ -1065,6 +1071,8 @@ Partial Public Class frmFileTran
                 ' The copy-back never ran on this path, so the live file is unchanged. It only
                 ' needs reopening.
                 Cursor = Cursors.Default
+                If f2_db IsNot Nothing Then f2_db.Close()
+                f1_db.Close()
                 If Db_Open_Plag = False Then DbOpen()
                 Lbl진행.Text = "가져오기 작업을 정상적으로 실행하지 못했습니다."
                 MsgBox(Err.Number & " " & ex.Message, MsgBoxStyle.Exclamation, Text)
@@ -1073,6 +1081,7 @@ Partial Public Class frmFileTran
             ' This reports failures that occur before the inner block, such as the backup copies
             ' at the start.
             Cursor = Cursors.Default
+            If f1_db IsNot Nothing Then f1_db.Close()
             If Db_Open_Plag = False Then DbOpen()
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Text)
         End Try

@@ -343,6 +343,16 @@ Public Class DataCareTests
         Assert.Contains("2.7버전 자료 가져오기가 완료되었습니다", 메시지.Last())
         Assert.Equal("옛알람|00000n", 값("select f_내용 || '|' || f_시분초1 from T_Mailalarm where f_순서 = '1'"))
         Assert.Equal("1", 값("select count(*) from T_Juso where f_성명 = '옛사람' and f_그룹 = 'j1'"))
+        ' The two files swapped, then a v2.82 file offered as v2.7: both stop, and neither working
+        ' copy is left open.
+        가져오기(schedmem)
+        옛 = New Clscdb("Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & schedule & "' ;Mode=Share Deny None")
+        옛.ExecuteNonQuery("update T_Option set db수정일자 = '20070325'")
+        옛.Close()
+        가져오기(schedule)
+        Assert.Contains("2.82버전의 파일입니다", 메시지.Last())
+        Dim ls As Process = Process.Start(New ProcessStartInfo("ls", "-l /proc/" & Process.GetCurrentProcess().Id & "/fd") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Assert.DoesNotContain("zfs", ls.StandardOutput.ReadToEnd())
         Assert.True(Db_Open_Plag)
     End Sub
 
