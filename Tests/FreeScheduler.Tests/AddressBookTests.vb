@@ -176,27 +176,23 @@ Public Class AddressBookTests
         Assert.Equal("이찾기", CStr(f.GrdJuso(1, 0).Value))
         Assert.Equal("이찾기", f.txt성명.Text)
 
+        ' A birthday search by month and day only gives the names it lists.
+        Dim 생일검색 = Function(시작 As Date, 끝 As Date)
+                       대화(Of frmJusoFind)(Sub() FreeScheduler.My.MyProject.Forms.frmJusoFind.ShowDialog(f),
+                           Sub(d)
+                               d.chk생일.Checked = True
+                               d.chk월일.Checked = True
+                               d.dtp생일1.Value = 시작
+                               d.dtp생일2.Value = 끝
+                               d.btnFind.PerformClick()
+                           End Sub)
+                       Return f.GrdJuso.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value)).ToArray()
+                   End Function
         ' The birthday range (month and day only) finds the solar birthday in March.
-        대화(Of frmJusoFind)(Sub() FreeScheduler.My.MyProject.Forms.frmJusoFind.ShowDialog(f),
-            Sub(d)
-                d.chk생일.Checked = True
-                d.chk월일.Checked = True
-                d.dtp생일1.Value = New Date(2000, 3, 1)
-                d.dtp생일2.Value = New Date(2000, 3, 31)
-                d.btnFind.PerformClick()
-            End Sub)
-        Assert.Equal({"이찾기"}, f.GrdJuso.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value)).ToArray())
+        Assert.Equal({"이찾기"}, 생일검색(New Date(2000, 3, 1), New Date(2000, 3, 31)))
 
         ' A month-day range across the year end finds the solar birthday of 30 November.
-        대화(Of frmJusoFind)(Sub() FreeScheduler.My.MyProject.Forms.frmJusoFind.ShowDialog(f),
-            Sub(d)
-                d.chk생일.Checked = True
-                d.chk월일.Checked = True
-                d.dtp생일1.Value = New Date(2000, 11, 15)
-                d.dtp생일2.Value = New Date(2001, 1, 15)
-                d.btnFind.PerformClick()
-            End Sub)
-        Assert.Equal({"박다른"}, f.GrdJuso.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value)).ToArray())
+        Assert.Equal({"박다른"}, 생일검색(New Date(2000, 11, 15), New Date(2001, 1, 15)))
     End Sub
 
     <Fact>

@@ -285,20 +285,27 @@ Public Class DataCareTests
         Dim schedule As String = Path.Combine(strWork, "schedule.mdb")
         Dim schedmem As String = Path.Combine(strWork, "schedmem.mdb")
         이전자료만들기(schedule, schedmem)
-        ' An alarm saved with its first time only.
-        Dim 옛 As New Clscdb("Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & schedule & "' ;Mode=Share Deny None")
-        옛.ExecuteNonQuery("update T_Alarm set db시분초2 = null")
-        옛.Close()
-        ' The transfer fills daily-alarm slots the file already has, as one whose alarms were saved.
-        실행("insert into T_Mailalarm (f_순서, f_사용, f_내용) values ('1', '0', '')")
-
-        대화(Of frmFileTran)(Sub() Call New frmFileTran().ShowDialog(),
+        ' Runs statements on an old file; and the transfer of one version from the chosen files.
+        Dim 옛실행 = Sub(파일 As String, 문장들 As String())
+                       Dim 옛 As New Clscdb("Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & 파일 & "' ;Mode=Share Deny None")
+                       For Each 문장 In 문장들
+                           옛.ExecuteNonQuery(문장)
+                       Next
+                       옛.Close()
+                   End Sub
+        Dim 가져오기 = Sub(v27 As Boolean, 첫파일 As String) 대화(Of frmFileTran)(Sub() Call New frmFileTran().ShowDialog(),
             Sub(f)
-                f.rbtn282.Checked = True
-                f.txtFileName.Text = schedule
+                If v27 Then f.rbtn27.Checked = True Else f.rbtn282.Checked = True
+                f.txtFileName.Text = 첫파일
                 f.txtFileName2.Text = schedmem
                 f.btn변환.PerformClick()
             End Sub)
+        ' An alarm saved with its first time only.
+        옛실행(schedule, {"update T_Alarm set db시분초2 = null"})
+        ' The transfer fills daily-alarm slots the file already has, as one whose alarms were saved.
+        실행("insert into T_Mailalarm (f_순서, f_사용, f_내용) values ('1', '0', '')")
+
+        가져오기(False, schedule)
         Assert.Contains(메시지, Function(m) m.Contains("자료 가져오기가 완료되었습니다"))
         Assert.Equal(1, 일정건수("옛일정"))
         Assert.Equal("1", 값("select count(*) from T_TodoTask where f_추진내용 = '옛추진'"))
@@ -311,45 +318,23 @@ Public Class DataCareTests
         Assert.Equal(값("select f_코드 from T_Categori where f_소속 = '특기' and f_이름 = '옛기념일'"), 값("select f_카테고리 from T_Holiday where f_특기내용 = '옛특기'"))
 
         ' A v2.7 file offered as v2.82 is refused, and the program's data file is open again.
-        옛 = New Clscdb("Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & schedule & "' ;Mode=Share Deny None")
-        옛.ExecuteNonQuery("update T_Option set db수정일자 = '20060801'")
-        옛.Close()
-        대화(Of frmFileTran)(Sub() Call New frmFileTran().ShowDialog(),
-            Sub(f)
-                f.rbtn282.Checked = True
-                f.txtFileName.Text = schedule
-                f.txtFileName2.Text = schedmem
-                f.btn변환.PerformClick()
-            End Sub)
+        옛실행(schedule, {"update T_Option set db수정일자 = '20060801'"})
+        가져오기(False, schedule)
         Assert.Contains(메시지, Function(m) m.Contains("2.7버전의 파일입니다"))
         Assert.True(Db_Open_Plag)
 
         ' Offered as v2.7 with an alarm time, a category code and an address group left empty.
-        Dim 가져오기 = Sub(첫파일 As String) 대화(Of frmFileTran)(Sub() Call New frmFileTran().ShowDialog(),
-            Sub(f)
-                f.rbtn27.Checked = True
-                f.txtFileName.Text = 첫파일
-                f.txtFileName2.Text = schedmem
-                f.btn변환.PerformClick()
-            End Sub)
-        옛 = New Clscdb("Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & schedule & "' ;Mode=Share Deny None")
-        옛.ExecuteNonQuery("update T_Alarm set db시분초 = null")
-        옛.ExecuteNonQuery("update T_Categori set dbCode = null")
-        옛.Close()
-        옛 = New Clscdb("Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & schedmem & "' ;Mode=Share Deny None")
-        옛.ExecuteNonQuery("update T_Juso set db그룹코드 = null")
-        옛.Close()
-        가져오기(schedule)
+        옛실행(schedule, {"update T_Alarm set db시분초 = null", "update T_Categori set dbCode = null"})
+        옛실행(schedmem, {"update T_Juso set db그룹코드 = null"})
+        가져오기(True, schedule)
         Assert.Contains("2.7버전 자료 가져오기가 완료되었습니다", 메시지.Last())
         Assert.Equal("옛알람|00000n", 값("select f_내용 || '|' || f_시분초1 from T_Mailalarm where f_순서 = '1'"))
         Assert.Equal("1", 값("select count(*) from T_Juso where f_성명 = '옛사람' and f_그룹 = 'j1'"))
         ' The two files swapped, then a v2.82 file offered as v2.7: both stop, and neither working
         ' copy is left open.
-        가져오기(schedmem)
-        옛 = New Clscdb("Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & schedule & "' ;Mode=Share Deny None")
-        옛.ExecuteNonQuery("update T_Option set db수정일자 = '20070325'")
-        옛.Close()
-        가져오기(schedule)
+        가져오기(True, schedmem)
+        옛실행(schedule, {"update T_Option set db수정일자 = '20070325'"})
+        가져오기(True, schedule)
         Assert.Contains("2.82버전의 파일입니다", 메시지.Last())
         Dim ls As Process = Process.Start(New ProcessStartInfo("ls", "-l /proc/" & Process.GetCurrentProcess().Id & "/fd") With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Assert.DoesNotContain("zfs", ls.StandardOutput.ReadToEnd())
